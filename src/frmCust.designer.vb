@@ -1,0 +1,64 @@
+Partial Class frmCust
+	Inherits System.Windows.Forms.Form
+#Region "Windows フォーム デザイナが生成したコード "
+	Public WithEvents txtShiku As System.Windows.Forms.TextBox
+	Public WithEvents txtZip As System.Windows.Forms.TextBox
+	Public WithEvents cmdZip As System.Windows.Forms.Button
+	Public WithEvents txtNameKana As System.Windows.Forms.TextBox
+	Public WithEvents txtEtc As System.Windows.Forms.TextBox
+	Public WithEvents lblKinyu As System.Windows.Forms.Label
+	Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+	Public WithEvents cmdBuilding As System.Windows.Forms.Button
+	Public WithEvents txtPoint As System.Windows.Forms.TextBox
+	Public WithEvents txtName As System.Windows.Forms.TextBox
+	Public WithEvents txtMail As System.Windows.Forms.TextBox
+	Public WithEvents txtTel2 As System.Windows.Forms.TextBox
+	Public WithEvents _Text1_0 As System.Windows.Forms.TextBox
+	Public WithEvents _Text1_1 As System.Windows.Forms.TextBox
+	Public WithEvents _Text1_2 As System.Windows.Forms.TextBox
+	Public WithEvents _Text1_3 As System.Windows.Forms.TextBox
+	Public WithEvents _Text1_4 As System.Windows.Forms.TextBox
+	Public WithEvents _Text1_5 As System.Windows.Forms.TextBox
+	Public WithEvents cmdAddress As System.Windows.Forms.Button
+	Public WithEvents lbl3 As System.Windows.Forms.Label
+	Public WithEvents lbl2 As System.Windows.Forms.Label
+	Public WithEvents lbl1 As System.Windows.Forms.Label
+	Public WithEvents lblCount As System.Windows.Forms.Label
+	Public WithEvents lblLastDay As System.Windows.Forms.Label
+	Public WithEvents lblFirstDay As System.Windows.Forms.Label
+	Public WithEvents Frame3 As System.Windows.Forms.GroupBox
+	Public WithEvents _optKake_0 As System.Windows.Forms.RadioButton
+	Public WithEvents _optKake_1 As System.Windows.Forms.RadioButton
+	Public WithEvents Frame4 As System.Windows.Forms.Panel
+	Public WithEvents _optWari_0 As System.Windows.Forms.RadioButton
+	Public WithEvents _optWari_1 As System.Windows.Forms.RadioButton
+	Public WithEvents _optWari_2 As System.Windows.Forms.RadioButton
+	Public WithEvents _cboCoo_1 As System.Windows.Forms.ComboBox
+	Public WithEvents _cboCoo_2 As System.Windows.Forms.ComboBox
+	Public WithEvents _optDM_0 As System.Windows.Forms.RadioButton
+	Public WithEvents _optDM_1 As System.Windows.Forms.RadioButton
+	Public WithEvents Frame5 As System.Windows.Forms.Panel
+	Public WithEvents cmdPointChange As System.Windows.Forms.Button
+	Public WithEvents _optPoi_0 As System.Windows.Forms.RadioButton
+	Public WithEvents _optPoi_1 As System.Windows.Forms.RadioButton
+	Public WithEvents fraPoi As System.Windows.Forms.Panel
+	Public WithEvents _sstMain_TabPage0 As System.Windows.Forms.TabPage
+	Public WithEvents imlSmall As System.Windows.Forms.ImageList
+	Public WithEvents lsvGoods As System.Windows.Forms.ListView
+	Public WithEvents _lsvStaff_ColumnHeader_1 As System.Windows.Forms.ColumnHeader
+	Public WithEvents _lsvStaff_ColumnHeader_2 As System.Windows.Forms.ColumnHeader
+	Public WithEvents _lsvStaff_ColumnHeader_3 As System.Windows.Forms.ColumnHeader
+	Public WithEvents lsvStaff As System.Windows.Forms.ListView
+	Public WithEvents ImageList1 As System.Windows.Forms.ImageList
+	Public WithEvents lblRui As System.Windows.Forms.Label
+	Public WithEvents Label6 As System.Windows.Forms.Label
+	Public WithEvents _sstMain_TabPage1 As System.Windows.Forms.TabPage
+	Public WithEvents _sstMain_TabPage2 As System.Windows.Forms.TabPage
+	Public WithEvents hsbMain As System.Windows.Forms.HScrollBar
+	Public WithEvents vsbMain As System.Windows.Forms.VScrollBar
+	Public WithEvents picDraw As System.Windows.Forms.PictureBox
+	Public WithEvents picFrame As System.Windows.Forms.Panel
+	Public WithEvents iml24 As System.Windows.Forms.ImageList
+	Public WithEvents _sstMain_TabPage3 As System.Windows.Forms.TabPage
+#End Region 
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmDM
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents _chkIDO_9 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkIDO_8 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkIDO_7 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkIDO_6 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkIDO_5 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkIDO_3 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkIDO_2 As System.Windows.Forms.CheckBox
+    Public WithEvents _optRank_1 As System.Windows.Forms.RadioButton
+    Public WithEvents _chkRank_3 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkRank_2 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkRank_1 As System.Windows.Forms.CheckBox
+    Public WithEvents _optRank_0 As System.Windows.Forms.RadioButton
+    Public WithEvents _chkRank_0 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkRank_4 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkRank_5 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkIDO_10 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkIDO_4 As System.Windows.Forms.CheckBox
+    Public WithEvents _sstJyo_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents cboNum As System.Windows.Forms.ComboBox
+    Public WithEvents cboKaisu As System.Windows.Forms.ComboBox
+    Public WithEvents _chkCon_2 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkCon_0 As System.Windows.Forms.CheckBox
+    Public WithEvents cboLast As System.Windows.Forms.ComboBox
+    Public WithEvents _chkCon_1 As System.Windows.Forms.CheckBox
+    Public WithEvents cboFirst As System.Windows.Forms.ComboBox
+    Public WithEvents _sstJyo_TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents _lblEtc_0 As System.Windows.Forms.Label
+    Public WithEvents lblBirth As System.Windows.Forms.Label
+    Public WithEvents _optSex_1 As System.Windows.Forms.RadioButton
+    Public WithEvents _optSex_0 As System.Windows.Forms.RadioButton
+    Public WithEvents Frame2 As System.Windows.Forms.Panel
+    Public WithEvents txtID As System.Windows.Forms.TextBox
+    Public WithEvents _optEtc_0 As System.Windows.Forms.RadioButton
+    Public WithEvents _optEtc_1 As System.Windows.Forms.RadioButton
+    Public WithEvents txtAddress As System.Windows.Forms.TextBox
+    Public WithEvents _chkEtc_0 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkEtc_1 As System.Windows.Forms.CheckBox
+    Public WithEvents _chkEtc_2 As System.Windows.Forms.CheckBox
+    Public WithEvents cboBirth As System.Windows.Forms.ComboBox
+    Public WithEvents _sstJyo_TabPage3 As System.Windows.Forms.TabPage
+    Public WithEvents sstJyo As System.Windows.Forms.TabControl
+    Public WithEvents lblRe As System.Windows.Forms.Label
+    Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+    Public WithEvents _sstRirekiBig As System.Windows.Forms.TabPage
+    Public WithEvents cmdCust As System.Windows.Forms.Button
+    Public WithEvents _cmdDel_0 As System.Windows.Forms.Button
+    Public WithEvents _cmdDel_1 As System.Windows.Forms.Button
+    Public WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents Label8 As System.Windows.Forms.Label
+    Public WithEvents _sstRireki_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents sstRireki As System.Windows.Forms.TabControl
+    Public WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+End Class

@@ -1,0 +1,60 @@
+Partial Class frmMDI
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents picHeader As System.Windows.Forms.Panel
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents imgTitle As System.Windows.Forms.PictureBox
+    Friend WithEvents btnTopIcon0 As System.Windows.Forms.Button
+    Friend WithEvents btnTopIcon1 As System.Windows.Forms.Button
+    Friend WithEvents imlTopMenu As System.Windows.Forms.ImageList
+    Friend WithEvents btnTopIcon3 As System.Windows.Forms.Button
+    Friend WithEvents lblRenraku As System.Windows.Forms.Label
+    Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMain As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMainMain As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMainOrder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCust As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCustNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCustSCD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCustChart As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCustDM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCustRank As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCustTel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSales As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSalesSearch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSalesChart As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSalesRank As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSalesKake As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegiInOut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegiTotal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegiInSet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegiOutSet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSetMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSetShien As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSetShop As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSetStaff As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSetCTI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMentBP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBPR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents mnuTool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSettei As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWindow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMokuji As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuWeb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDataOut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+
+End Class

@@ -1,0 +1,61 @@
+Option Strict Off
+Option Explicit On
+Friend Class frmMenuGroup
+	Inherits System.Windows.Forms.Form
+
+	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+		Me.Close()
+	End Sub
+
+	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+		
+		With frmMenuSet.tvwMenu
+			' The selected group is compared too, so renaming it to its own name counts as a
+			' duplicate.
+			For Each n As Object In .Nodes(0).Nodes
+				If n.Text = txtGroup.Text Then
+					MsgBox("同一名のグループが既に存在します。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "グループ名の重複")
+					Exit Sub
+				End If
+			Next 
+			
+			If Me.Tag = "Add" Then
+				' Index + 1 puts the new group right after the selection.
+				Dim n As Windows.Forms.TreeNode = .Nodes(0).Nodes.Insert(.SelectedNode.Index + 1, "", Me.txtGroup.Text, 2, 3)
+				n.Expand()
+				.SelectedNode = n
+			ElseIf Me.Tag = "Change" Then 
+				.SelectedNode.Text = txtGroup.Text
+			End If
+			
+			frmMenuSet._cmdSave_0.Enabled = True
+			frmMenuSet._cmdSave_1.Enabled = True
+			
+			Me.Dispose()
+
+		End With
+		
+	End Sub
+	
+	Private Sub frmMenuGroup_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+		If Me.Tag = "Add" Then
+			Me.Text = "グループの追加"
+		Else
+			Me.Text = "グループ名の変更"
+			Me.txtGroup.Text = frmMenuSet.tvwMenu.SelectedNode.Text
+			Me.txtGroup.SelectionStart = 0
+			Me.txtGroup.SelectionLength = 50
+			' Setting the text fired TextChanged and enabled OK, so it is disabled again and an
+			' unchanged name can't be submitted.
+			Me.cmdOK.Enabled = False
+		End If
+	End Sub
+	
+	Private Sub txtGroup_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtGroup.TextChanged
+        If txtGroup.Text = "" Then
+            cmdOK.Enabled = False
+        Else
+            cmdOK.Enabled = True
+        End If
+	End Sub
+End Class
