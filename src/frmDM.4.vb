@@ -52,7 +52,7 @@ Partial Friend Class frmDM
             KikanDay(0) = DateAdd(DateInterval.Day, CDbl(cboRe.Text) * -1, DateTime.Parse(Now))
             ' Drops the time of day, so the mailing cutoff starts at midnight cboRe days back.
             ' cboRe must hold a number or CDbl throws.
-            KikanDay(1) = DateSerial(Year(KikanDay(0)), Month(KikanDay(0)), Day(KikanDay(0)))
+            KikanDay(1) = DateSerial(Year(KikanDay(0)), Month(KikanDay(0)), KikanDay(0).Day)
 			
 			If _optRe_0.Checked = True Then
 				'Notで抽出
@@ -73,7 +73,7 @@ Partial Friend Class frmDM
 		
 		' Goes one month back through DateSerial. In January month 0 rolls to December of the
 		' previous year. A day the previous month lacks rolls forward into the current month.
-		BaseDayTh = DateSerial(Year(DateTime.Parse(Now)), Month(DateTime.Parse(Now)) - 1, Day(DateTime.Parse(Now)))
+		BaseDayTh = DateSerial(Year(DateTime.Parse(Now)), Month(DateTime.Parse(Now)) - 1, DateTime.Parse(Now).Day)
 
         If _chkSyu_0.CheckState = CheckState.Checked Then
             ' No leading space is needed because the text before ends in a space or a closing

@@ -4,7 +4,7 @@ Imports deli.My
 Imports System.Drawing.Printing
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Public Class frmDM
+Partial Friend Class frmDM
     Inherits System.Windows.Forms.Form
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。

@@ -96,7 +96,7 @@ Friend Class frmDMRireki
             If frmDM._chkEtc_1.Checked = True Then
                 ' DateSerial rolls month 13 over to January, so in December this names January,
                 ' the month after the current one.
-                ptrConString = ptrConString + "誕生日が" & VB.DateAndTime.Month(Microsoft.VisualBasic.DateSerial(Year(Date.Parse(VB.DateAndTime.Now)), Month(Date.Parse(VB.DateAndTime.Now)) + 1, Day(Date.Parse(VB.DateAndTime.Now)))) & "月、"
+                ptrConString = ptrConString + "誕生日が" & VB.DateAndTime.Month(Microsoft.VisualBasic.DateSerial(Year(Date.Parse(VB.DateAndTime.Now)), Month(Date.Parse(VB.DateAndTime.Now)) + 1, VB.Day(Date.Parse(VB.DateAndTime.Now)))) & "月、"
             End If
             If frmDM._chkEtc_2.Checked = True Then
                 If frmDM.txtAddress.Text <> Nothing Then

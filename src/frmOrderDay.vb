@@ -13,7 +13,7 @@ Friend Class frmOrderDay
     Private Sub frmOrderDay_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         If pstrOrderDay <> Nothing Then
             ' Assumes pstrOrderDay is the eight-character yyyyMMdd form written above.
-            dtpOrder.Value = DateSerial(CInt(Left(pstrOrderDay, 4)), CInt(Mid(pstrOrderDay, 5, 2)), CInt(Right(pstrOrderDay, 2)))
+            dtpOrder.Value = DateSerial(CInt(Strings.Left(pstrOrderDay, 4)), CInt(Mid(pstrOrderDay, 5, 2)), CInt(Strings.Right(pstrOrderDay, 2)))
         Else
             dtpOrder.Value = DateTime.Parse(CStr(Now))
             ' On first open the picker shows today, and that day is stored.

@@ -122,7 +122,7 @@ Friend Class frmOutInSet
             For iNode = 0 To nNode.GetNodeCount(False) - 1
                 ' One row is inserted per child node, in tree order. Each name is cut to its first
                 ' 20 characters.
-                strSQL = "insert into Stock (Name,sType) values('" & addSlashes(Left(nNode.Nodes(iNode).Text, 20)) & "',3)"
+                strSQL = "insert into Stock (Name,sType) values('" & addSlashes(Strings.Left(nNode.Nodes(iNode).Text, 20)) & "',3)"
                 sqlCom.CommandText = strSQL
                 Try
                     sqlCom.ExecuteNonQuery()

@@ -79,7 +79,7 @@ Friend Class frmOutSet
 		sttX = tvwStock.Nodes.Item(0)
 		If sttX.GetNodeCount(False) <> 0 Then
 			For ii = 0 To sttX.GetNodeCount(False) - 1
-				strSQL = "insert into Stock (Name,sType) values('" & Left(addSlashes(sttX.Nodes.Item(ii).Text), 20) & "',1)"
+				strSQL = "insert into Stock (Name,sType) values('" & Strings.Left(addSlashes(sttX.Nodes.Item(ii).Text), 20) & "',1)"
 				sqlCom.CommandText = strSQL
 				
 				Try 
@@ -96,7 +96,7 @@ Friend Class frmOutSet
 		KeiX = tvwKeihi.Nodes.Item(0)
 		If KeiX.GetNodeCount(False) <> 0 Then
 			For ii = 0 To KeiX.GetNodeCount(False) - 1
-				strSQL = "insert into Stock (Name,sType) values('" & Left(addSlashes(KeiX.Nodes.Item(ii).Text), 20) & "',2)"
+				strSQL = "insert into Stock (Name,sType) values('" & Strings.Left(addSlashes(KeiX.Nodes.Item(ii).Text), 20) & "',2)"
 				sqlCom.CommandText = strSQL
 				
 				Try 

@@ -144,7 +144,7 @@ Friend Class frmStaffSet
                 For i As Integer = 0 To .GetNodeCount(False) - 1
                     strSQL = "insert into Staff (Name) " _
                     + "values(" _
-                    + "'" + Left(addSlashes(.Nodes(i).Text), 30) + "'" _
+                    + "'" + Strings.Left(addSlashes(.Nodes(i).Text), 30) + "'" _
                     + ")"
                     sqlCom.CommandText = strSQL
                     Try

@@ -542,7 +542,7 @@ Module modCommon
             ' Points expire S_Kigen months after the customer's last order. Once that day has
             ' passed, the balance is set to 0 and saved. When there are several Shop rows, the
             ' last row read sets both values.
-            dtmPointKigen = DateAdd("m", strPointKigen, CustomerData.LastDay)
+            dtmPointKigen = DateAdd("m", CDbl(strPointKigen), CustomerData.LastDay)
 
             'ポイントの期限が切れていたら戻し
             If DateDiff("d", CDate(CStr(Now)), dtmPointKigen) < 0 Or _

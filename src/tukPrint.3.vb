@@ -521,7 +521,7 @@ Partial Module tukPrint
             g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 145, sngTopMargin + 63)
             Dim Kigen_satu As Date
             ' The expiry date is the customer's last order date plus S_Kigen months.
-            Kigen_satu = DateAdd(DateInterval.Month, ShopData.S_Kigen, CustomerData.LastDay)
+            Kigen_satu = DateAdd(DateInterval.Month, CDbl(ShopData.S_Kigen), CustomerData.LastDay)
             '2016/2/23変更
             myText = "お買い上げ" _
                   & ShopData.S_per_En _

@@ -679,7 +679,7 @@ Partial Module tukPrint
 SkipSection:
         For i = 0 To 2
             g.DrawLine(MyLinePen, sngLeftMargin - 1 + 99 * i, sngTopMargin + 131, sngLeftMargin + 83 + 99 * i, sngTopMargin + 131)
-            g.DrawLine(MyLinePen, sngLeftMargin - 1 + 99 * i, sngTopMargin + 34.5, sngLeftMargin + 83 + 99 * i, sngTopMargin + 34.5)
+            g.DrawLine(MyLinePen, sngLeftMargin - 1 + 99 * i, sngTopMargin + 34.5F, sngLeftMargin + 83 + 99 * i, sngTopMargin + 34.5F)
         Next i
         MyFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 8, FontStyle.Regular)
 
@@ -696,7 +696,7 @@ SkipSection:
 
             ' Expiry is S_Kigen months after LastDay. DateAdd clamps to the month's end, so a last
             ' order on the 31st can expire on the last day of a shorter month.
-            endDate = DateAdd(DateInterval.Month, ShopData.S_Kigen, CustomerData.LastDay)
+            endDate = DateAdd(DateInterval.Month, CDbl(ShopData.S_Kigen), CustomerData.LastDay)
 
             With ShopData
 
