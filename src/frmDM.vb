@@ -112,4 +112,8 @@ Partial Friend Class frmDM
 
     End Sub
 
+    ' SCAFFOLD: written by the direct-mail work
+    Sub init_dgv(ByVal pControl As DataGridView)
+    End Sub
+
 End Class

@@ -98,6 +98,12 @@ Module modCommon
 
     Public MenuBKariData(9, 120) As MenuBTable
 
+    ' The caller's zip and address boxes that the zip lookup (frmPost) reads and fills
+    Public cntPostNo As Control
+    Public cntAddress As Control
+    ' 1 = zip to address, 0 = address to zip (set by frmPostPA)
+    Public intP_A As Short
+
 
     '呼び出し側が再起呼び出し？登録している解読情報は有効かどうか
     Public Sub UserCheck()
@@ -711,6 +717,49 @@ Module modCommon
 
         Otsuri_Back = "お釣り： " & aryMess(1) & aryMess(2)
 
+    End Function
+
+    ''' <summary>
+    ''' The change text that the slips print: Otsuri_Back's text, with each note on its own line
+    ''' when blnMulti is True.
+    ''' </summary>
+    Function GetOtsuriString(ByVal pcurTotal As Decimal, ByVal blnMulti As Boolean) As String
+        GetOtsuriString = Otsuri_Back(pcurTotal)
+        If blnMulti Then GetOtsuriString = Replace(Trim(GetOtsuriString), " ", vbCrLf)
+    End Function
+
+    ''' <summary>
+    ''' The English change text: GetOtsuriString's text with each note written as its amount, for
+    ''' example "1万5千：" as "15,000:".
+    ''' </summary>
+    Function GetOtsuriString_en(ByVal pcurTotal As Decimal, ByVal blnMulti As Boolean) As String
+        Dim strText As String = Replace(GetOtsuriString(pcurTotal, blnMulti), "お釣り：", "Change:")
+        Return System.Text.RegularExpressions.Regex.Replace(strText, "(\d*)万?(5千)?：", _
+            Function(m) Format(Val(m.Groups(1).Value) * 10000 + IIf(m.Groups(2).Success, 5000, 0), "#,0") & ":")
+    End Function
+
+    ''' <summary>
+    ''' True when every character of the reading is half-width (one byte in code page 932).
+    ''' </summary>
+    Function IsNarrow(ByVal str As String) As Boolean
+        Return LenB(str) = Len(str)
+    End Function
+
+    ''' <summary>
+    ''' Opens the zip lookup for the boxes the caller put in cntPostNo and cntAddress.
+    ''' </summary>
+    Sub PostAddress()
+        frmPostPA.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' This machine's identifier: /etc/machine-id where the system has one, else the machine name.
+    ''' </summary>
+    Function GetSerialNumber() As String
+        GetSerialNumber = Environment.MachineName
+        If IO.File.Exists("/etc/machine-id") AndAlso Trim(IO.File.ReadAllText("/etc/machine-id")) <> "" Then
+            GetSerialNumber = Trim(IO.File.ReadAllText("/etc/machine-id"))
+        End If
     End Function
 
     Function Point_Wari_En(ByVal pint As Integer) As Long

@@ -4,6 +4,16 @@ Imports System.Drawing.Drawing2D
 
 Partial Module tukPrint
 
+    ' Alignment codes for DrawText, the same values as DT_LEFT, DT_CENTER and DT_RIGHT
+    Public Enum DrawTextAlignment
+        DT_LEFT = &H0
+        DT_CENTER = &H1
+        DT_RIGHT = &H2
+    End Enum
+
+    ' Number of order lines an order holds (clsSales' Goods/Num/Money arrays)
+    Public Const DETAIL_MAX As Integer = 50
+
 #Region "根據對齊位置畫String"
     Function DrawText(ByVal g As Graphics, ByVal myText As String, ByVal MyRect As RectangleF, Optional ByVal Align As Integer = 0) As Object
         Dim ft As New StringFormat
