@@ -1,24 +1,8 @@
-Imports System.Runtime.InteropServices
 ''' <summary>
 ''' Wraps the shell folder dialog. Set the properties, call mShowDialog, then read pPathName and
 ''' pDisplayName.
 ''' </summary>
 Class clsBrowsFolder
-    ' API関数
-    Private Declare Function SHBrowseForFolder Lib "Shell32.dll" _
-        Alias "SHBrowseForFolder" _
-        (ByRef lpBrowseInfo As BrowseInfo) As Integer
-    Private Declare Function SHGetPathFromIDList Lib "Shell32.dll" _
-        Alias "SHGetPathFromIDList" _
-        (ByVal pidl As Integer, _
-         ByVal pszPath As String) As Integer
-    ''' <summary>
-    ''' Imported by ordinal 162 rather than by name. It turns a path into an ID list used as the
-    ''' dialog root.
-    ''' </summary>
-    Private Declare Function SHGetIDListFromPath Lib "Shell32.dll" _
-        Alias "#162" _
-        (ByVal pszPath As String) As Integer
     ' 定数とユーザー定義型
     Private Const MAX_PATH As Integer = 260
     Private Const BIF_RETURNONLYFSDIRS As Integer = &H1
@@ -47,19 +31,6 @@ Class clsBrowsFolder
     Private Const CSIDL_NETHOOD As Integer = &H13
     Private Const CSIDL_FONTS As Integer = &H14
     Private Const CSIDL_TEMPLATES As Integer = &H15
-    ''' <summary>
-    ''' Field order must follow the shell's BROWSEINFO structure.
-    ''' </summary>
-    Private Structure BrowseInfo
-        Public hwndOwner As Integer
-        Public pIDLRoot As Integer
-        Public pszDisplayName As String
-        Public lpszTitle As String
-        Public ulFlags As Integer
-        Public lpfn As Integer
-        Public lParam As Integer
-        Public iImage As Integer
-    End Structure
     ' 変数定義
     Private mlngTarget As Integer
     Private menumBrowsFlag As GENUMBROWSFOLDERFLAGS
@@ -167,47 +138,24 @@ Class clsBrowsFolder
 
 
     'OKがクリックされた場合にTrueを返します。
+    ' The Shell32 folder browser is replaced by a FolderBrowserDialog (Shell32 is absent under Mono). The root
+    ' is the CSIDL's matching Environment.SpecialFolder, or with pUseDir the dialog starts at pUseInitDir.
+    ' pPathName is the chosen folder, pDisplayName its name; both stay empty on Cancel.
     Public Function mShowDialog() As Boolean
-        Dim lngRtn As Integer
-        Dim udtBrowseInfo As BrowseInfo
-        Dim strInitPath As String
-
-        With udtBrowseInfo
-            .hwndOwner = mlngTarget
-            .ulFlags = CInt(menumBrowsFlag)
-            .lpszTitle = mstrTitle
-
-            ' A MAX_PATH buffer of nulls receives the display name, and is reused as the output
-            ' buffer for SHGetPathFromIDList.
-            strInitPath = New String(vbNullChar, MAX_PATH)
-            .pszDisplayName = strInitPath
-
-            ' 初期フォルダ
+        Using dlg As New FolderBrowserDialog With {.Description = mstrTitle, .ShowNewFolderButton = False}
             If mbooUseRoot Then
-                ' An empty pUseInitDir leaves pIDLRoot at 0, so the dialog opens at the desktop.
-                If mstrUseRoot <> "" Then
-                    .pIDLRoot = SHGetIDListFromPath(mstrUseRoot)
-                End If
-            Else
-                .pIDLRoot = menumRoot
+                dlg.SelectedPath = mstrUseRoot
+            ElseIf [Enum].IsDefined(GetType(Environment.SpecialFolder), CInt(menumRoot)) Then
+                dlg.RootFolder = CType(menumRoot, Environment.SpecialFolder)
             End If
-        End With
-
-        ' フォルダ選択画面を表示
-        lngRtn = SHBrowseForFolder(udtBrowseInfo)
-
-        ' 選択されたパスを取得
-        mstrPath = ""
-        mstrDisplay = ""
-        ' A return of 0 means the dialog was cancelled, and both results stay empty.
-        If lngRtn <> 0 Then
-            SHGetPathFromIDList(lngRtn, strInitPath)
-            ' Text is cut at the first null, so "C:\Data" followed by nulls gives "C:\Data".
-            mstrPath = Left(strInitPath, InStr(1, strInitPath, vbNullChar, CompareMethod.Binary) - 1)
-            mstrDisplay = Left(udtBrowseInfo.pszDisplayName, InStr(1, udtBrowseInfo.pszDisplayName, vbNullChar, CompareMethod.Binary) - 1)
-        End If
-        ' True when either value is non-empty, so a folder with only a display name and no
-        ' file-system path still counts as chosen.
-        Return CBool(IIf(mstrPath = "" And mstrDisplay = "", False, True))
+            mstrPath = ""
+            mstrDisplay = ""
+            If dlg.ShowDialog(Control.FromHandle(New IntPtr(mlngTarget))) = DialogResult.OK Then
+                mstrPath = dlg.SelectedPath
+                mstrDisplay = IO.Path.GetFileName(mstrPath.TrimEnd(IO.Path.DirectorySeparatorChar))
+                If mstrDisplay = "" Then mstrDisplay = mstrPath
+            End If
+        End Using
+        Return mstrPath <> "" Or mstrDisplay <> ""
     End Function
 End Class

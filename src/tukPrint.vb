@@ -10,14 +10,21 @@ Partial Module tukPrint
     Public Declare Function GetEnhMetaFile Lib "gdi32" Alias "GetEnhMetaFileA" _
     (ByVal MetaFileName As String) As Integer
 
-    Public Declare Function GetDC Lib "user32" _
-    (ByVal hwnd As Integer) As Integer
+    ' GetDC/ReleaseDC/GetDeviceCaps answered from .NET (user32/gdi32 are absent under Mono): every DC is
+    ' the screen, GetDeviceCaps gives its DPI for LOGPIXELSX (88) / LOGPIXELSY (90) and 0 for anything else.
+    Public Function GetDC(ByVal hwnd As Integer) As Integer
+        Return 0
+    End Function
 
-    Public Declare Function ReleaseDC Lib "user32" _
-    (ByVal hwnd As Integer, ByVal hDC As Integer) As Integer
+    Public Function ReleaseDC(ByVal hwnd As Integer, ByVal hDC As Integer) As Integer
+        Return 1
+    End Function
 
-    Public Declare Function GetDeviceCaps Lib "gdi32" _
-    (ByVal hDC As Integer, ByVal nIndex As Integer) As Integer
+    Public Function GetDeviceCaps(ByVal hDC As Integer, ByVal nIndex As Integer) As Integer
+        Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromHwnd(IntPtr.Zero)
+            Return If(nIndex = 88, g.DpiX, If(nIndex = 90, g.DpiY, 0))
+        End Using
+    End Function
     Public Const DT_LEFT As Integer = &H0
     Public Const DT_CENTER As Integer = &H1
     Public Const DT_RIGHT As Integer = &H2
