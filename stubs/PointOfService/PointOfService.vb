@@ -203,7 +203,7 @@ Namespace Microsoft.PointOfService
 
         Public Sub ClearText()
             CheckEnabled()
-            File.WriteAllText(OutputFile, "", Encoding.UTF8)
+            File.WriteAllText(OutputFile, "", New UTF8Encoding(False))
         End Sub
 
         ''' <summary>The window is accepted and not simulated; the text goes to the file as shown.</summary>
@@ -213,7 +213,7 @@ Namespace Microsoft.PointOfService
 
         Public Sub DisplayText(data As String, attribute As DisplayTextMode)
             CheckEnabled()
-            File.WriteAllText(OutputFile, data & Environment.NewLine, Encoding.UTF8)
+            File.WriteAllText(OutputFile, data & Environment.NewLine, New UTF8Encoding(False))
         End Sub
     End Class
 
@@ -292,7 +292,7 @@ Namespace Microsoft.PointOfService
 
         Private Sub Flush()
             If _held.Length = 0 Then Return
-            File.AppendAllText(OutputFile, _held.ToString(), Encoding.UTF8)
+            File.AppendAllText(OutputFile, _held.ToString(), New UTF8Encoding(False))
             _held.Clear()
         End Sub
     End Class

@@ -55,7 +55,7 @@ Public Class basp21
             log.AppendLine(Stamp() & " ERROR no SMTP server")
         ElseIf Directory.Exists(dir) Then
             For Each f As String In Directory.GetFiles(dir, "*.mail")
-                Dim lines As String() = File.ReadAllText(f, Encoding.UTF8).Split({vbLf}, 5, StringSplitOptions.None)
+                Dim lines As String() = File.ReadAllText(f, New UTF8Encoding(False)).Split({vbLf}, 5, StringSplitOptions.None)
                 If lines.Length < 5 Then Continue For
                 Try
                     Send(host, port, lines(0), lines(1), lines(2), lines(4))
@@ -72,7 +72,7 @@ Public Class basp21
             If lf <> "" Then
                 Dim ld As String = Path.GetDirectoryName(lf)
                 If ld <> "" Then Directory.CreateDirectory(ld)
-                File.AppendAllText(lf, log.ToString(), Encoding.UTF8)
+                File.AppendAllText(lf, log.ToString(), New UTF8Encoding(False))
             End If
         Catch
         End Try
