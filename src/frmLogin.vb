@@ -1,4 +1,29 @@
-' SCAFFOLD: replaced by the real form
+Option Strict Off
+Option Explicit On
+''' <summary>
+''' 管理者ログイン。初回起動時に登録したパスワード（SERVER/HEIGHT、pstrPass）と一致すれば
+''' blnRootLogin を True にする。
+''' </summary>
 Friend Class frmLogin
-    Inherits System.Windows.Forms.Form
+	Inherits System.Windows.Forms.Form
+	
+	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+		' 入力したパスワードを次回に残さない
+		Me.Dispose()
+	End Sub
+	
+	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+		
+		If txtPass.Text <> pstrPass Then
+			MsgBox("パスワードが違います。", MsgBoxStyle.Exclamation, "管理者ログイン")
+			txtPass.SelectionStart = 0
+			txtPass.SelectionLength = Len(txtPass.Text)
+			txtPass.Focus()
+			Exit Sub
+		End If
+		
+		blnRootLogin = True
+		
+		Me.Dispose()
+	End Sub
 End Class
