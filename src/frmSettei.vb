@@ -15,8 +15,8 @@ Friend Class frmSettei
     Private _udnCopy As New List(Of NumericUpDown)
     Private _lblBu As New List(Of Label)
     Private _chkEtc As New List(Of CheckBox)
-    ' Load 中は変更扱いにしない
-    Private blnLoad As Boolean
+    ' 画面作成中と Load 中は変更扱いにしない
+    Private blnLoad As Boolean = True
 
     Private Sub frmSettei_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
@@ -354,31 +354,42 @@ Friend Class frmSettei
         Henko()
     End Sub
 
+    ''' <summary>
+    ''' 選ばれているオプションボタンの番号 (並べた順、0 から)。
+    ''' </summary>
+    Private Function Idx(ByVal ParamArray opt() As RadioButton) As Short
+        Dim i As Short
+        For i = 0 To UBound(opt)
+            If opt(i).Checked Then Return i
+        Next
+        Return 0
+    End Function
+
     '■注文受付
     Private Sub optHasu_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optHasu_0.CheckedChanged, optHasu_1.CheckedChanged, optHasu_2.CheckedChanged
         If eventSender.Checked Then
-            shtHasu = CShort(VB.Right(eventSender.Name, 1))
+            shtHasu = Idx(optHasu_0, optHasu_1, optHasu_2)
             Henko()
         End If
     End Sub
 
     Private Sub optOrder_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _optOrder_0.CheckedChanged, _optOrder_1.CheckedChanged
         If eventSender.Checked Then
-            shtOrder = CShort(VB.Right(eventSender.Name, 1))
+            shtOrder = Idx(_optOrder_0, _optOrder_1)
             Henko()
         End If
     End Sub
 
     Private Sub optMenu_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _optMenu_0.CheckedChanged, _optMenu_1.CheckedChanged
         If eventSender.Checked Then
-            shtMenu = CShort(VB.Right(eventSender.Name, 1))
+            shtMenu = Idx(_optMenu_0, _optMenu_1)
             Henko()
         End If
     End Sub
 
     Private Sub optSort_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _optSort_0.CheckedChanged, _optSort_1.CheckedChanged
         If eventSender.Checked Then
-            shtSort = CShort(VB.Right(eventSender.Name, 1))
+            shtSort = Idx(_optSort_0, _optSort_1)
             ' 並べ替え順は並べ替えする時だけ選べる
             cboSort.Enabled = _optSort_1.Checked
             Henko()
@@ -387,7 +398,7 @@ Friend Class frmSettei
 
     Private Sub optDmenu_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _optDmenu_0.CheckedChanged, _optDmenu_1.CheckedChanged
         If eventSender.Checked Then
-            shtDMenu = CShort(VB.Right(eventSender.Name, 1))
+            shtDMenu = Idx(_optDmenu_0, _optDmenu_1)
             Henko()
         End If
     End Sub
@@ -395,7 +406,7 @@ Friend Class frmSettei
     '■進捗管理
     Private Sub optShinko_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _optShinko_0.CheckedChanged, _optShinko_1.CheckedChanged, _optShinko_2.CheckedChanged
         If eventSender.Checked Then
-            shtShinko = CShort(VB.Right(eventSender.Name, 1))
+            shtShinko = Idx(_optShinko_0, _optShinko_1, _optShinko_2)
             Henko()
         End If
     End Sub
@@ -418,21 +429,21 @@ Friend Class frmSettei
 
     Private Sub optPrint_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _optPrint_0.CheckedChanged, _optPrint_1.CheckedChanged
         If eventSender.Checked Then
-            shtPrint = CShort(VB.Right(eventSender.Name, 1))
+            shtPrint = Idx(_optPrint_0, _optPrint_1)
             Henko()
         End If
     End Sub
 
     Private Sub optNohin_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _optNohin_0.CheckedChanged, _optNohin_1.CheckedChanged, _optNohin_2.CheckedChanged, _optNohin_3.CheckedChanged
         If eventSender.Checked Then
-            shtNohin = CShort(VB.Right(eventSender.Name, 1))
+            shtNohin = Idx(_optNohin_0, _optNohin_1, _optNohin_2, _optNohin_3)
             Henko()
         End If
     End Sub
 
     Private Sub optFig_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _optFig_0.CheckedChanged, _optFig_1.CheckedChanged
         If eventSender.Checked Then
-            shtFig = CShort(VB.Right(eventSender.Name, 1))
+            shtFig = Idx(_optFig_0, _optFig_1)
             Fig_View()
             Henko()
         End If
@@ -479,7 +490,8 @@ Friend Class frmSettei
     End Sub
 
     Private Sub chkSyu_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _chkSyu_0.CheckStateChanged, _chkSyu_1.CheckStateChanged
-        Syu_View(CShort(VB.Right(eventSender.Name, 1)))
+        If _chkSyu.Count = 0 Then Exit Sub
+        Syu_View(IIf(eventSender Is _chkSyu_0, 0, 1))
         Henko()
     End Sub
 
@@ -553,14 +565,14 @@ Friend Class frmSettei
 
     Private Sub optShopPri_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _optShopPri_0.CheckedChanged, _optShopPri_1.CheckedChanged
         If eventSender.Checked Then
-            shtShopPri = CShort(VB.Right(eventSender.Name, 1))
+            shtShopPri = Idx(_optShopPri_0, _optShopPri_1)
             Henko()
         End If
     End Sub
 
     Private Sub optReceipt_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _optReceipt_0.CheckedChanged, _optReceipt_1.CheckedChanged
         If eventSender.Checked Then
-            shtReceipt = CShort(VB.Right(eventSender.Name, 1))
+            shtReceipt = Idx(_optReceipt_0, _optReceipt_1)
             Henko()
         End If
     End Sub
@@ -583,7 +595,7 @@ Friend Class frmSettei
 
     Private Sub optRegi_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _optRegi_1.CheckedChanged, _optRegi_2.CheckedChanged, _optRegi_3.CheckedChanged
         If eventSender.Checked Then
-            shtRegi = CShort(VB.Right(eventSender.Name, 1))
+            shtRegi = Idx(_optRegi_1, _optRegi_2, _optRegi_3) + 1
             Henko()
         End If
     End Sub
