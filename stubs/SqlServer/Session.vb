@@ -188,6 +188,7 @@ Public Class Session
             Dim mm = System.Text.RegularExpressions.Regex.Match(m, "near (.*)\.$")
             Dim near = If(mm.Success, mm.Groups(1).Value.Trim("'"c), "")
             Dim e As New SqlErr(102, 15, If(mm.Success, $"Incorrect syntax near '{near}'.", m))
+            If m.Contains("closing quotation mark") Then e = New SqlErr(105, 15, "Unclosed quotation mark after the character string '" & text.Substring(Math.Min(text.Length, errs(0).Offset + 1)) & "'.")
             Log("  ERROR " & e.Message)
             w.Error(e)
             lastDone = w.Buf.Length : w.Done(doneTok, 2 Or 1, 0, 0)
@@ -360,6 +361,7 @@ Finished:
            TSql.StoredLen(CStr(v.Val).TrimEnd(" "c), c.Kind) > c.Len Then
             Throw New SqlErr(8152, 16, "String or binary data would be truncated.") With {.State = 14}
         End If
+        If c.Kind = K.Char AndAlso c.Len > 0 AndAlso v.IsConst AndAlso v.Val IsNot Nothing Then Return Ex.LitSql(CStr(v.Val).PadRight(c.Len))
         Return v.Sql
     End Function
 

@@ -240,7 +240,7 @@ Public Class Translator
                     If t = K.SmallMoney Then t = K.Money
                     If t = K.Real Then t = K.Float
                 End If
-                Return New Ex With {.Sql = $"{If(name = "sum", "total", name)}({x.Sql})", .T = t}
+                Return New Ex With {.Sql = $"{name}({x.Sql})", .T = t}
             Case "row_number"
                 If f.OverClause Is Nothing Then Throw NotSupported(f)
                 Return New Ex With {.Sql = "row_number() OVER (" & OrderBy(f.OverClause.OrderByClause) & ")", .T = K.BigInt}
