@@ -1,6 +1,244 @@
 Partial Friend Class frmChSales
     Inherits System.Windows.Forms.Form
 
+    Private Sub frmChSales_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim index As Integer
+
+        '日付フィールド集合の登録
+        _dtpDate.Add(_dtpDate_0)
+        _dtpDate.Add(_dtpDate_1)
+        _dtpDate.Add(_dtpDate_2)
+
+        '時間フィールド集合の登録（0番目なし）
+        _dtpTimeS.Add(_dtpTimeS_1)
+        _dtpTimeS.Add(_dtpTimeS_1)
+        _dtpTimeS.Add(_dtpTimeS_2)
+        _dtpTimeS.Add(_dtpTimeS_3)
+        _dtpTimeE.Add(_dtpTimeE_1)
+        _dtpTimeE.Add(_dtpTimeE_1)
+        _dtpTimeE.Add(_dtpTimeE_2)
+        _dtpTimeE.Add(_dtpTimeE_3)
+
+        '月チェックボックスの集合を登録
+        _chkMonth.Add(_chkMonth_1) '0番目なし
+        _chkMonth.Add(_chkMonth_1)
+        _chkMonth.Add(_chkMonth_2)
+        _chkMonth.Add(_chkMonth_3)
+        _chkMonth.Add(_chkMonth_4)
+        _chkMonth.Add(_chkMonth_5)
+        _chkMonth.Add(_chkMonth_6)
+        _chkMonth.Add(_chkMonth_7)
+        _chkMonth.Add(_chkMonth_8)
+        _chkMonth.Add(_chkMonth_9)
+        _chkMonth.Add(_chkMonth_10)
+        _chkMonth.Add(_chkMonth_11)
+        _chkMonth.Add(_chkMonth_12)
+
+        '時間指定オプションの集合を登録
+        _optTime.Add(_optTime_0)
+        _optTime.Add(_optTime_1)
+        _optTime.Add(_optTime_2)
+        _optTime.Add(_optTime_3)
+
+        '営業日の切り替え時刻（分）
+        shtEiFun = CDbl(Strings.Left(ShopData.EiTime, 2)) * 60 + CDbl(Strings.Right(ShopData.EiTime, 2))
+
+        With cboYear
+            .Items.Clear()
+            '現在年からデータベースの初期年度までリストに追加
+            For index = CInt(Format(Now, "yyyy")) To CShort(Strings.Left(pstrFirstKey, 4)) Step -1
+                .Items.Add(index & "年度")
+            Next
+            .SelectedIndex = 0
+        End With
+
+        '日付の初期化
+        For index = 0 To 2
+            _dtpDate(index).Value = Date.Parse(CStr(Now))
+        Next
+
+        '指定時間１～３は売上検索と共通の設定
+        For index = 1 To 3
+            _dtpTimeS(index).Value = CDate(GetSetting("Deli_taro", "TIME", "START" & CStr(index), CStr(_dtpTimeS(index).Value)))
+            _dtpTimeE(index).Value = CDate(GetSetting("Deli_taro", "TIME", "END" & CStr(index), CStr(_dtpTimeE(index).Value)))
+        Next
+
+        '月のチェック
+        _chkMonth(CInt(Format(Now, "MM"))).CheckState = CheckState.Checked
+
+        With cboSyu
+            .Items.Clear()
+            ' The order of these items must match the Select Case indices in cmdGo_Click.
+            .Items.Add("月別")
+            .Items.Add("日別")
+            .Items.Add("曜日別")
+            .Items.Add("時間別")
+            .Items.Add("品目別")
+            .Items.Add("地域別")
+            .Items.Add("ランク別")
+            .SelectedIndex = 0
+        End With
+    End Sub
+
+    Private Sub frmChSales_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Dim i As Short
+
+        For i = 1 To 3
+            Call SaveSetting("Deli_taro", "TIME", "START" & CStr(i), CStr(_dtpTimeS(i).Value))
+            Call SaveSetting("Deli_taro", "TIME", "END" & CStr(i), CStr(_dtpTimeE(i).Value))
+        Next i
+    End Sub
+
+    Private Sub _chkMonth_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles _
+    _chkMonth_1.DragOver _
+    , _chkMonth_2.DragOver _
+    , _chkMonth_3.DragOver _
+    , _chkMonth_4.DragOver _
+    , _chkMonth_5.DragOver _
+    , _chkMonth_6.DragOver _
+    , _chkMonth_7.DragOver _
+    , _chkMonth_8.DragOver _
+    , _chkMonth_9.DragOver _
+    , _chkMonth_10.DragOver _
+    , _chkMonth_11.DragOver _
+    , _chkMonth_12.DragOver
+
+        Dim Index As Short
+
+        Index = CShort(CType(sender, CheckBox).Tag)
+        _chkMonth(Index).CheckState = System.Windows.Forms.CheckState.Checked
+
+    End Sub
+
+    Private Sub _chkMonth_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+    _chkMonth_1.MouseDown _
+    , _chkMonth_2.MouseDown _
+    , _chkMonth_3.MouseDown _
+    , _chkMonth_4.MouseDown _
+    , _chkMonth_5.MouseDown _
+    , _chkMonth_6.MouseDown _
+    , _chkMonth_7.MouseDown _
+    , _chkMonth_8.MouseDown _
+    , _chkMonth_9.MouseDown _
+    , _chkMonth_10.MouseDown _
+    , _chkMonth_11.MouseDown _
+    , _chkMonth_12.MouseDown
+
+        Dim Index As Short
+        Index = CShort(CType(sender, CheckBox).Tag)
+
+        If e.Button = System.Windows.Forms.MouseButtons.Left Then
+            For i As Integer = 1 To 12
+                _chkMonth(i).CheckState = System.Windows.Forms.CheckState.Unchecked
+            Next
+
+            _chkMonth(Index).DoDragDrop("月選択", DragDropEffects.Move)
+            _chkMonth(Index).CheckState = System.Windows.Forms.CheckState.Checked
+        End If
+
+    End Sub
+
+    '************************************
+    '時間指定：選んだ指定時間の時刻だけ入力できる
+    '************************************
+    Private Sub _optTime_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _optTime_0.CheckedChanged, _optTime_1.CheckedChanged, _optTime_2.CheckedChanged, _optTime_3.CheckedChanged
+        If CType(sender, RadioButton).Checked = False Then Exit Sub
+        ' The pickers carry the Tag of their option (1 to 3), so 終日 (Tag 0) disables them all.
+        For Each ctl As Control In Frame1.Controls
+            If TypeOf ctl Is DateTimePicker Then ctl.Enabled = (ctl.Tag = CType(sender, RadioButton).Tag)
+        Next
+    End Sub
+
+    '************************************
+    '集計種別が変わったら集計を押す
+    '************************************
+    Private Sub cboSyu_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSyu.SelectedIndexChanged
+        ' Only once a chart is on screen, so opening the window does not aggregate by itself.
+        If picCh.Visible Then Call cmdGo_Click(cmdGo, New System.EventArgs())
+    End Sub
+
+    '************************************
+    '通年ボタンクリック
+    '************************************
+    Private Sub cmdAll_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAll.Click
+
+        For i As Integer = 1 To 12
+            _chkMonth(i).CheckState = System.Windows.Forms.CheckState.Checked
+        Next
+
+    End Sub
+
+    Private Sub cmdBack_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdBack.Click
+        _dtpDate(2).Value = Date.Parse(CStr(DateAndTime.DateAdd(Microsoft.VisualBasic.DateInterval.Day, -1, Now)))
+    End Sub
+
+    Private Sub cmdToday_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdToday.Click
+        _dtpDate(2).Value = Date.Parse(CStr(Now))
+    End Sub
+
+    '************************************
+    'グラフのコピー
+    '************************************
+    Private Sub cmdClip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClip.Click
+        Try
+            My.Computer.Clipboard.Clear()
+
+            ' The chart is saved to a file named after this window's handle and loaded back, as
+            ' frmChCust does.
+            chSales.SaveImage(CStr(CInt(Handle)), DataVisualization.Charting.ChartImageFormat.Bmp)
+            Using img As Image = Image.FromFile(CStr(CInt(Handle)))
+                My.Computer.Clipboard.SetImage(img)
+            End Using
+        Catch ex As Exception
+            MsgBox("クリップボードへのコピーに失敗しました。", MsgBoxStyle.Exclamation, "コピー失敗")
+            Return
+        End Try
+
+        MsgBox("クリップボードへのコピーが完了しました。", MsgBoxStyle.Information, "コピー完了")
+    End Sub
+
+    '************************************
+    '画面の印刷
+    '************************************
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
+        Dim pd As New System.Drawing.Printing.PrintDocument
+        Dim pgsd As New PageSetupDialog()
+        Dim ppvd As PrintPreviewDialog
+
+        AddHandler pd.PrintPage, AddressOf pd_PrintPage 'イベントに処理対象を追加
+        pgsd.Document = pd  'ページ設定
+        If pgsd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ppvd = New PrintPreviewDialog   'プレビュー
+            ppvd.Document = pd
+            ppvd.ShowDialog()
+        End If
+
+    End Sub
+
+    Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        ' The form as it is on screen, drawn unscaled from the page origin on one page.
+        Dim bmp As New Bitmap(Me.Width, Me.Height) 'ビットマップを作成
+
+        DrawToBitmap(bmp, New Rectangle(0, 0, Me.Width, Me.Height))
+
+        e.Graphics.DrawImage(bmp, 0, 0, bmp.Width, bmp.Height)
+        e.HasMorePages = False 'もう一ページ印刷するか指示
+        bmp.Dispose()   'ビットマップリソースを開放
+    End Sub
+
+    Private Sub frmChSales_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+        ' Any error while laying out is ignored (a minimized window has no width).
+        On Error Resume Next
+        ' The lists keep their designed width (205) and the chart takes the rest.
+        picCh.Width = Me.ClientSize.Width - Splitter1.Width - 205
+    End Sub
+
+    Private Sub picCh_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles picCh.Resize
+        'グラフをパネルいっぱいに
+        chSales.Width = picCh.ClientSize.Width - chSales.Left
+        chSales.Height = picCh.ClientSize.Height
+    End Sub
+
     Private Sub cmdGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGo.Click
         Dim switchVar As String
         Dim i As Integer

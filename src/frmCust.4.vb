@@ -13,7 +13,7 @@ Partial Friend Class frmCust
 
     Public WithEvents sstMain As System.Windows.Forms.TabControl
 
-    Private Sub sstMain_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub sstMain_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles sstMain.SelectedIndexChanged
         'インデックスによって処理を切り分け
         Dim MySalesData As clsSales = modDB.SalesData
         Select Case sstMain.SelectedIndex
@@ -432,7 +432,7 @@ Partial Friend Class frmCust
         End Select
     End Sub
 
-    Private Sub dgvSales_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub dgvSales_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvSales.CellClick
     End Sub
 
     ''' <summary>

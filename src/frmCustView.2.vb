@@ -136,6 +136,7 @@ Partial Friend Class frmCustView
 
         Itmx = New ListViewItem
         ReDim Pchanged(223)
+        dgvCust.Tag = sender '再表示（Re_View）用に一覧を作った検索を覚える
 
 
         j = VB.Len(txtMojiSearch.Text)
@@ -329,6 +330,7 @@ Partial Friend Class frmCustView
 		Dim col As DataColumn
 		
 		Dim rw As DataRow
+		dgvCust.Tag = sender '再表示（Re_View）用に一覧を作った検索を覚える
 		' An empty box runs no query.
 		If txtIDSearch.Text <> Nothing Then
 			
@@ -434,6 +436,7 @@ Partial Friend Class frmCustView
 
         Dim rw As DataRow
 
+        dgvCust.Tag = sender '再表示（Re_View）用に一覧を作った検索を覚える
         intTelLen = VB.Len(txtTelSearch.Text)
         strTel = txtTelSearch.Text
         If intTelLen <> 0 Then

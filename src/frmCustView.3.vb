@@ -8,6 +8,7 @@ Partial Class frmCustView
         Dim aDt As DataTable
         Dim aDr As DataRow
         Dim pMail As System.Data.IDbDataParameter
+        dgvCust.Tag = sender '再表示（Re_View）用に一覧を作った検索を覚える
 
         ' Nothing compares equal to an empty string, so an empty box runs no query.
         ' txtMail_TextChanged also disables the button in that case.
@@ -145,8 +146,27 @@ Partial Class frmCustView
         txtMojiSearch.Text = txtMojiSearch.Text & Chr(i)
     End Sub
 
+    ''' <summary>
+    ''' Called when the main window is activated (after the customer dialog closes): the search
+    ''' that made the list runs again, and the customer that was selected is selected again, so
+    ''' btnCust and btnDel still act on that customer.
+    ''' </summary>
     Public Sub Re_View()
+        If dgvCust.Rows.Count = 0 Then Exit Sub
+        Dim strID As String = dgvCust.Item(0, dgvCust.CurrentCellAddress.Y).Value
 
+        If dgvCust.Tag Is cmdIDSearch Then
+            Call cmdIDSearch_Click(cmdIDSearch, New System.EventArgs())
+        ElseIf dgvCust.Tag Is cmdTelSearch Then
+            Call cmdTelClear_Click(cmdTelSearch, New System.EventArgs())
+        ElseIf dgvCust.Tag Is cmdMailSearch Then
+            Call cmdMailSearch_Click(cmdMailSearch, New System.EventArgs())
+        Else
+            Call txtMojiSearch_TextChanged(txtMojiSearch, New System.EventArgs())
+        End If
+        For Each row As DataGridViewRow In dgvCust.Rows
+            If row.Cells(0).Value = strID Then dgvCust.CurrentCell = row.Cells(0) : Exit For
+        Next
     End Sub
 
 

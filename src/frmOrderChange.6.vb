@@ -67,7 +67,12 @@ Partial Friend Class frmOrderChange
 
     End Sub
 
-    Private Sub lsvMenu_ColumnClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub lsvMenu_ColumnClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ColumnClickEventArgs) Handles lsvMenu.ColumnClick
+        ' Load makes no sorter for the order list; it is made on the first click.
+        If listViewItemSorter2 Is Nothing Then
+            listViewItemSorter2 = New ListViewItemComparer
+            lsvMenu.ListViewItemSorter = listViewItemSorter2
+        End If
         listViewItemSorter2.Column = eventArgs.Column
         lsvMenu.Sort()
     End Sub
@@ -81,7 +86,7 @@ Partial Friend Class frmOrderChange
         Call cmdNumChange_Click(cmdNumChange, New System.EventArgs())
     End Sub
 
-    Private Sub lsvpick_ColumnClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ColumnClickEventArgs) Handles lsvPick.ColumnClick
+    Private Sub lsvpick_ColumnClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ColumnClickEventArgs)
         listViewItemSorter.Column = eventArgs.Column
         lsvPick.Sort()
     End Sub

@@ -3,6 +3,137 @@ Imports System.ComponentModel
 Partial Friend Class frmSalesView
     Inherits System.Windows.Forms.Form
 
+    Private Sub frmSalesView_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim index As Integer
+
+        '日付フィールド集合の登録
+        _dtpDate.Add(_dtpDate_0)
+        _dtpDate.Add(_dtpDate_1)
+        _dtpDate.Add(_dtpDate_2)
+
+        '時間フィールド集合の登録（0番目なし）
+        _dtpTimeS.Add(_dtpTimeS_1)
+        _dtpTimeS.Add(_dtpTimeS_1)
+        _dtpTimeS.Add(_dtpTimeS_2)
+        _dtpTimeS.Add(_dtpTimeS_3)
+        _dtpTimeE.Add(_dtpTimeE_1)
+        _dtpTimeE.Add(_dtpTimeE_1)
+        _dtpTimeE.Add(_dtpTimeE_2)
+        _dtpTimeE.Add(_dtpTimeE_3)
+
+        '月チェックボックスの集合を登録
+        _chkMonth.Add(_chkMonth_1) '0番目なし
+        _chkMonth.Add(_chkMonth_1)
+        _chkMonth.Add(_chkMonth_2)
+        _chkMonth.Add(_chkMonth_3)
+        _chkMonth.Add(_chkMonth_4)
+        _chkMonth.Add(_chkMonth_5)
+        _chkMonth.Add(_chkMonth_6)
+        _chkMonth.Add(_chkMonth_7)
+        _chkMonth.Add(_chkMonth_8)
+        _chkMonth.Add(_chkMonth_9)
+        _chkMonth.Add(_chkMonth_10)
+        _chkMonth.Add(_chkMonth_11)
+        _chkMonth.Add(_chkMonth_12)
+
+        '時間指定オプションの集合を登録
+        _optTime.Add(_optTime_0)
+        _optTime.Add(_optTime_1)
+        _optTime.Add(_optTime_2)
+        _optTime.Add(_optTime_3)
+
+        '検索ボタンの集合を登録
+        _cmdGo.Add(_cmdGo_0)
+        _cmdGo.Add(_cmdGo_1)
+        _cmdGo.Add(_cmdGo_2)
+
+        With cboYear
+            .Items.Clear()
+            '現在年からデータベースの初期年度までリストに追加
+            For index = CInt(Format(Now, "yyyy")) To CShort(Strings.Left(pstrFirstKey, 4)) Step -1
+                .Items.Add(index & "年度")
+            Next
+            .SelectedIndex = 0
+        End With
+
+        '日付の初期化
+        For index = 0 To 2
+            _dtpDate(index).Value = Date.Parse(CStr(Now))
+        Next
+
+        '指定時間１～３（閉じるときに保存したもの）
+        For index = 1 To 3
+            _dtpTimeS(index).Value = CDate(GetSetting("Deli_taro", "TIME", "START" & CStr(index), CStr(_dtpTimeS(index).Value)))
+            _dtpTimeE(index).Value = CDate(GetSetting("Deli_taro", "TIME", "END" & CStr(index), CStr(_dtpTimeE(index).Value)))
+        Next
+
+        '月のチェック
+        _chkMonth(CInt(Format(Now, "MM"))).CheckState = CheckState.Checked
+
+        'データグリッドビュー初期化
+        Call init_dgv()
+    End Sub
+
+    Private Sub _chkMonth_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles _
+    _chkMonth_1.DragOver _
+    , _chkMonth_2.DragOver _
+    , _chkMonth_3.DragOver _
+    , _chkMonth_4.DragOver _
+    , _chkMonth_5.DragOver _
+    , _chkMonth_6.DragOver _
+    , _chkMonth_7.DragOver _
+    , _chkMonth_8.DragOver _
+    , _chkMonth_9.DragOver _
+    , _chkMonth_10.DragOver _
+    , _chkMonth_11.DragOver _
+    , _chkMonth_12.DragOver
+
+        Dim Index As Short
+
+        Index = CShort(CType(sender, CheckBox).Tag)
+        _chkMonth(Index).CheckState = System.Windows.Forms.CheckState.Checked
+
+    End Sub
+
+    Private Sub _chkMonth_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+    _chkMonth_1.MouseDown _
+    , _chkMonth_2.MouseDown _
+    , _chkMonth_3.MouseDown _
+    , _chkMonth_4.MouseDown _
+    , _chkMonth_5.MouseDown _
+    , _chkMonth_6.MouseDown _
+    , _chkMonth_7.MouseDown _
+    , _chkMonth_8.MouseDown _
+    , _chkMonth_9.MouseDown _
+    , _chkMonth_10.MouseDown _
+    , _chkMonth_11.MouseDown _
+    , _chkMonth_12.MouseDown
+
+        Dim Index As Short
+        Index = CShort(CType(sender, CheckBox).Tag)
+
+        If e.Button = System.Windows.Forms.MouseButtons.Left Then
+            For i As Integer = 1 To 12
+                _chkMonth(i).CheckState = System.Windows.Forms.CheckState.Unchecked
+            Next
+
+            _chkMonth(Index).DoDragDrop("月選択", DragDropEffects.Move)
+            _chkMonth(Index).CheckState = System.Windows.Forms.CheckState.Checked
+        End If
+
+    End Sub
+
+    '************************************
+    '時間指定：選んだ指定時間の時刻だけ入力できる
+    '************************************
+    Private Sub _optTime_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _optTime_0.CheckedChanged, _optTime_1.CheckedChanged, _optTime_2.CheckedChanged, _optTime_3.CheckedChanged
+        If CType(sender, RadioButton).Checked = False Then Exit Sub
+        ' The pickers carry the Tag of their option (1 to 3), so 終日 (Tag 0) disables them all.
+        For Each ctl As Control In Frame1.Controls
+            If TypeOf ctl Is DateTimePicker Then ctl.Enabled = (ctl.Tag = CType(sender, RadioButton).Tag)
+        Next
+    End Sub
+
     Private Sub frmSalesView_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim i As Short
 
@@ -34,13 +165,42 @@ Partial Friend Class frmSalesView
 
     End Sub
 
+    ''' <summary>
+    ''' Called when the main window is activated (after a dialog such as 履歴変更 closes): the
+    ''' listed search runs again on the tab it was made from, and the order that was selected is
+    ''' selected again, so SalesData stays the order the buttons act on.
+    ''' </summary>
     Sub Re_View()
+        If dgvSales.Rows.Count = 0 Then Exit Sub
+        Dim strKey As String = dgvSales.Item(0, dgvSales.CurrentCellAddress.Y).Value
 
+        sstSeach.SelectedIndex = CInt(Me.Tag)
+        Call _cmdGo_Click(_cmdGo(CInt(dgvSales.Tag)), New System.EventArgs())
+        For Each row As DataGridViewRow In dgvSales.Rows
+            If row.Cells(0).Value = strKey Then dgvSales.CurrentCell = row.Cells(1) : Exit For
+        Next
     End Sub
 
-    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' Sets the second date picker to one day before now.
+    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
+        ' Sets the single-day date picker to one day before now.
         Me._dtpDate(2).Value = DateAdd(DateInterval.Day, -1, Date.Parse(CStr(Now)))
+    End Sub
+
+    Private Sub cmdToday_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdToday.Click
+        Me._dtpDate(2).Value = Date.Parse(CStr(Now))
+    End Sub
+
+    Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNext.Click
+        Me._dtpDate(2).Value = DateAdd(DateInterval.Day, 1, Date.Parse(CStr(Now)))
+    End Sub
+
+    '************************************
+    '通年ボタンクリック
+    '************************************
+    Private Sub cmdAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAll.Click
+        For i As Integer = 1 To 12
+            _chkMonth(i).CheckState = System.Windows.Forms.CheckState.Checked
+        Next
     End Sub
 
     ''' <summary>
@@ -130,7 +290,7 @@ Partial Friend Class frmSalesView
 
     End Sub
 
-    Private Sub dgvSales_RowEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvSales_RowEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvSales.RowEnter
         ' Only the text before the first tab in the hidden KEY cell is used. Its first 8
         ' characters and the rest are passed separately, e.g. "1234567815" gives "12345678" and
         ' 15. The rest must fit in a Short.
@@ -232,7 +392,7 @@ Partial Friend Class frmSalesView
 
     End Sub
 
-    Private Sub dgvSales_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvSales_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvSales.CellDoubleClick
         ' The customer action runs only when the grid has at least one row.
         If Me.dgvSales.Rows.Count > 0 Then
             Call cmdCust_Click(Me.cmdCust, New System.EventArgs())

@@ -5,6 +5,13 @@ Public Class frmZipDB
 
     End Sub
 
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        ' btnGo closes the program's connection first and leaves it closed when it stops early,
+        ' so it is opened again on the way out, as btnGo's own exit does.
+        Call DB_Connect()
+        Me.Close()
+    End Sub
+
     Private Sub btnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGo.Click
 
         '一旦閉じる
