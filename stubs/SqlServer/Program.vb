@@ -47,6 +47,10 @@ Module Program
             Return 2
         End If
         IO.Directory.CreateDirectory(Engine.DataDir)
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = Globalization.CultureInfo.InvariantCulture
+        Globalization.CultureInfo.DefaultThreadCurrentUICulture = Globalization.CultureInfo.InvariantCulture
+        Globalization.CultureInfo.CurrentCulture = Globalization.CultureInfo.InvariantCulture
+        Globalization.CultureInfo.CurrentUICulture = Globalization.CultureInfo.InvariantCulture
         Encoding.RegisterProvider(CodePagesEncodingProvider.Instance)
         TSql.Cp932 = Encoding.GetEncoding(932)
         SQLitePCL.Batteries_V2.Init()
