@@ -3,17 +3,20 @@
 ' "(local)\SQLEXPRESS" resolves, parses each batch with ScriptDom and runs it on SQLite, one file per
 ' database in the data folder. It implements only the T-SQL this program sends.
 '
-' Build:  dotnet build stubs/SqlServer/SqlServer.vbproj -c Release
-' Start:  dotnet stubs/SqlServer/bin/Release/net10.0/SqlServer.dll --data /path/to/data
+' Build (from the repo root):  dotnet build stubs/SqlServer/SqlServer.vbproj
+' Start (from the repo root):  dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --data /path/to/data
+'   (with -c Release the dll is under bin/Release/net10.0/)
 ' Options:
 '   --data DIR        folder for the database files (DIR/<name>.sqlite); created if missing (required)
 '   --port N          TCP port for TDS on 127.0.0.1 (default 1433)
-'   --browser-port N  UDP port of the SQL Browser answer (default 1434, 0 = off; below 1024 needs root)
+'   --browser-port N  UDP port of the SQL Browser answer on 127.0.0.1 (default 1434, 0 = off; <1024 needs root)
 '   --instance NAME   instance name the browser answers for (default SQLEXPRESS)
 '   --log             print every batch and its SQLite translation to stderr
 ' The program reaches it with the registry values deli_taro/server NAME=(local) and
-' deli_taro/prokey SQLNIN=1 (user sa, any password). An unknown database refuses the login, so
-' databases come from the program's own CREATE DATABASE (Create_DB, frmZipDB) or a RESTORE.
+' deli_taro/prokey SQLNIN=1 (login sa, any password). A database exists once the program's own
+' CREATE DATABASE (Create_DB, frmZipDB) or a RESTORE has made it; logging in to any other fails
+' (4060). BACKUP/RESTORE use the client's path with '\' read as '/'; the folder must exist, as on
+' SQL Server, and the backup file is a SQLite copy of the database, not a SQL Server media set.
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Text
