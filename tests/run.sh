@@ -4,6 +4,9 @@
 # xunit console runner (for example: -class StartTests).
 set -u
 cd "$(dirname "$0")/.."
+# One run at a time on a machine: the stand-in owns 127.0.0.1:1433 and the SQL Browser port
+exec 9>/tmp/deli-tests.lock
+flock 9
 root=$PWD
 dotnet build stubs/SqlServer/SqlServer.vbproj -v q -nologo || exit 1
 dotnet build tests/deli.Tests.vbproj -v q -nologo || exit 1
