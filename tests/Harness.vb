@@ -94,7 +94,9 @@ Public Module UI
             End SyncLock
             If handler IsNot Nothing Then
                 mHandled.Add(f)
-                handler(f)
+                ' posted, so that a modal window the handler opens finds the timer free
+                Dim target = f
+                mHost.BeginInvoke(Sub() handler(target))
             End If
         Next
     End Sub

@@ -4,9 +4,17 @@
 # xunit console runner (for example: -class StartTests).
 set -u
 cd "$(dirname "$0")/.."
-# One run at a time on a machine: the stand-in owns 127.0.0.1:1433 and the SQL Browser port
-exec 9>/tmp/deli-tests.lock
-flock 9
+# The stand-in owns 127.0.0.1:1433 and the SQL Browser port: each run gets a loopback of its own
+# where it can (root), else one run at a time
+if [ -z "${DELI_NETNS:-}" ] && unshare -n true 2>/dev/null; then
+    exec env DELI_NETNS=1 unshare -n bash "$0" "$@"
+fi
+if [ -n "${DELI_NETNS:-}" ]; then
+    ip link set lo up
+else
+    exec 9>/tmp/deli-tests.lock
+    flock 9
+fi
 root=$PWD
 dotnet build stubs/SqlServer/SqlServer.vbproj -v q -nologo || exit 1
 dotnet build tests/deli.Tests.vbproj -v q -nologo || exit 1
@@ -17,8 +25,14 @@ dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --data "$work/sql" > "$wo
 sql=$!
 for i in $(seq 1 50); do (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null && break; sleep 0.2; done
 cd tests/bin/Debug/net48
-xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe deli.Tests.dll -noshadow -parallel none -xml "$work/results.xml" "$@"
-rc=$?
+# Mono keeps the runner alive after the last test (a thread of the X11 driver), so it is ended
+# once it has written its results.
+xvfb-run -a -s "-screen 0 1280x1024x24" timeout 2400 mono xunit.console.exe deli.Tests.dll -noshadow -noappdomain -parallel none -xml "$work/results.xml" "$@" &
+runner=$!
+while kill -0 $runner 2>/dev/null && [ ! -s "$work/results.xml" ]; do sleep 1; done
+sleep 3
+pkill -P $runner 2>/dev/null; pkill -f "xunit.console.exe deli.Tests.dll -noshadow -noappdomain -parallel none -xml $work" 2>/dev/null
+wait $runner 2>/dev/null
 cd "$root"
 kill $sql 2>/dev/null
 python3 - "$work/results.xml" <<'PY'
@@ -26,7 +40,8 @@ import sys, xml.etree.ElementTree as ET
 try:
     a = ET.parse(sys.argv[1]).getroot().find('assembly')
     print(f"{a.get('passed')} passed, {a.get('failed')} failed, {a.get('skipped')} skipped")
+    sys.exit(1 if int(a.get('failed')) + int(a.get('errors') or 0) > 0 or int(a.get('total')) == 0 else 0)
 except Exception as e:
     print(f"0 passed, 1 failed ({e})")
+    sys.exit(1)
 PY
-exit $rc
