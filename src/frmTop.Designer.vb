@@ -107,7 +107,7 @@ Partial Class frmTop
         Me.lsvTop.Location = New System.Drawing.Point(0, 0)
         Me.lsvTop.MultiSelect = False
         Me.lsvTop.Name = "lsvTop"
-        Me.lsvTop.Size = New System.Drawing.Size(1000, 526)
+        Me.lsvTop.Size = New System.Drawing.Size(1000, 500)
         Me.lsvTop.SmallImageList = Me.imlSmall
         Me.lsvTop.TabIndex = 0
         Me.lsvTop.UseCompatibleStateImageBehavior = False
@@ -121,7 +121,7 @@ Partial Class frmTop
         '_lsvTop_ColumnHeader_2
         '
         Me._lsvTop_ColumnHeader_2.Text = "状況"
-        Me._lsvTop_ColumnHeader_2.Width = 70
+        Me._lsvTop_ColumnHeader_2.Width = 80
         '
         '_lsvTop_ColumnHeader_3
         '
@@ -190,9 +190,9 @@ Partial Class frmTop
         Me.Frame1.Controls.Add(Me.cmdOke)
         Me.Frame1.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.Frame1.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Frame1.Location = New System.Drawing.Point(0, 526)
+        Me.Frame1.Location = New System.Drawing.Point(0, 500)
         Me.Frame1.Name = "Frame1"
-        Me.Frame1.Size = New System.Drawing.Size(1000, 54)
+        Me.Frame1.Size = New System.Drawing.Size(1000, 80)
         Me.Frame1.TabIndex = 1
         Me.Frame1.TabStop = False
         Me.Frame1.Text = "選択中の注文"
@@ -234,7 +234,7 @@ Partial Class frmTop
         'cmdSub
         '
         Me.cmdSub.Enabled = False
-        Me.cmdSub.Location = New System.Drawing.Point(456, 17)
+        Me.cmdSub.Location = New System.Drawing.Point(12, 46)
         Me.cmdSub.Name = "cmdSub"
         Me.cmdSub.Size = New System.Drawing.Size(129, 25)
         Me.cmdSub.TabIndex = 4
@@ -244,7 +244,7 @@ Partial Class frmTop
         'cmdChange
         '
         Me.cmdChange.Enabled = False
-        Me.cmdChange.Location = New System.Drawing.Point(593, 17)
+        Me.cmdChange.Location = New System.Drawing.Point(149, 46)
         Me.cmdChange.Name = "cmdChange"
         Me.cmdChange.Size = New System.Drawing.Size(97, 25)
         Me.cmdChange.TabIndex = 5
@@ -253,7 +253,7 @@ Partial Class frmTop
         '
         'cmdOke
         '
-        Me.cmdOke.Location = New System.Drawing.Point(720, 17)
+        Me.cmdOke.Location = New System.Drawing.Point(254, 46)
         Me.cmdOke.Name = "cmdOke"
         Me.cmdOke.Size = New System.Drawing.Size(129, 25)
         Me.cmdOke.TabIndex = 6

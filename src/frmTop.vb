@@ -8,7 +8,11 @@ Option Explicit On
 Partial Friend Class frmTop
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmTop_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    ''' <summary>
+    ''' The list is read again whenever the board opens or comes back to the front (注文状況 from
+    ''' the menu, or another MDI child closed), so it never shows an old status.
+    ''' </summary>
+    Private Sub frmTop_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load, Me.Activated
         Call Re_View()
     End Sub
 
