@@ -356,6 +356,11 @@ BufferErr:
 
 #Region "起動設定"
     Private Sub StartUp()
+        ' Amounts are shown as "\#,0" and read back with CDec/CInt: Windows reads "\" as the ja-JP
+        ' currency symbol (its ANSI form), Mono only "￥", so the culture here takes "\" for it
+        Dim ci As System.Globalization.CultureInfo = CType(System.Globalization.CultureInfo.CurrentCulture.Clone(), System.Globalization.CultureInfo)
+        If ci.NumberFormat.CurrencySymbol = "￥" Then ci.NumberFormat.CurrencySymbol = "\"
+        System.Threading.Thread.CurrentThread.CurrentCulture = ci
         pstrDataPath = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\でり太郎"
         Dim Dir As New DirectoryInfo(pstrDataPath)
 

@@ -167,7 +167,7 @@ Partial Friend Class frmOrder
         txtTel.RightToLeft = System.Windows.Forms.RightToLeft.No
         txtTel.Size = New System.Drawing.Size(112, 23)
         txtTel.TabIndex = 1
-        txtTel.Text = "09012345678"
+        txtTel.Text = ""
         '
         'cmdCheck
         '
