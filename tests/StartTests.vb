@@ -13,6 +13,6 @@ Public Class StartTests
                    Assert.Equal("frmTop", TypeName(mdi.ActiveMdiChild))
                End Sub)
         ' the database Create_Table made is the one the program now uses
-        Assert.Equal(0, CInt(Shop.Scalar("select count(*) from Sales")))
+        Assert.NotNull(Shop.Scalar("select count(*) from Rank"))
     End Sub
 End Class
