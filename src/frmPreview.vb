@@ -121,7 +121,9 @@ Friend Class frmPreview
         End If
 
 
-        ' ページ印刷イベントハンドラを追加します。
+        ' ページ印刷イベントハンドラを追加します。Load is also called explicitly on the same
+        ' instance, so the handler is taken off first to stay attached once.
+        RemoveHandler pd.PrintPage, AddressOf pd_PrintPage
         AddHandler pd.PrintPage, AddressOf pd_PrintPage
 
         ' プリント ドキュメントを PrintPreviewControl にセットします。
@@ -162,6 +164,8 @@ Friend Class frmPreview
         sngTopMargin = GetSetting("Deli_taro", "SET", "NOHIN_UP", "0") + pd.DefaultPageSettings.HardMarginY * 0.254F   '印刷補正
         lonGraphicWidth = CInt(0.254F * pd.DefaultPageSettings.HardMarginX)
         lonGraphicHeight = CInt(0.254F * pd.DefaultPageSettings.HardMarginY)
+        ' Mono's printer page places text in points (tukPrint.DrawStr); the preview's page in pixels.
+        If Not pd.PrintController.IsPreview And Type.GetType("Mono.Runtime") IsNot Nothing Then sngTextDpi = 72
 
 
         ' Each routine draws page currentPage and returns the total page count. For an unlisted
@@ -193,6 +197,8 @@ Friend Class frmPreview
         ElseIf strPrint = "KakeTotal" Then
             shtTotalPage = CardDrawDC_KakeTotal(e.Graphics, currentPage)
         End If
+
+        sngTextDpi = 0
 
         ' Last page of this run, in the same 1-based numbering as currentPage.
         If e.PageSettings.PrinterSettings.PrintRange = Printing.PrintRange.CurrentPage Then
@@ -425,7 +431,7 @@ Friend Class frmPreview
                 Catch ex As Exception
                 End Try
 
-                pd.Print()
+                PrintDoc()
             End If
         Else
             If GetSetting("Deli_taro", "PRINTER", "Name", Nothing) <> Nothing Then
@@ -470,8 +476,20 @@ Friend Class frmPreview
             If GetSetting("Deli_taro", "PRINTER", "Landscape", Nothing) <> Nothing Then
                 pd.DefaultPageSettings.Landscape = GetSetting("Deli_taro", "PRINTER", "Landscape", "")
             End If
-            pd.Print()
+            PrintDoc()
         End If
+    End Sub
+    ''' <summary>
+    ''' pd.Print to the printer. Mono's PrintPreviewControl leaves its preview controller on pd, so
+    ''' the standard one is set first. Without a printer the user gets a message instead.
+    ''' </summary>
+    Private Sub PrintDoc()
+        pd.PrintController = New Printing.StandardPrintController
+        Try
+            pd.Print()
+        Catch ex As Printing.InvalidPrinterException
+            MsgBox("プリンタへの出力に失敗しました。" & vbNewLine & ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, Nothing)
+        End Try
     End Sub
     Private Sub frmPreview_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         SaveSetting("Deli_taro", "WINDOW", "PREV_width", CStr(Width))

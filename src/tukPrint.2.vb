@@ -36,7 +36,7 @@ Partial Module tukPrint
         End Select
 
         ' Uses the module-level MyFont, which must be set before this call.
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, MyRect, ft)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, MyRect, ft)
         Return LenApi(myText)
     End Function
 #End Region

@@ -74,13 +74,13 @@ Partial Module tukPrint
         ' slip, delivery slip and delivery note.
         MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 12, Drawing.FontStyle.Regular)
         myText = "売上伝票"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 5)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 5)
 
         myText = "配達伝票"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 75, sngTopMargin + 5)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 75, sngTopMargin + 5)
 
         myText = "納品書"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 140, sngTopMargin + 5)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 140, sngTopMargin + 5)
 
         MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 10, Drawing.FontStyle.Regular)
 
@@ -91,7 +91,7 @@ Partial Module tukPrint
             myText = CustomerData.NameKana & " 様"
         End If
         For Koumoku_ind = 0 To 2
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 5 + 65 * Koumoku_ind, sngTopMargin + 1)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 5 + 65 * Koumoku_ind, sngTopMargin + 1)
         Next
 
         ' Shop name goes on the last page only, and only while the SHOPPRI registry value is 0,
@@ -124,7 +124,7 @@ Partial Module tukPrint
 
         myText = SalesData.Tel
         For Room = 0 To 2
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 5 + 65 * Room, sngTopMargin + 20.5)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 5 + 65 * Room, sngTopMargin + 20.5)
         Next
 
         MyLinePen = New System.Drawing.Pen(Color.Black, 0.25)
@@ -254,11 +254,11 @@ Partial Module tukPrint
             g.FillRectangle(Brushes.LightGray, Rect)
 
             myText = "商品名"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 12 + 65 * Koumoku_ind, sngTopMargin + 26.7)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 12 + 65 * Koumoku_ind, sngTopMargin + 26.7)
             myText = "数量"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 45.2 + 65 * Koumoku_ind, sngTopMargin + 26.7)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 45.2 + 65 * Koumoku_ind, sngTopMargin + 26.7)
             myText = "金額"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 55 + 65 * Koumoku_ind, sngTopMargin + 26.7)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 55 + 65 * Koumoku_ind, sngTopMargin + 26.7)
 
             'ポイントシステム導入の為
             If ShopData.S_P_Use = "1" And CustomerData.Poi >= 0 Then
@@ -266,7 +266,7 @@ Partial Module tukPrint
                 Rect.X = sngLeftMargin + 23 + 65 * Koumoku_ind : Rect.Y = sngTopMargin + 21.48 : Rect.Width = 40 : Rect.Height = 3.4
                 g.FillRectangle(Brushes.LightGray, Rect)
                 myText = "累積P：" + CustomerData.Poi.ToString + "、" + "獲得P：" & Point_Sum()
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 24.5 + 65 * Koumoku_ind, sngTopMargin + 21.9)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 24.5 + 65 * Koumoku_ind, sngTopMargin + 21.9)
             End If
 
         Next
@@ -274,7 +274,7 @@ Partial Module tukPrint
         ' A requested time is treated as set only when it is later than 2002/1/1.
         If SalesData.YoTime > Date.Parse("2002/1/1") Then
             myText = "■指定： " & Format(SalesData.YoTime, "MM/dd HH:mm")
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 166.3, sngTopMargin + 7.7)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 166.3, sngTopMargin + 7.7)
         End If
 
         ' The empty Then branch is intended: totals, dates, receipt and shop block are skipped
@@ -308,22 +308,22 @@ Partial Module tukPrint
                 'ご請求額	15/4/22変更
 
                 myText = "数量"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 7.4 + 65 * Koumoku_ind, sngTopMargin + 92.2)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 7.4 + 65 * Koumoku_ind, sngTopMargin + 92.2)
 
                 '「小計」にて見直し(12/02/02)
                 myText = "小計"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 22.2 + 65 * Koumoku_ind, sngTopMargin + 92.2)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 22.2 + 65 * Koumoku_ind, sngTopMargin + 92.2)
 
                 If ShopData.TaxView = 0 Then
                     myText = "消費税"
-                    g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 33 + 65 * Koumoku_ind, sngTopMargin + 92.2)
+                    DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 33 + 65 * Koumoku_ind, sngTopMargin + 92.2)
                 Else
                     myText = "（消費税）"
-                    g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 31.4 + 65 * Koumoku_ind, sngTopMargin + 92.2)
+                    DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 31.4 + 65 * Koumoku_ind, sngTopMargin + 92.2)
                 End If
 
                 myText = "ご請求額"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 50.2 + 65 * Koumoku_ind, sngTopMargin + 92.2)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 50.2 + 65 * Koumoku_ind, sngTopMargin + 92.2)
             Next
             MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 9, Drawing.FontStyle.Regular)
             '3人分合計と税
@@ -356,7 +356,7 @@ Partial Module tukPrint
                 Call DrawText(g, myText, Rect, DrawTextAlignment.DT_RIGHT)
 
                 myText = Format(SalesData.ComeTime, "Long Date") & " " & Format(SalesData.ComeTime, "Short Time")
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 22 + 65 * Koumoku_ind, sngTopMargin + 102)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 22 + 65 * Koumoku_ind, sngTopMargin + 102)
             Next
 
             For Koumoku_ind = 0 To 1
@@ -367,7 +367,7 @@ Partial Module tukPrint
                 ' The label is always drawn, but the date line is skipped when YoTime equals
                 ' Date.FromOADate(1).
                 If SalesData.YoTime <> Date.FromOADate(1) Then
-                    g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 22 + 65 * Koumoku_ind, sngTopMargin + 107)
+                    DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 22 + 65 * Koumoku_ind, sngTopMargin + 107)
                 End If
             Next
 
@@ -379,7 +379,7 @@ Partial Module tukPrint
             ' Staff name is drawn on the first copy only. The delivery time label below is drawn
             ' on the second copy only, with no value after it.
             myText = SalesData.StaffOrder
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 22, sngTopMargin + 112)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 22, sngTopMargin + 112)
 
             Rect.X = sngLeftMargin + 5 + 65 : Rect.Y = sngTopMargin + 117 : Rect.Width = 16 : Rect.Height = 3
             myText = "配達日時："
@@ -390,7 +390,7 @@ Partial Module tukPrint
                 myText = "合計数量："
                 Call DrawText(g, myText, Rect, DrawTextAlignment.DT_RIGHT)
                 myText = CStr(sPoint)
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 22 + 65 * Koumoku_ind, sngTopMargin + 122)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 22 + 65 * Koumoku_ind, sngTopMargin + 122)
             Next
 
             '掛売り
@@ -419,10 +419,10 @@ Partial Module tukPrint
                 If pPage = Maxi_Page Then
                     MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 8, Drawing.FontStyle.Regular)
                     myText = "領収証"
-                    g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 137, sngTopMargin + 102)
+                    DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 137, sngTopMargin + 102)
                     MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 10, Drawing.FontStyle.Regular)
                     myText = "様"
-                    g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 173, sngTopMargin + 106.5)
+                    DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 173, sngTopMargin + 106.5)
                     '2018/3/16 領収証は、納品書との重なりを考慮して表示$設定に変更
                     If GetSetting("Deli_taro", "SET", "RECEIPT", "0") = "1" Then
                         If CustomerData.Name <> Nothing Then
@@ -438,18 +438,18 @@ Partial Module tukPrint
                 '領収証
                 MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 8, Drawing.FontStyle.Regular)
                 myText = "但し"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 139, sngTopMargin + 116.1)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 139, sngTopMargin + 116.1)
                 myText = "上記正に領収いたしました"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 161, sngTopMargin + 116.1)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 161, sngTopMargin + 116.1)
                 myText = "担当："
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 137, sngTopMargin + 130)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 137, sngTopMargin + 130)
                 '金額
                 myText = "金額"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 144, sngTopMargin + 112)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 144, sngTopMargin + 112)
                 MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 8, Drawing.FontStyle.Bold)
                 ' The trailing "-" is printed after the receipt amount.
                 myText = Format(wariari, "\\#,0-")
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 155, sngTopMargin + 112)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 155, sngTopMargin + 112)
                 '金額下下線
                 g.DrawLine(MyLinePen, sngLeftMargin + 140, sngTopMargin + 110, sngLeftMargin + 177, sngTopMargin + 110)
                 g.DrawLine(MyLinePen, sngLeftMargin + 142, sngTopMargin + 115, sngLeftMargin + 178, sngTopMargin + 115)
@@ -457,7 +457,7 @@ Partial Module tukPrint
             Else
                 '21/10/6修正
                 myText = "[商品代金は後日、ご清算させていただきます]"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 137, sngTopMargin + 112)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 137, sngTopMargin + 112)
 
             End If
 
@@ -467,7 +467,7 @@ Partial Module tukPrint
             ' The zip is split 3-4. Example: "1234567" prints as 〒123-4567.
             myText = "〒" & Microsoft.VisualBasic.Left(ShopData.Zip, 3) & "-" & Microsoft.VisualBasic.Mid(ShopData.Zip, 4, 4)
             If GetSetting("Deli_taro", "SET", "SHOPPRI", 0) = 0 Then
-                Call g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 155, sngTopMargin + 120)
+                Call DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 155, sngTopMargin + 120)
             End If
             myText = ShopData.Address
             Rect.X = sngLeftMargin + 140 : Rect.Y = sngTopMargin + 123 : Rect.Width = 54 : Rect.Height = 7
@@ -482,7 +482,7 @@ Partial Module tukPrint
             End If
             'お釣り
             If SalesData.Kake = Nothing Then
-                g.DrawString(GetOtsuriString(wariari, False), MyFont, Brushes.Black, sngLeftMargin + 75, sngTopMargin + 127)
+                DrawStr(g, GetOtsuriString(wariari, False), MyFont, Brushes.Black, sngLeftMargin + 75, sngTopMargin + 127)
             End If
 
             '番号
@@ -490,7 +490,7 @@ Partial Module tukPrint
                 ' Order number is the last 4 characters of Day plus Skey padded to 3 digits.
                 ' Example: Day ending 1234 with Skey 7 gives No.1234007.
                 myText = "No." & Microsoft.VisualBasic.Right(SalesData.Day, 4) & Format(SalesData.Skey, "000")
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 48 + 65 * Koumoku_ind, sngTopMargin + 5)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 48 + 65 * Koumoku_ind, sngTopMargin + 5)
             Next
 
             Rect.X = sngLeftMargin + 170 : Rect.Y = sngTopMargin + 105 : Rect.Width = 24 : Rect.Height = 3
@@ -499,7 +499,7 @@ Partial Module tukPrint
             Call DrawText(g, myText, Rect, DrawTextAlignment.DT_RIGHT)
             If ShopData.Tno <> Nothing Then
                 myText = "[" & ShopData.Tno & "]"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 147, sngTopMargin + 102)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 147, sngTopMargin + 102)
             End If
         End If
 
@@ -518,7 +518,7 @@ Partial Module tukPrint
             End If
             '2016/2/23変更
             myText = "★ポイントシステムのご案内★"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 145, sngTopMargin + 63)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 145, sngTopMargin + 63)
             Dim Kigen_satu As Date
             ' The expiry date is the customer's last order date plus S_Kigen months.
             Kigen_satu = DateAdd(DateInterval.Month, CDbl(ShopData.S_Kigen), CustomerData.LastDay)

@@ -136,7 +136,7 @@ Partial Module tukPrint
         myText = SalesData.Tel
 
         For i = 0 To 2
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 2 + 99 * i, sngTopMargin + 14)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 2 + 99 * i, sngTopMargin + 14)
         Next i
 
         ' Shop Info goes on all three copies, last page only.
@@ -311,11 +311,11 @@ Partial Module tukPrint
             g.FillRectangle(Brushes.LightGray, myRectF)
 
             myText = modLang.v_suuryo(modLang.pshtLANG)
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 0.3 + 99 * i, sngTopMargin + 36.5)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 0.3 + 99 * i, sngTopMargin + 36.5)
             myText = modLang.v_syousai(modLang.pshtLANG)
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 12 + 99 * i, sngTopMargin + 36.5)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 12 + 99 * i, sngTopMargin + 36.5)
             myText = modLang.v_kingaku(modLang.pshtLANG)
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 73 + 99 * i, sngTopMargin + 36.5)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 73 + 99 * i, sngTopMargin + 36.5)
 
             ' The points line is shown only when the shop uses points (S_P_Use "1") and Poi is not
             ' negative.
@@ -327,14 +327,14 @@ Partial Module tukPrint
 
                 g.FillRectangle(Brushes.LightGray, myRectF)
                 myText = modLang.v_ruisekip(modLang.pshtLANG) & ":" & CustomerData.Poi & "、" & modLang.v_kakutokup(modLang.pshtLANG) & ":" & modCommon.Point_Sum()
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 2 + 99 * i, sngTopMargin + 29.8)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 2 + 99 * i, sngTopMargin + 29.8)
             End If
         Next i
 
         ' Dates not after 2002/1/1 count as unset and are not printed.
         If SalesData.YoTime > Date.Parse("2002/1/1") Then
             myText = "*" & modLang.v_shiteinitiji(modLang.pshtLANG) & ":" & Format(SalesData.YoTime, "MM/dd HH:mm")
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 48, sngTopMargin + 13.9)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 48, sngTopMargin + 13.9)
         End If
 
         ' Page 1 of a two-page slip skips the totals, receipt and shop footer, so these appear on
@@ -465,7 +465,7 @@ Partial Module tukPrint
             DrawText(g, myText, myRectF, 2)
 
             myText = Format(SalesData.ComeTime, "Long Date") & " " & Format(SalesData.ComeTime, "Short Time")
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 19 + 99 * i, sngTopMargin + 137)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 19 + 99 * i, sngTopMargin + 137)
         Next
 
         For i = 1 To 2
@@ -481,7 +481,7 @@ Partial Module tukPrint
             ' Only FromOADate(1) counts as unset here. The label is printed even when the value is
             ' not.
             If SalesData.YoTime <> Date.FromOADate(1) Then
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 19 + 99 * i, sngTopMargin + 143)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 19 + 99 * i, sngTopMargin + 143)
             End If
         Next
 
@@ -495,7 +495,7 @@ Partial Module tukPrint
         Next
         ' The staff name is filled in on the sales copy only.
         myText = SalesData.StaffOrder
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 19 + 99 * (2), sngTopMargin + 149)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 19 + 99 * (2), sngTopMargin + 149)
 
         ' The delivery time label appears on the delivery copy only, with no value after it.
         myRectF.X = sngLeftMargin + 2 + 99 * 1
@@ -514,7 +514,7 @@ Partial Module tukPrint
             DrawText(g, myText, myRectF, 2)
 
             myText = CStr(pRyakuKei)
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 19 + 99 * i, sngTopMargin + 161)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 19 + 99 * i, sngTopMargin + 161)
         Next
 
         ' Kake 1 marks a credit sale whose charge is not yet collected.
@@ -558,10 +558,10 @@ Partial Module tukPrint
 
                     MyFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 16, FontStyle.Regular)
                     myText = "領収証"
-                    g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 137)
+                    DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 137)
                     MyFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 9, FontStyle.Regular)
                     myText = "様"
-                    g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 59, sngTopMargin + 147)
+                    DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 59, sngTopMargin + 147)
 
                     ' The customer name is filled in only when the RECEIPT setting is "1".
                     ' Otherwise the addressee line stays blank.
@@ -580,18 +580,18 @@ Partial Module tukPrint
 
                 MyFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 9, FontStyle.Regular)
                 myText = "但し"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 11, sngTopMargin + 160)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 11, sngTopMargin + 160)
                 myText = "上記正に領収いたしました"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 45, sngTopMargin + 165)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 45, sngTopMargin + 165)
                 myText = "担当："
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 180)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 180)
                 myText = "金額"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 14, sngTopMargin + 154)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 14, sngTopMargin + 154)
 
                 MyFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 12, FontStyle.Bold)
                 ' A trailing "-" follows the amount. "#,#" prints no digits for 0.
                 myText = Format(lOtsuri, modLang.v_tuuka(modLang.pshtLANG) & "#,#" & "-")
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 28, sngTopMargin + 153.6)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 28, sngTopMargin + 153.6)
 
                 g.DrawLine(MyLinePen, sngLeftMargin + 15, sngTopMargin + 151, sngLeftMargin + 63, sngTopMargin + 151)
                 g.DrawLine(MyLinePen, sngLeftMargin + 10, sngTopMargin + 158, sngLeftMargin + 65, sngTopMargin + 158)
@@ -599,7 +599,7 @@ Partial Module tukPrint
             End If
         Else
             myText = "[商品代金は後日、ご清算させていただきます]"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 20, sngTopMargin + 155)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 20, sngTopMargin + 155)
         End If
 
         MyFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 9, FontStyle.Regular)
@@ -612,7 +612,7 @@ Partial Module tukPrint
         End If
         ' Any SHOPPRI value other than 0 suppresses the shop's name, zip, address and phone.
         If GetSetting("Deli_taro", "SET", "SHOPPRI", 0) = 0 Then
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 30, sngTopMargin + 170)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 30, sngTopMargin + 170)
         End If
 
         myText = ShopData.Address
@@ -655,7 +655,7 @@ Partial Module tukPrint
             ' The slip number is the last four characters of Day followed by Skey padded to three
             ' digits; Day ending "1234" with Skey 7 gives "No.1234007".
             myText = "No." & Right(SalesData.Day, 4) & Format(SalesData.Skey, "000")
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 67 + 99 * i, sngTopMargin + 10)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 67 + 99 * i, sngTopMargin + 10)
         Next i
 
         ' Reuses myText, which still holds the slip number from the loop above, to print it again
@@ -692,7 +692,7 @@ SkipSection:
             Else : Sub_na2 = CustomerData.NameKana & " 様"
             End If
             myText = "★ポイントシステムのご案内★"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 22, sngTopMargin + 82)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 22, sngTopMargin + 82)
 
             ' Expiry is S_Kigen months after LastDay. DateAdd clamps to the month's end, so a last
             ' order on the 31st can expire on the last day of a shorter month.

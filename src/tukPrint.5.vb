@@ -47,28 +47,28 @@ Partial Module tukPrint
         'タイトル
         MyFont = New Font("ＭＳ Ｐゴシック", 14, FontStyle.Bold)
         myText = "入出金集計 " & frmOutTotal.lblDay.Text
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 10, sngTopMargin + 10)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 10, sngTopMargin + 10)
 
         'ページ数
         myText = pshtPage & "/" & shtTotalPage
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 180, sngTopMargin + 10)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 180, sngTopMargin + 10)
 
         '項目名
         MyFont = New Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
         For s = 0 To 1
             '分類
             myText = "分類"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 10 + 95 * (s), sngTopMargin + 17)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 10 + 95 * (s), sngTopMargin + 17)
             '項目
             myText = "項目"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 30 + 95 * (s), sngTopMargin + 17)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 30 + 95 * (s), sngTopMargin + 17)
             '金額
             If s = 0 Then
                 myText = "出金金額"
             Else
                 myText = "入金金額"
             End If
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 85 + 95 * (s), sngTopMargin + 17)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 85 + 95 * (s), sngTopMargin + 17)
         Next s
 
         '左項目開始
@@ -147,12 +147,12 @@ Partial Module tukPrint
 
             '出金集計仕入
             myText = "仕入れ合計"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 20, sngTopMargin + 220)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 20, sngTopMargin + 220)
             '経費合計
             myText = "経費合計"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 20, sngTopMargin + 226)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 20, sngTopMargin + 226)
             myText = "出金合計"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 25, sngTopMargin + 232)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 25, sngTopMargin + 232)
 
             With rcF
                 .X = sngLeftMargin + 50
@@ -181,15 +181,15 @@ Partial Module tukPrint
 
             '入金集計売上
             myText = "その他合計"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 20 + 95, sngTopMargin + 220)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 20 + 95, sngTopMargin + 220)
             myText = "入金合計"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 25 + 95, sngTopMargin + 232)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 25 + 95, sngTopMargin + 232)
             myText = "店頭売上"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 20 + 95, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 20 + 95, sngTopMargin + 240)
             myText = "配達売上"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 20 + 95, sngTopMargin + 246)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 20 + 95, sngTopMargin + 246)
             myText = "売上合計"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 25 + 95, sngTopMargin + 252)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 25 + 95, sngTopMargin + 252)
 
             With rcF
                 .X = sngLeftMargin + 155
@@ -234,11 +234,11 @@ Partial Module tukPrint
 
             '荒利
             myText = "荒利"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 30, sngTopMargin + 260)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 30, sngTopMargin + 260)
             ' Gross profit and its percentage share one string, separated by two full-width
             ' spaces.
             myText = frmOutTotal.lblAra.Text & "　　" & frmOutTotal.lblAraPa.Text
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 50, sngTopMargin + 260)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 50, sngTopMargin + 260)
         End If
 
         'サイドライン
@@ -374,7 +374,7 @@ Partial Module tukPrint
 
         MyFont = New Font("ＭＳ Ｐゴシック", 12, FontStyle.Regular)
         myText = "〒" & Left(cls.Zip, 3) & "-" & Right(cls.Zip, 4)
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 15, sngTopMargin + 50)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 15, sngTopMargin + 50)
 
         rcF.X = sngLeftMargin + 17
         rcF.Y = sngTopMargin + 57
@@ -390,11 +390,11 @@ Partial Module tukPrint
             strName = cls.Name
         End If
         myText = strName & "　様"
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 20, sngTopMargin + 68)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 20, sngTopMargin + 68)
 
         MyFont = New Font("ＭＳ Ｐゴシック", 8, FontStyle.Regular)
         myText = Format(cls.ID, "00000")
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 78, sngTopMargin + 76)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 78, sngTopMargin + 76)
 
         cls = Nothing
         MyFont.Dispose()
@@ -442,30 +442,30 @@ Partial Module tukPrint
         'タイトル表示
         MyFont = New Font("ＭＳ Ｐゴシック", 14, FontStyle.Bold)
         myText = frmSalesM.Text
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 10, sngTopMargin + 10)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 10, sngTopMargin + 10)
 
         'ページ数表示
         myText = pPage & "/" & shtTotalPage
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 180, sngTopMargin + 10)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 180, sngTopMargin + 10)
 
         '項目名
         MyFont = New Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
         For i = 0 To 1
             '商品名
             myText = "商品名"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 13 + 95 * (i), sngTopMargin + 17)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 13 + 95 * (i), sngTopMargin + 17)
             '数量
             myText = "数量"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 53 + 95 * (i), sngTopMargin + 17)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 53 + 95 * (i), sngTopMargin + 17)
             '単価
             myText = "単価"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 64 + 95 * (i), sngTopMargin + 17)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 64 + 95 * (i), sngTopMargin + 17)
             '小計
             myText = "小計"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 81 + 95 * (i), sngTopMargin + 17)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 81 + 95 * (i), sngTopMargin + 17)
             '割合
             myText = "割合"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 92.5 + 95 * (i), sngTopMargin + 17)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 92.5 + 95 * (i), sngTopMargin + 17)
         Next i
 
         '明細
@@ -534,23 +534,23 @@ Partial Module tukPrint
             '項目
             '区分
             myText = "区分"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 10, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 10, sngTopMargin + 240)
             '件数
             myText = "件数"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 40, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 40, sngTopMargin + 240)
             '数量
             myText = "数量"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 60, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 60, sngTopMargin + 240)
             '売上合計
             myText = "売上合計"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 83, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 83, sngTopMargin + 240)
             '消費税
             If ShopData.TaxView = 0 Then    'NetSales
                 myText = "消費税"
-                g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 108, sngTopMargin + 240)
+                DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 108, sngTopMargin + 240)
             Else
                 myText = "（うち消費税等）"
-                g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 103, sngTopMargin + 240)
+                DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 103, sngTopMargin + 240)
             End If
             '税込合計
             If ShopData.TaxView = 0 Then
@@ -558,17 +558,17 @@ Partial Module tukPrint
             Else
                 myText = "税抜合計"
             End If
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 132, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 132, sngTopMargin + 240)
             '客単価
             myText = "客単価"
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 157, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 157, sngTopMargin + 240)
             '税込客単価
             If ShopData.TaxView = 0 Then
                 myText = "税込客単価"
             Else
                 myText = "税抜客単価"
             End If
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 175, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 175, sngTopMargin + 240)
 
             '集計データのセット
             Mylist = frmSalesM.lsvTotal
@@ -579,7 +579,7 @@ Partial Module tukPrint
                 sngRR = sngTopMargin + 241 + 4.5 * i
                 '区分
                 myText = Mylist.Items(i - 1).Text
-                g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 10, sngRR)
+                DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 10, sngRR)
                 '件数
                 rcF.X = sngLeftMargin + 20
                 rcF.Y = sngRR
@@ -680,29 +680,29 @@ Partial Module tukPrint
         'タイトル表示
         MyFont = New Font("ＭＳ Ｐゴシック", 11, FontStyle.Bold)
         myText = frmSalesStaff.Text
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 2, sngTopMargin + 8)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 2, sngTopMargin + 8)
 
         'ページ数表示
         myText = pPage & "/" & shtTotalPage
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 136, sngTopMargin + 8)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 136, sngTopMargin + 8)
 
         '項目名
         MyFont = New Font("ＭＳ Ｐゴシック", 11, FontStyle.Regular)
         'スタッフ名
         myText = "スタッフ名"
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 13, sngTopMargin + 16)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 13, sngTopMargin + 16)
         '配達件数
         myText = "配達件数"
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 50, sngTopMargin + 16)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 50, sngTopMargin + 16)
         '税込金額
         myText = "税込金額"
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 72, sngTopMargin + 16)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 72, sngTopMargin + 16)
         '割引
         myText = "割引"
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 102, sngTopMargin + 16)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 102, sngTopMargin + 16)
         '集金合計
         myText = "集金合計"
-        g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 121, sngTopMargin + 16)
+        DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 121, sngTopMargin + 16)
 
         '明細
         MyFont = New Font("ＭＳ Ｐゴシック", 12, FontStyle.Regular)
@@ -758,7 +758,7 @@ Partial Module tukPrint
             '合計
             myText = "合計："
             ' The totals reuse the 12-point font set for the detail rows.
-            g.DrawString(myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 15, sngTopMargin + 185)
+            DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 15, sngTopMargin + 185)
             rcF.X = sngLeftMargin + 35
             rcF.Y = sngTopMargin + 185
             rcF.Width = 25

@@ -31,27 +31,27 @@ Partial Module tukPrint
 
         myText = frmSalesY.Text
         '文字列の描画
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 10)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 10)
 
         'ページ数
         myText = pPage & "/" & shtTotalPage
         '文字列の描画
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 180, sngTopMargin + 10)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 180, sngTopMargin + 10)
 
         '一覧タイトル行
         MyFont = New Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
         For i As Integer = 0 To 1
             '文字列の描画
             myText = "商品名"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 13 + 95 * i, sngTopMargin + 17)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 13 + 95 * i, sngTopMargin + 17)
             myText = "数量"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 53 + 95 * i, sngTopMargin + 17)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 53 + 95 * i, sngTopMargin + 17)
             myText = "単価"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 64 + 95 * i, sngTopMargin + 17)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 64 + 95 * i, sngTopMargin + 17)
             myText = "小計"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 81 + 95 * i, sngTopMargin + 17)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 81 + 95 * i, sngTopMargin + 17)
             myText = "割合"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 92.5 + 95 * i, sngTopMargin + 17)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 92.5 + 95 * i, sngTopMargin + 17)
         Next i
 
         ind = 0
@@ -128,36 +128,36 @@ Partial Module tukPrint
             '一覧タイトル行
             '文字列の描画
             myText = "区分"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 240)
             myText = "件数"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 40, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 40, sngTopMargin + 240)
             myText = "数量"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 60, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 60, sngTopMargin + 240)
             myText = "売上合計"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 83, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 83, sngTopMargin + 240)
             ' When TaxView is 0, amounts are shown with tax added on top. Otherwise the tax is
             ' shown as the part already included in the amount.
             If ShopData.TaxView = 0 Then
                 myText = "消費税"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 108, sngTopMargin + 240)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 108, sngTopMargin + 240)
             Else
                 myText = "（うち消費税等）"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 103, sngTopMargin + 240)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 103, sngTopMargin + 240)
             End If
             If ShopData.TaxView = 0 Then
                 myText = "税込合計"
             Else
                 myText = "税抜合計"
             End If
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 132, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 132, sngTopMargin + 240)
             myText = "客単価"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 157, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 157, sngTopMargin + 240)
             If ShopData.TaxView = 0 Then
                 myText = "税込客単価"
             Else
                 myText = "税抜客単価"
             End If
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 175, sngTopMargin + 240)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 175, sngTopMargin + 240)
 
             lsv = frmSalesY.lsvTotal
 
@@ -168,7 +168,7 @@ Partial Module tukPrint
 
                 '区分
                 myText = lsv.Items(i - 1).Text
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 10, RPosY)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 10, RPosY)
 
                 '件数
                 rEllipse.X = sngLeftMargin + 20
@@ -490,7 +490,7 @@ Partial Module tukPrint
         'ページ数
         myText = pPage & "/" & shtTotalPage
         '文字列の描画
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 185, sngTopMargin + 10)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 185, sngTopMargin + 10)
 
         '日付
         rEllipse.X = sngLeftMargin + 90
@@ -502,15 +502,15 @@ Partial Module tukPrint
         Call DrawText(g, myText, rEllipse, 2)
 
         myText = "毎度ありがとうございます。"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 137, sngTopMargin + 29)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 137, sngTopMargin + 29)
         myText = "今後ともよろしくお願いいたします。"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 137, sngTopMargin + 33)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 137, sngTopMargin + 33)
 
         MyFont = New Font("ＭＳ Ｐゴシック", 18, FontStyle.Bold)
         '帳票タイトル(X座標, Y座標, 幅, 高さ)
         myText = "ご利用明細書"
         '文字列の描画
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 135, sngTopMargin + 20)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 135, sngTopMargin + 20)
 
         MyFont = New Font("ＭＳ Ｐゴシック", 14, FontStyle.Bold)
         '顧客名義印刷領域(X座標、Y座標、幅、高さ)
@@ -520,12 +520,12 @@ Partial Module tukPrint
             myText = CustomerData.NameKana & " 様"
         End If
         '文字列の描画
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 25, sngTopMargin + 30)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 25, sngTopMargin + 30)
 
         '配達日
         myText = frmKake.lblDay.Text
         '文字列の描画
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 20, sngTopMargin + 22)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 20, sngTopMargin + 22)
 
         '一覧タイトル行
         MyFont = New Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
@@ -556,18 +556,18 @@ Partial Module tukPrint
             g.FillRectangle(Brushes.LightGray, rEllipse)
             '文字列の描画
             myText = "配達日"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 9.5 + 96 * i, sngTopMargin + 43.3)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 9.5 + 96 * i, sngTopMargin + 43.3)
             myText = "品目"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 29.5 + 96 * i, sngTopMargin + 43.3)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 29.5 + 96 * i, sngTopMargin + 43.3)
             myText = "数量"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 76 + 96 * i, sngTopMargin + 43.3)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 76 + 96 * i, sngTopMargin + 43.3)
             myText = "値段"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 90.5 + 96 * i, sngTopMargin + 43.3)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 90.5 + 96 * i, sngTopMargin + 43.3)
         Next i
 
         ' Expects a zip of at least 7 characters, split 3 and 4.
         myText = "〒" & Left(ShopData.Zip, 3) & "-" & Mid(ShopData.Zip, 4, 4)
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 140, sngTopMargin + 260)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 140, sngTopMargin + 260)
         '住所
         rEllipse.X = sngLeftMargin + 100
         rEllipse.Y = sngTopMargin + 264
@@ -602,14 +602,14 @@ Partial Module tukPrint
 
         MyFont = New Font("ＭＳ Ｐゴシック", 13, FontStyle.Bold)
         myText = "ご請求金額"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 30, sngTopMargin + 265)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 30, sngTopMargin + 265)
         ' The trailing "-" is a literal character after the amount.
         myText = Format(lngSeikyu, "\\#,#-")
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 64, sngTopMargin + 265)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 64, sngTopMargin + 265)
 
         MyFont = New Font("ＭＳ Ｐゴシック", 11, FontStyle.Regular)
         myText = "（うち消費税等 " & Format(lngTaxTotal, "\\#,#-") & "）"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 46, sngTopMargin + 272.5)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 46, sngTopMargin + 272.5)
 
         '罫線1
         g.DrawLine(MyLinePen, sngLeftMargin + 8, sngTopMargin + 14, sngLeftMargin + 196, sngTopMargin + 14)

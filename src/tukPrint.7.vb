@@ -112,7 +112,7 @@ Partial Module tukPrint
         Next
         'ページ
         myText = pPage & "/" & shtTotalPage
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 185, sngTopMargin + 10)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 185, sngTopMargin + 10)
         '発行日
         rect.X = sngLeftMargin + 90
         rect.Y = sngTopMargin + 10
@@ -125,10 +125,10 @@ Partial Module tukPrint
         '見出し
         MyFont = New Font("ＭＳ Ｐゴシック", 18, FontStyle.Bold)
         myText = "掛売集計表"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 135, sngTopMargin + 20)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 135, sngTopMargin + 20)
         MyFont = New Font("ＭＳ Ｐゴシック", 14, FontStyle.Bold)
         myText = frmKake.lblDay.Text
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 20, sngTopMargin + 20)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 20, sngTopMargin + 20)
         MyFont = New Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
         ' The header cells repeat for both columns with the same 96 offset as the data.
         For shtLoop = 0 To 1
@@ -143,9 +143,9 @@ Partial Module tukPrint
             rect.Height = 4
             g.FillRectangle(Brushes.LightGray, rect)
             myText = "顧客名"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 10 + (96 * shtLoop), sngTopMargin + 36.3)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 10 + (96 * shtLoop), sngTopMargin + 36.3)
             myText = "合計額"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 87.8 + (96 * shtLoop), sngTopMargin + 36.3)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 87.8 + (96 * shtLoop), sngTopMargin + 36.3)
         Next
         g.DrawLine(MyLinePen, sngLeftMargin + 8, sngTopMargin + 14, sngLeftMargin + 196, sngTopMargin + 14) '罫線
         g.DrawLine(MyLinePen, sngLeftMargin + 8, sngTopMargin + 33, sngLeftMargin + 196, sngTopMargin + 33) '罫線
@@ -204,18 +204,18 @@ Partial Module tukPrint
         shtTotalPage = Int(shtTotal / shtPageLine) + 1
         MyFont = New Font("ＭＳ Ｐゴシック", 12, FontStyle.Bold)
         myText = "未回収リスト  (" & shtTotal & "件)"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 8)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 8)
         MyFont = New Font("ＭＳ Ｐゴシック", 11, FontStyle.Regular)
         myText = Format(Now, "yyyy/MM/dd(ddd) HH:mm") & " 現在           " & pPage & "/" & shtTotalPage
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 125, sngTopMargin + 8)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 125, sngTopMargin + 8)
         myText = "配達完了日時"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 18)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 18)
         myText = "顧客名"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 41, sngTopMargin + 18)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 41, sngTopMargin + 18)
         myText = "電話番号"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 82, sngTopMargin + 18)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 82, sngTopMargin + 18)
         myText = "住所"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 108, sngTopMargin + 18)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 108, sngTopMargin + 18)
 
         strTBL = "Sales INNER JOIN Cust ON Sales.ID = Cust.ID"
         ' Rows are numbered by Day,Skey before the Cust join, so page 2 takes rows 51-100.
@@ -238,11 +238,11 @@ Partial Module tukPrint
                     myText = Format(pRS("DeliEndTime"), "MM/dd (ddd) HH:mm") & "  " & strName
                     ' The row pitch is 5, so the first row sits at 23, just below the header line
                     ' at 22.
-                    g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + (shtLine * 5) + 18)
+                    DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + (shtLine * 5) + 18)
                     myText = pRS("Tel")
-                    g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 82, sngTopMargin + (shtLine * 5) + 18)
+                    DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 82, sngTopMargin + (shtLine * 5) + 18)
                     myText = pRS("ShiKu") & pRS("Banchi") & pRS("Building")
-                    g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 107, sngTopMargin + (shtLine * 5) + 18)
+                    DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 107, sngTopMargin + (shtLine * 5) + 18)
                 Loop
             End If
         Catch ex As Exception

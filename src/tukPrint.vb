@@ -63,6 +63,37 @@ Partial Module tukPrint
         Return byteTmp.Length
     End Function
     Public sngLeftMargin, sngTopMargin As Single
+    ''' <summary>
+    ''' Resolution (dpi) in which the page places text; 0 means the graphics' own DpiX/DpiY.
+    ''' frmPreview sets 72 while Mono prints to a printer, whose page places text in points.
+    ''' </summary>
+    Public sngTextDpi As Single
+
+    ''' <summary>
+    ''' g.DrawString for the layout routines, which draw in millimetres (PageUnit Millimeter).
+    ''' Mono's libgdiplus converts lines and boxes to the page unit but places text (position and
+    ''' layout box) in device units, so the text is drawn here with PageUnit Pixel at the
+    ''' converted place. The font keeps its size in points either way.
+    ''' </summary>
+    Public Sub DrawStr(ByVal g As Graphics, ByVal s As String, ByVal font As Font, ByVal brush As Brush, ByVal x As Single, ByVal y As Single)
+        DrawStr(g, s, font, brush, New RectangleF(x, y, 0, 0), Nothing)
+    End Sub
+
+    Public Sub DrawStr(ByVal g As Graphics, ByVal s As String, ByVal font As Font, ByVal brush As Brush, ByVal rc As RectangleF, ByVal ft As StringFormat)
+        Dim unit As GraphicsUnit = g.PageUnit
+        Dim kx As Single = 1, ky As Single = 1
+        If unit = GraphicsUnit.Millimeter Then
+            kx = IIf(sngTextDpi > 0, sngTextDpi, g.DpiX) / 25.4F
+            ky = IIf(sngTextDpi > 0, sngTextDpi, g.DpiY) / 25.4F
+            g.PageUnit = GraphicsUnit.Pixel
+        End If
+        If rc.Width = 0 And rc.Height = 0 Then
+            g.DrawString(s, font, brush, rc.X * kx, rc.Y * ky)
+        Else
+            g.DrawString(s, font, brush, New RectangleF(rc.X * kx, rc.Y * ky, rc.Width * kx, rc.Height * ky), ft)
+        End If
+        g.PageUnit = unit
+    End Sub
     Public Function PrinterLeftMargin() As Short
 
         '************************************************************************************************
@@ -167,12 +198,12 @@ Partial Module tukPrint
         MyFont = New Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
         myText = "受付日時： " & Format(SalesData.ComeTime, "yyyy/MM/dd HH:mm")
 
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 95, sngTopMargin + 9.5)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 95, sngTopMargin + 9.5)
 
         ' Only dates after 2002/1/1 are printed as the requested time.
         If CDate(SalesData.YoTime) > Date.Parse("2002/1/1") Then
             myText = "指定日時： " & Format(SalesData.YoTime, "yyyy/MM/dd HH:mm")
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 95, sngTopMargin + 13)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 95, sngTopMargin + 13)
         End If
 
         ' "（なし）" means no delivery address was given, so the customer's own address is used.
@@ -188,7 +219,7 @@ Partial Module tukPrint
         DrawText(g, myText, rc, DT_LEFT)
 
         myText = SalesData.Tel
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 16, sngTopMargin + 24.5)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 16, sngTopMargin + 24.5)
         myText = "ご利用ありがとうございました。" & vbCrLf &
                    "今後ともよろしくお願いいたします。"
         rc.X = sngLeftMargin + 85
@@ -204,7 +235,7 @@ Partial Module tukPrint
             myText = " "
         End If
 
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 12, sngTopMargin + 35)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 12, sngTopMargin + 35)
 
         MyFont = New Font("ＭＳ Ｐゴシック", 11.5, FontStyle.Regular)
 
@@ -323,7 +354,7 @@ Partial Module tukPrint
             g.FillRectangle(Brushes.LightGray, rc)
             myText = "累積ﾎﾟｲﾝﾄ：" & CustomerData.Poi & _
             "、獲得ﾎﾟｲﾝﾄ：" & Point_Sum()
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 14, sngTopMargin + 29.5)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 14, sngTopMargin + 29.5)
         End If
 
         '項目名（表）
@@ -348,14 +379,14 @@ Partial Module tukPrint
 
         '品名
         myText = "商品名"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 32, sngTopMargin + 42.4)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 32, sngTopMargin + 42.4)
         '数量
         myText = "数量"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 14, sngTopMargin + 42.4)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 14, sngTopMargin + 42.4)
 
         '金額
         myText = "金額"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 126, sngTopMargin + 42.4)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 126, sngTopMargin + 42.4)
 
         '氏名
         MyFont = New Font("ＭＳ Ｐゴシック", 13, FontStyle.Regular)
@@ -366,11 +397,11 @@ Partial Module tukPrint
             myText = CustomerData.NameKana & " 様"
         End If
 
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 15, sngTopMargin + 19.5)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 15, sngTopMargin + 19.5)
 
         MyFont = New Font("ＭＳ Ｐゴシック", 18, FontStyle.Regular)
         myText = "納品書"
-        g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 98, sngTopMargin + 18)
+        DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 98, sngTopMargin + 18)
         ' The totals, receipt and shop details are printed only on the last page.
         If pPage = 1 And shtTotalPage = 2 Then
         Else
@@ -446,21 +477,21 @@ Partial Module tukPrint
 
             '数量
             myText = "数量"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 52, sngTopMargin + 140.4)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 52, sngTopMargin + 140.4)
             '金額
             myText = "金額"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 76, sngTopMargin + 140.4)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 76, sngTopMargin + 140.4)
             '消費税
             If ShopData.TaxView = 0 Then
                 myText = "消費税"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 92, sngTopMargin + 140.4)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 92, sngTopMargin + 140.4)
             Else
                 myText = "（消費税）"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 89.8, sngTopMargin + 140.4)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 89.8, sngTopMargin + 140.4)
             End If
             '計
             myText = "ご請求額"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 118, sngTopMargin + 140.4)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 118, sngTopMargin + 140.4)
 
             rc.X = sngLeftMargin + 45
             rc.Y = sngTopMargin + 145
@@ -506,33 +537,33 @@ Partial Module tukPrint
             Else
                 myText = Format(Now, "Long Date")
             End If
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 110, sngTopMargin + 154)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 110, sngTopMargin + 154)
             ' The last 4 characters of Day followed by Skey padded to 3 digits. For example, Skey
             ' 7 becomes "007".
             myText = "No." & Right(SalesData.Day, 4) + Format(SalesData.Skey, "000")
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 117.3, sngTopMargin + 158)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 117.3, sngTopMargin + 158)
             '店番
             If ShopData.Tno <> Nothing Then
                 myText = ShopData.Tno
 
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 109.26, sngTopMargin + 162)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 109.26, sngTopMargin + 162)
             End If
             '領収書（金額）
             'SalesData.Kakeが0以外ならば金額は表示しない
             If SalesData.Kake = 0 Then
                 MyFont = New Font("ＭＳ Ｐゴシック", 16, FontStyle.Bold)
                 myText = "領収証"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 15, sngTopMargin + 154)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 15, sngTopMargin + 154)
 
                 MyFont = New Font("ＭＳ Ｐゴシック", 14, FontStyle.Bold)
                 ' The trailing "-" is printed literally after the amount. For example, 1080 prints
                 ' as \1,080-.
                 myText = Format(GouZei2, "\\#,0-")
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 66, sngTopMargin + 163)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 66, sngTopMargin + 163)
 
                 MyFont = New Font("ＭＳ Ｐゴシック", 13, FontStyle.Regular)
                 myText = "様"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 94, sngTopMargin + 155)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 94, sngTopMargin + 155)
 
                 '名前を入れる設定だった場合
                 If GetSetting("Deli_taro", "SET", "RECEIPT", "0") = "1" Then
@@ -553,27 +584,27 @@ Partial Module tukPrint
                 MyFont = New Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
 
                 myText = "但し"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 42, sngTopMargin + 170)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 42, sngTopMargin + 170)
 
                 myText = "上記正に領収いたしました"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 27, sngTopMargin + 178)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 27, sngTopMargin + 178)
 
                 '担当
                 myText = "担当："
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 30, sngTopMargin + 185)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 30, sngTopMargin + 185)
 
                 myText = "金額"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 38, sngTopMargin + 164)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 38, sngTopMargin + 164)
 
             Else
                 myText = "[商品代金は後日、ご清算させていただきます]"
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 15, sngTopMargin + 162)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 15, sngTopMargin + 162)
 
             End If
             '店所在地
             myText = "〒" & Left(ShopData.Zip, 3) & "-" & Mid(ShopData.Zip, 4, 4)
             If GetSetting("Deli_taro", "SET", "SHOPPRI", 0) = 0 Then
-                g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 80, sngTopMargin + 172)
+                DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 80, sngTopMargin + 172)
             End If
 
             myText = ShopData.Address
@@ -598,7 +629,7 @@ Partial Module tukPrint
             If GetSetting("Deli_taro", "SET", "SHOPPRI", 0) = 0 Then
                 DrawText(g, myText, rc, DT_RIGHT) '右寄せ
             End If
-            g.DrawString(GetOtsuriString(GouZei2, True), MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 139)
+            DrawStr(g, GetOtsuriString(GouZei2, True), MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 139)
 
             If SalesData.Kake = 0 Then
                 g.DrawLine(MyLinePen, sngLeftMargin + 42, sngTopMargin + 160, sngLeftMargin + 100, sngTopMargin + 160)
@@ -615,7 +646,7 @@ Partial Module tukPrint
         ' end at row 43 + 13 * 4.5 = 101.5, so a 14th item would reach it.
         If ShopData.S_P_Use = "1" And CustomerData.Poi >= 0 And SalesData.Goods(14) = Nothing Then
             myText = "★ポイントシステムのご案内★"
-            g.DrawString(myText, MyFont, Brushes.Black, sngLeftMargin + 15, sngTopMargin + 108)
+            DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 15, sngTopMargin + 108)
 
             ' Expiry date is the last order date plus S_Kigen months.
             dtKigen = DateAdd(DateInterval.Month, CDbl(ShopData.S_Kigen), CustomerData.LastDay)
