@@ -65,7 +65,8 @@ Partial Module tukPrint
     Public sngLeftMargin, sngTopMargin As Single
     ''' <summary>
     ''' Resolution (dpi) in which the page places text; 0 means the graphics' own DpiX/DpiY.
-    ''' frmPreview sets 72 while Mono prints to a printer, whose page places text in points.
+    ''' frmPreview sets 72 while Mono prints to a printer, whose page places text in points but
+    ''' sizes fonts as for 96 dpi.
     ''' </summary>
     Public sngTextDpi As Single
 
@@ -81,11 +82,21 @@ Partial Module tukPrint
 
     Public Sub DrawStr(ByVal g As Graphics, ByVal s As String, ByVal font As Font, ByVal brush As Brush, ByVal rc As RectangleF, ByVal ft As StringFormat)
         Dim unit As GraphicsUnit = g.PageUnit
+        Dim m As Drawing2D.Matrix = Nothing
         Dim kx As Single = 1, ky As Single = 1
         If unit = GraphicsUnit.Millimeter Then
-            kx = IIf(sngTextDpi > 0, sngTextDpi, g.DpiX) / 25.4F
-            ky = IIf(sngTextDpi > 0, sngTextDpi, g.DpiY) / 25.4F
+            kx = g.DpiX / 25.4F
+            ky = g.DpiY / 25.4F
             g.PageUnit = GraphicsUnit.Pixel
+            If sngTextDpi > 0 Then
+                ' Drawn as on a 96 dpi page, scaled to the page's resolution with the font; PageUnit
+                ' Point keeps the layout box (a clip in page units) where the text goes.
+                m = g.Transform
+                g.ScaleTransform(sngTextDpi / 96, sngTextDpi / 96)
+                kx = 96 / 25.4F
+                ky = kx
+                g.PageUnit = GraphicsUnit.Point
+            End If
         End If
         If rc.Width = 0 And rc.Height = 0 Then
             g.DrawString(s, font, brush, rc.X * kx, rc.Y * ky)
@@ -93,6 +104,7 @@ Partial Module tukPrint
             g.DrawString(s, font, brush, New RectangleF(rc.X * kx, rc.Y * ky, rc.Width * kx, rc.Height * ky), ft)
         End If
         g.PageUnit = unit
+        If m IsNot Nothing Then g.Transform = m
     End Sub
     Public Function PrinterLeftMargin() As Short
 

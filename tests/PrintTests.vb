@@ -1,0 +1,87 @@
+Imports System.IO
+Imports System.Drawing
+
+''' <summary>
+''' Printing: the slips and reports drawn by the tukPrint layout routines through frmPreview (its
+''' preview and the system printer, here CUPS with the cups-pdf queue made default, so a printed
+''' job leaves a PDF), and the receipt printer (frmPrinterR into the POS stand-in's file).
+''' </summary>
+Public Class PrintTests
+
+    ''' <summary>A two-item order of 2024/05/01 (唐揚げ弁当 2 x 500, 幕の内弁当（大盛） 1 x 800), loaded as the program loads one.</summary>
+    Private Shared Sub Order(ByVal key As Integer, Optional ByVal wari As Integer = 0, Optional ByVal wariPo As Integer = 0)
+        Shop.Exec("delete from Sales where Day = '20240501' and SKey = " & key)
+        Shop.Exec("insert into Sales (Day,SKey,ID,ComeTime,Goods,Num,Money,MenuSub,Sitei,Wari,WariPo,YoTime,DeliEndTime,Tel,Kake) values ('20240501'," & key &
+                  ",0,'2024/05/01 11:30:00','" & vbTab & "唐揚げ弁当" & vbTab & "幕の内弁当','" & vbTab & "2" & vbTab & "1','" & vbTab & "500" & vbTab & "800','" &
+                  vbTab & "（なし）" & vbTab & "大盛','（なし）'," & wari & "," & wariPo & ",'2024/05/01 12:00:00','2024/05/01 12:10:00','03-1234-5678',0)")
+        UI.Run(Sub()
+                   deli.modDB.SalesData.GetData("20240501", key)
+                   deli.modDB.CustomerData.GetData(0)
+               End Sub)
+    End Sub
+
+    ''' <summary>Where cups-pdf leaves this user's jobs (its Out ${HOME}/PDF: the home in passwd).</summary>
+    Private Shared Function PdfDir() As String
+        Dim p = Process.Start(New ProcessStartInfo("sh", "-c ""getent passwd $(id -un) | cut -d: -f6""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim home = p.StandardOutput.ReadToEnd().Trim()
+        p.WaitForExit()
+        Return Path.Combine(home, "PDF")
+    End Function
+
+    Private Shared Function Pdfs() As String()
+        Return If(Directory.Exists(PdfDir()), Directory.GetFiles(PdfDir(), "*.pdf"), New String() {})
+    End Function
+
+    ''' <summary>The text of the PDF that the next print job leaves (pdftotext).</summary>
+    Private Shared Function NextPdfText(ByVal before As String()) As String
+        Dim file As String = Nothing
+        Assert.True(SpinWait(Function()
+                                 file = Pdfs().Except(before).FirstOrDefault()
+                                 Return file IsNot Nothing AndAlso New FileInfo(file).Length > 0
+                             End Function), "no PDF in " & PdfDir())
+        Threading.Thread.Sleep(500)
+        Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim text = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return text
+    End Function
+
+    Private Shared Function SpinWait(ByVal cond As Func(Of Boolean)) As Boolean
+        For i = 1 To 300
+            If cond() Then Return True
+            Threading.Thread.Sleep(100)
+        Next
+        Return False
+    End Function
+
+    Private Shared Sub WithSetting(ByVal section As String, ByVal key As String, ByVal value As String, ByVal action As Action)
+        Dim old = GetSetting("Deli_taro", section, key, "")
+        SaveSetting("Deli_taro", section, key, value)
+        Try
+            action()
+        Finally
+            SaveSetting("Deli_taro", section, key, old)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DeliveryNotePrintsBothItemsTheTotalAndTheChange()
+        Shop.Start()
+        Order(901)
+        Dim before = Pdfs()
+        ' the automatic print after an order (SET/PRINT 1: no print dialog), as frmOrder runs it
+        WithSetting("SET", "PRINT", "1",
+                    Sub() UI.Run(Sub()
+                                     deli.modCommon.strPrint = "Nohin"
+                                     deli.My.MyProject.Forms.frmPreview.frmPreview_Load(Nothing, EventArgs.Empty)
+                                     deli.My.MyProject.Forms.frmPreview.GoPrint(False)
+                                     deli.My.MyProject.Forms.frmPreview.Close()
+                                 End Sub))
+        Dim text = NextPdfText(before)
+        Assert.Contains("納品書", text)
+        Assert.Contains("唐揚げ弁当", text)
+        Assert.Contains("幕の内弁当（大盛）", text)
+        Assert.Matches("1,800-", text)               ' 領収証 amount: 2 x 500 + 800
+        Assert.Matches("1万\s*[:：]\s*.8,200", text)   ' change from a 10,000 note
+    End Sub
+End Class
