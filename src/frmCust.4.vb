@@ -91,6 +91,8 @@ Partial Friend Class frmCust
                                 'MySalesDataに1レコードのデータを格納
                                 ProSuu = 0 'レコードごとに点数リセット
                                 decTotal = 0 'レコードごとに金額計算リセット
+                                ' Lines of the previous order would otherwise stay behind a shorter one.
+                                MySalesData.ResetData()
 
                                 'Goods
                                 Erase strVal
@@ -320,7 +322,7 @@ Partial Friend Class frmCust
                     ' tab. Otherwise the column shows empty.
                     MyColumn.DataPropertyName = "KEY"
                     MyColumn.Name = "KEY"
-                    MyColumn.Width = 1
+                    MyColumn.Width = 5 ' the smallest width a column takes (Windows raises 1 to it, Mono throws)
 
                     '注文受付日時カラム
                     Dim MyColumn2 As New DataGridViewTextBoxColumn
@@ -383,7 +385,7 @@ Partial Friend Class frmCust
                     ' built, so both places must change together.
                     MyColumn.DataPropertyName = "COL0"
                     MyColumn.Name = "KEY"
-                    MyColumn.Width = 1
+                    MyColumn.Width = 5 ' the smallest width a column takes (Windows raises 1 to it, Mono throws)
 
                     'DM発行日カラム
                     Dim MyColumn2 As New DataGridViewTextBoxColumn

@@ -228,7 +228,7 @@ Partial Friend Class frmSalesView
             With dgKEY
                 .DataPropertyName = "KEY"
                 .Name = "KEY"
-                .Width = 1
+                .Width = 5 ' the smallest width a column takes (Windows raises 1 to it, Mono throws)
             End With
 
             Dim dgNo As New DataGridViewTextBoxColumn
