@@ -84,4 +84,45 @@ Public Class PrintTests
         Assert.Matches("1,800-", text)               ' 領収証 amount: 2 x 500 + 800
         Assert.Matches("1万\s*[:：]\s*.8,200", text)   ' change from a 10,000 note
     End Sub
+    <Fact>
+    Public Sub FiveInchNotePreviewsOneSlipPerSetNumberOfRows()
+        Shop.Start()
+        ' two items and two discounts are four rows: two slips of three rows
+        Order(902, -100, -50)
+        WithSetting("SET", "NOHIN_DOT_GYO", "3",
+                    Sub()
+                        UI.Run(Sub() deli.modCommon.strPrint = "Nohin4")
+                        Dim preview = UI.Run(Function() deli.My.MyProject.Forms.frmPreview)
+                        UI.Run(Sub() deli.My.MyProject.Forms.frmMDI.BeginInvoke(New MethodInvoker(Sub() preview.ShowDialog())))
+                        Assert.True(UI.WaitFor(Function() preview.Visible AndAlso preview.txtPage.Text.Length > 1))
+                        Assert.Equal("1/2", UI.Run(Function() preview.txtPage.Text))
+                        Assert.Equal("[用紙サイズ：5インチ連続紙]", UI.Run(Function() preview.txtPaper.Text))
+                        UI.Run(Sub() preview._cmdPage_3.PerformClick())
+                        Assert.Equal("2/2", UI.Run(Function() preview.txtPage.Text))
+                        Assert.False(UI.Run(Function() preview._cmdPage_3.Enabled))
+                        UI.Run(Sub() preview.btnClose.PerformClick())
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptPrinterPrintsTheOrderIntoTheStandInsFile()
+        Shop.Start()
+        Order(903)
+        Dim file = Path.Combine(Environment.GetEnvironmentVariable("POS_STANDIN_DIR"), "DeliPR.txt")
+        Dim before = If(IO.File.Exists(file), IO.File.ReadAllText(file).Length, 0)
+        Environment.SetEnvironmentVariable("POS_STANDIN_DEVICES", "DeliPR")
+        Try
+            WithSetting("RP", "NOHIN", "1",
+                        Sub()
+                            UI.WhenShown(Of deli.frmPrinterR)(Sub(f) f.cmdPrint.PerformClick())
+                            UI.Run(Sub() deli.My.MyProject.Forms.frmPrinterR.ShowDialog())
+                        End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("POS_STANDIN_DEVICES", Nothing)
+        End Try
+        Dim text = IO.File.ReadAllText(file).Substring(before)
+        Assert.Contains("唐揚げ弁当", text)
+        Assert.Contains("幕の内弁当", text)
+        Assert.Contains("1,800", text)
+    End Sub
 End Class
