@@ -54,6 +54,7 @@ Friend Class frmRegi
 	'// =======================================================
 	Private Sub cmdEqual_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdEqual.Click
 		Dim curAzukari As Decimal
+		Dim strRegi As String
 
 		If Not IsNumeric(txtAzukari.Text) Then
 			txtAzukari.Focus()
@@ -70,9 +71,10 @@ Friend Class frmRegi
 
 		lblOtsuri.Text = Format(curAzukari - mcurTotal, "\\#,0")
 
-		' SET/REGI: the first character is the レジ連動 check "お釣り計算機[F12]で「＝」をクリックした
-		' 時" (1 = open the drawer); the last character is the order-time choice that Order_go reads.
-		If Microsoft.VisualBasic.Left(GetSetting("Deli_taro", "SET", "REGI", ""), 1) = "1" Then
+		' SET/REGI is written by frmSettei as the check "お釣り計算機[F12]で「＝」をクリックした時"
+		' (0/1) followed by the order-time choice (1 to 3) that Order_go reads from the right.
+		strRegi = GetSetting("Deli_taro", "SET", "REGI", "")
+		If Len(strRegi) > 1 And Microsoft.VisualBasic.Left(strRegi, 1) = "1" Then
 			frmMDI.Regi_Open()
 		End If
 	End Sub
