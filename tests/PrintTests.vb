@@ -125,4 +125,33 @@ Public Class PrintTests
         Assert.Contains("幕の内弁当", text)
         Assert.Contains("1,800", text)
     End Sub
+    <Fact>
+    Public Sub SalesTotalsPagePrintsTheDaysSum()
+        Shop.Start()
+        Shop.Exec("delete from Sales where Day = '20240501'")
+        Order(904)
+        Order(905)
+        UI.Run(Sub()
+                   Dim v = deli.My.MyProject.Forms.frmSalesView
+                   v.lblStart.Text = "2024/05/01" : v.lblEnd.Text = "2024/05/01"
+                   v.lblStartT.Text = "000000" : v.lblEndT.Text = "235959"
+               End Sub)
+        Dim m = UI.Run(Function() deli.My.MyProject.Forms.frmSalesM)
+        UI.Run(Sub() deli.My.MyProject.Forms.frmMDI.BeginInvoke(New MethodInvoker(Sub() m.ShowDialog())))
+        Assert.True(UI.WaitFor(Function() m.Visible))
+        Dim before = Pdfs()
+        ' 印刷 opens the print dialog (strPrint "SK" always asks); its OK prints to the default printer
+        UI.Run(Sub() m.BeginInvoke(New MethodInvoker(AddressOf m.btnPrint.PerformClick)))
+        Dim dlg As Form = Nothing
+        Assert.True(UI.WaitFor(Function()
+                                   dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.AcceptButton IsNot Nothing AndAlso f.GetType().Assembly Is GetType(Form).Assembly)
+                                   Return dlg IsNot Nothing
+                               End Function))
+        UI.Run(Sub() dlg.AcceptButton.PerformClick())
+        Dim text = NextPdfText(before)
+        UI.Run(Sub() m.btnClose.PerformClick())
+        Assert.Contains("売上集計 [ 2024/05/01 00:00 ～ 2024/05/01 23:59 ]", text)
+        ' two orders of 1,800: 唐揚げ弁当 4 x 500 and 幕の内弁当 2 x 800
+        Assert.Matches("合計\s+2件\s+6\s+\\3,600", text)
+    End Sub
 End Class
