@@ -53,16 +53,16 @@
     Public WithEvents lblInEtc As System.Windows.Forms.Label
     Public WithEvents _Label3_1 As System.Windows.Forms.Label
     Public WithEvents lblInTotal As System.Windows.Forms.Label
+    Public WithEvents _Label4_3 As System.Windows.Forms.Label
+    Public WithEvents lblAra As System.Windows.Forms.Label
+    Public WithEvents _Label4_4 As System.Windows.Forms.Label
+    Public WithEvents lblAraPa As System.Windows.Forms.Label
     Public WithEvents _Label4_0 As System.Windows.Forms.Label
     Public WithEvents lblUri As System.Windows.Forms.Label
     Public WithEvents _Label4_1 As System.Windows.Forms.Label
     Public WithEvents lblHai As System.Windows.Forms.Label
     Public WithEvents _Label4_2 As System.Windows.Forms.Label
     Public WithEvents lblUriTotal As System.Windows.Forms.Label
-    Public WithEvents _Label4_3 As System.Windows.Forms.Label
-    Public WithEvents lblAra As System.Windows.Forms.Label
-    Public WithEvents _Label4_4 As System.Windows.Forms.Label
-    Public WithEvents lblAraPa As System.Windows.Forms.Label
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
@@ -95,16 +95,16 @@
         Me.lblInEtc = New System.Windows.Forms.Label
         Me._Label3_1 = New System.Windows.Forms.Label
         Me.lblInTotal = New System.Windows.Forms.Label
+        Me._Label4_3 = New System.Windows.Forms.Label
+        Me.lblAra = New System.Windows.Forms.Label
+        Me._Label4_4 = New System.Windows.Forms.Label
+        Me.lblAraPa = New System.Windows.Forms.Label
         Me._Label4_0 = New System.Windows.Forms.Label
         Me.lblUri = New System.Windows.Forms.Label
         Me._Label4_1 = New System.Windows.Forms.Label
         Me.lblHai = New System.Windows.Forms.Label
         Me._Label4_2 = New System.Windows.Forms.Label
         Me.lblUriTotal = New System.Windows.Forms.Label
-        Me._Label4_3 = New System.Windows.Forms.Label
-        Me.lblAra = New System.Windows.Forms.Label
-        Me._Label4_4 = New System.Windows.Forms.Label
-        Me.lblAraPa = New System.Windows.Forms.Label
         Me.fraOut.SuspendLayout()
         Me.fraIn.SuspendLayout()
         Me.fraUri.SuspendLayout()
@@ -118,7 +118,7 @@
         Me._Label1_0.Location = New System.Drawing.Point(8, 12)
         Me._Label1_0.Name = "_Label1_0"
         Me._Label1_0.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._Label1_0.Size = New System.Drawing.Size(70, 17)
+        Me._Label1_0.Size = New System.Drawing.Size(64, 17)
         Me._Label1_0.TabIndex = 0
         Me._Label1_0.Text = "集計期間："
         Me._Label1_0.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -128,7 +128,7 @@
         Me.dtpStart.CustomFormat = "yyyy/MM/dd"
         Me.dtpStart.Font = New System.Drawing.Font("MS UI Gothic", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.dtpStart.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.dtpStart.Location = New System.Drawing.Point(80, 10)
+        Me.dtpStart.Location = New System.Drawing.Point(74, 10)
         Me.dtpStart.Name = "dtpStart"
         Me.dtpStart.Size = New System.Drawing.Size(105, 21)
         Me.dtpStart.TabIndex = 1
@@ -138,10 +138,10 @@
         Me._Label1_1.BackColor = System.Drawing.SystemColors.Control
         Me._Label1_1.Cursor = System.Windows.Forms.Cursors.Default
         Me._Label1_1.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._Label1_1.Location = New System.Drawing.Point(190, 12)
+        Me._Label1_1.Location = New System.Drawing.Point(178, 12)
         Me._Label1_1.Name = "_Label1_1"
         Me._Label1_1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._Label1_1.Size = New System.Drawing.Size(20, 17)
+        Me._Label1_1.Size = New System.Drawing.Size(16, 17)
         Me._Label1_1.TabIndex = 2
         Me._Label1_1.Text = "～"
         Me._Label1_1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -151,7 +151,7 @@
         Me.dtpEnd.CustomFormat = "yyyy/MM/dd"
         Me.dtpEnd.Font = New System.Drawing.Font("MS UI Gothic", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.dtpEnd.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.dtpEnd.Location = New System.Drawing.Point(212, 10)
+        Me.dtpEnd.Location = New System.Drawing.Point(196, 10)
         Me.dtpEnd.Name = "dtpEnd"
         Me.dtpEnd.Size = New System.Drawing.Size(105, 21)
         Me.dtpEnd.TabIndex = 3
@@ -161,10 +161,10 @@
         Me.cmdGo.BackColor = System.Drawing.SystemColors.Control
         Me.cmdGo.Cursor = System.Windows.Forms.Cursors.Default
         Me.cmdGo.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.cmdGo.Location = New System.Drawing.Point(326, 8)
+        Me.cmdGo.Location = New System.Drawing.Point(306, 8)
         Me.cmdGo.Name = "cmdGo"
         Me.cmdGo.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.cmdGo.Size = New System.Drawing.Size(90, 25)
+        Me.cmdGo.Size = New System.Drawing.Size(80, 25)
         Me.cmdGo.TabIndex = 4
         Me.cmdGo.Text = "集計(&G)"
         Me.cmdGo.UseVisualStyleBackColor = False
@@ -174,10 +174,10 @@
         Me.cmdPreview.BackColor = System.Drawing.SystemColors.Control
         Me.cmdPreview.Cursor = System.Windows.Forms.Cursors.Default
         Me.cmdPreview.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.cmdPreview.Location = New System.Drawing.Point(430, 8)
+        Me.cmdPreview.Location = New System.Drawing.Point(398, 8)
         Me.cmdPreview.Name = "cmdPreview"
         Me.cmdPreview.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.cmdPreview.Size = New System.Drawing.Size(110, 25)
+        Me.cmdPreview.Size = New System.Drawing.Size(100, 25)
         Me.cmdPreview.TabIndex = 5
         Me.cmdPreview.Text = "プレビュー(&V)"
         Me.cmdPreview.UseVisualStyleBackColor = False
@@ -187,10 +187,10 @@
         Me.cmdPrint.BackColor = System.Drawing.SystemColors.Control
         Me.cmdPrint.Cursor = System.Windows.Forms.Cursors.Default
         Me.cmdPrint.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.cmdPrint.Location = New System.Drawing.Point(546, 8)
+        Me.cmdPrint.Location = New System.Drawing.Point(504, 8)
         Me.cmdPrint.Name = "cmdPrint"
         Me.cmdPrint.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.cmdPrint.Size = New System.Drawing.Size(90, 25)
+        Me.cmdPrint.Size = New System.Drawing.Size(80, 25)
         Me.cmdPrint.TabIndex = 6
         Me.cmdPrint.Text = "印刷(&P)"
         Me.cmdPrint.UseVisualStyleBackColor = False
@@ -200,10 +200,10 @@
         Me.lblDay.BackColor = System.Drawing.SystemColors.Control
         Me.lblDay.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblDay.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblDay.Location = New System.Drawing.Point(650, 12)
+        Me.lblDay.Location = New System.Drawing.Point(8, 36)
         Me.lblDay.Name = "lblDay"
         Me.lblDay.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblDay.Size = New System.Drawing.Size(220, 17)
+        Me.lblDay.Size = New System.Drawing.Size(300, 17)
         Me.lblDay.TabIndex = 7
         Me.lblDay.Text = ""
         Me.lblDay.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -219,10 +219,10 @@
         Me.fraOut.Controls.Add(Me._Label2_2)
         Me.fraOut.Controls.Add(Me.lblOutTotal)
         Me.fraOut.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.fraOut.Location = New System.Drawing.Point(8, 40)
+        Me.fraOut.Location = New System.Drawing.Point(8, 56)
         Me.fraOut.Name = "fraOut"
         Me.fraOut.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.fraOut.Size = New System.Drawing.Size(420, 410)
+        Me.fraOut.Size = New System.Drawing.Size(336, 314)
         Me.fraOut.TabIndex = 8
         Me.fraOut.TabStop = False
         Me.fraOut.Text = "出金"
@@ -236,10 +236,10 @@
         Me.fraIn.Controls.Add(Me._Label3_1)
         Me.fraIn.Controls.Add(Me.lblInTotal)
         Me.fraIn.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.fraIn.Location = New System.Drawing.Point(436, 40)
+        Me.fraIn.Location = New System.Drawing.Point(352, 56)
         Me.fraIn.Name = "fraIn"
         Me.fraIn.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.fraIn.Size = New System.Drawing.Size(420, 410)
+        Me.fraIn.Size = New System.Drawing.Size(336, 314)
         Me.fraIn.TabIndex = 9
         Me.fraIn.TabStop = False
         Me.fraIn.Text = "入金"
@@ -247,21 +247,21 @@
         'fraUri
         '
         Me.fraUri.BackColor = System.Drawing.SystemColors.Control
+        Me.fraUri.Controls.Add(Me._Label4_3)
+        Me.fraUri.Controls.Add(Me.lblAra)
+        Me.fraUri.Controls.Add(Me._Label4_4)
+        Me.fraUri.Controls.Add(Me.lblAraPa)
         Me.fraUri.Controls.Add(Me._Label4_0)
         Me.fraUri.Controls.Add(Me.lblUri)
         Me.fraUri.Controls.Add(Me._Label4_1)
         Me.fraUri.Controls.Add(Me.lblHai)
         Me.fraUri.Controls.Add(Me._Label4_2)
         Me.fraUri.Controls.Add(Me.lblUriTotal)
-        Me.fraUri.Controls.Add(Me._Label4_3)
-        Me.fraUri.Controls.Add(Me.lblAra)
-        Me.fraUri.Controls.Add(Me._Label4_4)
-        Me.fraUri.Controls.Add(Me.lblAraPa)
         Me.fraUri.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.fraUri.Location = New System.Drawing.Point(436, 456)
+        Me.fraUri.Location = New System.Drawing.Point(8, 376)
         Me.fraUri.Name = "fraUri"
         Me.fraUri.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.fraUri.Size = New System.Drawing.Size(420, 140)
+        Me.fraUri.Size = New System.Drawing.Size(680, 100)
         Me.fraUri.TabIndex = 10
         Me.fraUri.TabStop = False
         Me.fraUri.Text = "売上"
@@ -279,7 +279,7 @@
         Me.lsvOutTotal.Location = New System.Drawing.Point(8, 20)
         Me.lsvOutTotal.MultiSelect = False
         Me.lsvOutTotal.Name = "lsvOutTotal"
-        Me.lsvOutTotal.Size = New System.Drawing.Size(404, 300)
+        Me.lsvOutTotal.Size = New System.Drawing.Size(320, 208)
         Me.lsvOutTotal.TabIndex = 0
         Me.lsvOutTotal.UseCompatibleStateImageBehavior = False
         Me.lsvOutTotal.View = System.Windows.Forms.View.Details
@@ -287,18 +287,18 @@
         '_lsvOutTotal_ColumnHeader_1
         '
         Me._lsvOutTotal_ColumnHeader_1.Text = "分類"
-        Me._lsvOutTotal_ColumnHeader_1.Width = 80
+        Me._lsvOutTotal_ColumnHeader_1.Width = 60
         '
         '_lsvOutTotal_ColumnHeader_2
         '
         Me._lsvOutTotal_ColumnHeader_2.Text = "項目"
-        Me._lsvOutTotal_ColumnHeader_2.Width = 200
+        Me._lsvOutTotal_ColumnHeader_2.Width = 150
         '
         '_lsvOutTotal_ColumnHeader_3
         '
         Me._lsvOutTotal_ColumnHeader_3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me._lsvOutTotal_ColumnHeader_3.Text = "出金金額"
-        Me._lsvOutTotal_ColumnHeader_3.Width = 100
+        Me._lsvOutTotal_ColumnHeader_3.Width = 86
         '
         'lsvInTotal
         '
@@ -313,7 +313,7 @@
         Me.lsvInTotal.Location = New System.Drawing.Point(8, 20)
         Me.lsvInTotal.MultiSelect = False
         Me.lsvInTotal.Name = "lsvInTotal"
-        Me.lsvInTotal.Size = New System.Drawing.Size(404, 300)
+        Me.lsvInTotal.Size = New System.Drawing.Size(320, 208)
         Me.lsvInTotal.TabIndex = 0
         Me.lsvInTotal.UseCompatibleStateImageBehavior = False
         Me.lsvInTotal.View = System.Windows.Forms.View.Details
@@ -321,28 +321,28 @@
         '_lsvInTotal_ColumnHeader_1
         '
         Me._lsvInTotal_ColumnHeader_1.Text = "分類"
-        Me._lsvInTotal_ColumnHeader_1.Width = 80
+        Me._lsvInTotal_ColumnHeader_1.Width = 60
         '
         '_lsvInTotal_ColumnHeader_2
         '
         Me._lsvInTotal_ColumnHeader_2.Text = "項目"
-        Me._lsvInTotal_ColumnHeader_2.Width = 200
+        Me._lsvInTotal_ColumnHeader_2.Width = 150
         '
         '_lsvInTotal_ColumnHeader_3
         '
         Me._lsvInTotal_ColumnHeader_3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me._lsvInTotal_ColumnHeader_3.Text = "入金金額"
-        Me._lsvInTotal_ColumnHeader_3.Width = 100
+        Me._lsvInTotal_ColumnHeader_3.Width = 86
         '
         '_Label2_0
         '
         Me._Label2_0.BackColor = System.Drawing.SystemColors.Control
         Me._Label2_0.Cursor = System.Windows.Forms.Cursors.Default
         Me._Label2_0.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._Label2_0.Location = New System.Drawing.Point(200, 330)
+        Me._Label2_0.Location = New System.Drawing.Point(120, 236)
         Me._Label2_0.Name = "_Label2_0"
         Me._Label2_0.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._Label2_0.Size = New System.Drawing.Size(90, 17)
+        Me._Label2_0.Size = New System.Drawing.Size(80, 17)
         Me._Label2_0.TabIndex = 1
         Me._Label2_0.Text = "仕入れ合計"
         Me._Label2_0.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -354,7 +354,7 @@
         Me.lblOutShi.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblOutShi.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblOutShi.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblOutShi.Location = New System.Drawing.Point(292, 330)
+        Me.lblOutShi.Location = New System.Drawing.Point(204, 236)
         Me.lblOutShi.Name = "lblOutShi"
         Me.lblOutShi.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblOutShi.Size = New System.Drawing.Size(120, 20)
@@ -367,10 +367,10 @@
         Me._Label2_1.BackColor = System.Drawing.SystemColors.Control
         Me._Label2_1.Cursor = System.Windows.Forms.Cursors.Default
         Me._Label2_1.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._Label2_1.Location = New System.Drawing.Point(200, 354)
+        Me._Label2_1.Location = New System.Drawing.Point(120, 260)
         Me._Label2_1.Name = "_Label2_1"
         Me._Label2_1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._Label2_1.Size = New System.Drawing.Size(90, 17)
+        Me._Label2_1.Size = New System.Drawing.Size(80, 17)
         Me._Label2_1.TabIndex = 3
         Me._Label2_1.Text = "経費合計"
         Me._Label2_1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -382,7 +382,7 @@
         Me.lblOutKei.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblOutKei.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblOutKei.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblOutKei.Location = New System.Drawing.Point(292, 354)
+        Me.lblOutKei.Location = New System.Drawing.Point(204, 260)
         Me.lblOutKei.Name = "lblOutKei"
         Me.lblOutKei.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblOutKei.Size = New System.Drawing.Size(120, 20)
@@ -395,10 +395,10 @@
         Me._Label2_2.BackColor = System.Drawing.SystemColors.Control
         Me._Label2_2.Cursor = System.Windows.Forms.Cursors.Default
         Me._Label2_2.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._Label2_2.Location = New System.Drawing.Point(200, 378)
+        Me._Label2_2.Location = New System.Drawing.Point(120, 284)
         Me._Label2_2.Name = "_Label2_2"
         Me._Label2_2.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._Label2_2.Size = New System.Drawing.Size(90, 17)
+        Me._Label2_2.Size = New System.Drawing.Size(80, 17)
         Me._Label2_2.TabIndex = 5
         Me._Label2_2.Text = "出金合計"
         Me._Label2_2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -410,7 +410,7 @@
         Me.lblOutTotal.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblOutTotal.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblOutTotal.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblOutTotal.Location = New System.Drawing.Point(292, 378)
+        Me.lblOutTotal.Location = New System.Drawing.Point(204, 284)
         Me.lblOutTotal.Name = "lblOutTotal"
         Me.lblOutTotal.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblOutTotal.Size = New System.Drawing.Size(120, 20)
@@ -423,10 +423,10 @@
         Me._Label3_0.BackColor = System.Drawing.SystemColors.Control
         Me._Label3_0.Cursor = System.Windows.Forms.Cursors.Default
         Me._Label3_0.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._Label3_0.Location = New System.Drawing.Point(200, 330)
+        Me._Label3_0.Location = New System.Drawing.Point(120, 236)
         Me._Label3_0.Name = "_Label3_0"
         Me._Label3_0.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._Label3_0.Size = New System.Drawing.Size(90, 17)
+        Me._Label3_0.Size = New System.Drawing.Size(80, 17)
         Me._Label3_0.TabIndex = 1
         Me._Label3_0.Text = "その他合計"
         Me._Label3_0.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -438,7 +438,7 @@
         Me.lblInEtc.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblInEtc.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblInEtc.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblInEtc.Location = New System.Drawing.Point(292, 330)
+        Me.lblInEtc.Location = New System.Drawing.Point(204, 236)
         Me.lblInEtc.Name = "lblInEtc"
         Me.lblInEtc.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblInEtc.Size = New System.Drawing.Size(120, 20)
@@ -451,10 +451,10 @@
         Me._Label3_1.BackColor = System.Drawing.SystemColors.Control
         Me._Label3_1.Cursor = System.Windows.Forms.Cursors.Default
         Me._Label3_1.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._Label3_1.Location = New System.Drawing.Point(200, 378)
+        Me._Label3_1.Location = New System.Drawing.Point(120, 284)
         Me._Label3_1.Name = "_Label3_1"
         Me._Label3_1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._Label3_1.Size = New System.Drawing.Size(90, 17)
+        Me._Label3_1.Size = New System.Drawing.Size(80, 17)
         Me._Label3_1.TabIndex = 3
         Me._Label3_1.Text = "入金合計"
         Me._Label3_1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -466,7 +466,7 @@
         Me.lblInTotal.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblInTotal.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblInTotal.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblInTotal.Location = New System.Drawing.Point(292, 378)
+        Me.lblInTotal.Location = New System.Drawing.Point(204, 284)
         Me.lblInTotal.Name = "lblInTotal"
         Me.lblInTotal.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblInTotal.Size = New System.Drawing.Size(120, 20)
@@ -474,100 +474,16 @@
         Me.lblInTotal.Text = "\0"
         Me.lblInTotal.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        '_Label4_0
-        '
-        Me._Label4_0.BackColor = System.Drawing.SystemColors.Control
-        Me._Label4_0.Cursor = System.Windows.Forms.Cursors.Default
-        Me._Label4_0.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._Label4_0.Location = New System.Drawing.Point(200, 20)
-        Me._Label4_0.Name = "_Label4_0"
-        Me._Label4_0.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._Label4_0.Size = New System.Drawing.Size(90, 17)
-        Me._Label4_0.TabIndex = 0
-        Me._Label4_0.Text = "店頭売上"
-        Me._Label4_0.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        '
-        'lblUri
-        '
-        Me.lblUri.BackColor = System.Drawing.SystemColors.Window
-        Me.lblUri.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblUri.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblUri.Cursor = System.Windows.Forms.Cursors.Default
-        Me.lblUri.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblUri.Location = New System.Drawing.Point(292, 20)
-        Me.lblUri.Name = "lblUri"
-        Me.lblUri.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblUri.Size = New System.Drawing.Size(120, 20)
-        Me.lblUri.TabIndex = 1
-        Me.lblUri.Text = "\0"
-        Me.lblUri.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        '
-        '_Label4_1
-        '
-        Me._Label4_1.BackColor = System.Drawing.SystemColors.Control
-        Me._Label4_1.Cursor = System.Windows.Forms.Cursors.Default
-        Me._Label4_1.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._Label4_1.Location = New System.Drawing.Point(200, 44)
-        Me._Label4_1.Name = "_Label4_1"
-        Me._Label4_1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._Label4_1.Size = New System.Drawing.Size(90, 17)
-        Me._Label4_1.TabIndex = 2
-        Me._Label4_1.Text = "配達売上"
-        Me._Label4_1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        '
-        'lblHai
-        '
-        Me.lblHai.BackColor = System.Drawing.SystemColors.Window
-        Me.lblHai.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblHai.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblHai.Cursor = System.Windows.Forms.Cursors.Default
-        Me.lblHai.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblHai.Location = New System.Drawing.Point(292, 44)
-        Me.lblHai.Name = "lblHai"
-        Me.lblHai.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblHai.Size = New System.Drawing.Size(120, 20)
-        Me.lblHai.TabIndex = 3
-        Me.lblHai.Text = "\0"
-        Me.lblHai.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        '
-        '_Label4_2
-        '
-        Me._Label4_2.BackColor = System.Drawing.SystemColors.Control
-        Me._Label4_2.Cursor = System.Windows.Forms.Cursors.Default
-        Me._Label4_2.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._Label4_2.Location = New System.Drawing.Point(200, 68)
-        Me._Label4_2.Name = "_Label4_2"
-        Me._Label4_2.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._Label4_2.Size = New System.Drawing.Size(90, 17)
-        Me._Label4_2.TabIndex = 4
-        Me._Label4_2.Text = "売上合計"
-        Me._Label4_2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        '
-        'lblUriTotal
-        '
-        Me.lblUriTotal.BackColor = System.Drawing.SystemColors.Window
-        Me.lblUriTotal.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblUriTotal.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblUriTotal.Cursor = System.Windows.Forms.Cursors.Default
-        Me.lblUriTotal.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblUriTotal.Location = New System.Drawing.Point(292, 68)
-        Me.lblUriTotal.Name = "lblUriTotal"
-        Me.lblUriTotal.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblUriTotal.Size = New System.Drawing.Size(120, 20)
-        Me.lblUriTotal.TabIndex = 5
-        Me.lblUriTotal.Text = "\0"
-        Me.lblUriTotal.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        '
         '_Label4_3
         '
         Me._Label4_3.BackColor = System.Drawing.SystemColors.Control
         Me._Label4_3.Cursor = System.Windows.Forms.Cursors.Default
         Me._Label4_3.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._Label4_3.Location = New System.Drawing.Point(8, 104)
+        Me._Label4_3.Location = New System.Drawing.Point(120, 20)
         Me._Label4_3.Name = "_Label4_3"
         Me._Label4_3.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._Label4_3.Size = New System.Drawing.Size(40, 17)
-        Me._Label4_3.TabIndex = 6
+        Me._Label4_3.Size = New System.Drawing.Size(80, 17)
+        Me._Label4_3.TabIndex = 0
         Me._Label4_3.Text = "荒利"
         Me._Label4_3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -578,11 +494,11 @@
         Me.lblAra.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblAra.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblAra.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblAra.Location = New System.Drawing.Point(50, 104)
+        Me.lblAra.Location = New System.Drawing.Point(204, 20)
         Me.lblAra.Name = "lblAra"
         Me.lblAra.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblAra.Size = New System.Drawing.Size(120, 20)
-        Me.lblAra.TabIndex = 7
+        Me.lblAra.TabIndex = 1
         Me.lblAra.Text = "\0"
         Me.lblAra.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
@@ -591,11 +507,11 @@
         Me._Label4_4.BackColor = System.Drawing.SystemColors.Control
         Me._Label4_4.Cursor = System.Windows.Forms.Cursors.Default
         Me._Label4_4.ForeColor = System.Drawing.SystemColors.ControlText
-        Me._Label4_4.Location = New System.Drawing.Point(200, 104)
+        Me._Label4_4.Location = New System.Drawing.Point(120, 44)
         Me._Label4_4.Name = "_Label4_4"
         Me._Label4_4.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._Label4_4.Size = New System.Drawing.Size(90, 17)
-        Me._Label4_4.TabIndex = 8
+        Me._Label4_4.Size = New System.Drawing.Size(80, 17)
+        Me._Label4_4.TabIndex = 2
         Me._Label4_4.Text = "荒利率"
         Me._Label4_4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -606,20 +522,104 @@
         Me.lblAraPa.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblAraPa.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblAraPa.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblAraPa.Location = New System.Drawing.Point(292, 104)
+        Me.lblAraPa.Location = New System.Drawing.Point(204, 44)
         Me.lblAraPa.Name = "lblAraPa"
         Me.lblAraPa.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblAraPa.Size = New System.Drawing.Size(120, 20)
-        Me.lblAraPa.TabIndex = 9
+        Me.lblAraPa.TabIndex = 3
         Me.lblAraPa.Text = ""
         Me.lblAraPa.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        '_Label4_0
+        '
+        Me._Label4_0.BackColor = System.Drawing.SystemColors.Control
+        Me._Label4_0.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label4_0.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Label4_0.Location = New System.Drawing.Point(464, 20)
+        Me._Label4_0.Name = "_Label4_0"
+        Me._Label4_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label4_0.Size = New System.Drawing.Size(80, 17)
+        Me._Label4_0.TabIndex = 4
+        Me._Label4_0.Text = "店頭売上"
+        Me._Label4_0.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblUri
+        '
+        Me.lblUri.BackColor = System.Drawing.SystemColors.Window
+        Me.lblUri.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblUri.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblUri.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblUri.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblUri.Location = New System.Drawing.Point(548, 20)
+        Me.lblUri.Name = "lblUri"
+        Me.lblUri.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblUri.Size = New System.Drawing.Size(120, 20)
+        Me.lblUri.TabIndex = 5
+        Me.lblUri.Text = "\0"
+        Me.lblUri.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        '_Label4_1
+        '
+        Me._Label4_1.BackColor = System.Drawing.SystemColors.Control
+        Me._Label4_1.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label4_1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Label4_1.Location = New System.Drawing.Point(464, 44)
+        Me._Label4_1.Name = "_Label4_1"
+        Me._Label4_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label4_1.Size = New System.Drawing.Size(80, 17)
+        Me._Label4_1.TabIndex = 6
+        Me._Label4_1.Text = "配達売上"
+        Me._Label4_1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblHai
+        '
+        Me.lblHai.BackColor = System.Drawing.SystemColors.Window
+        Me.lblHai.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblHai.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblHai.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblHai.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblHai.Location = New System.Drawing.Point(548, 44)
+        Me.lblHai.Name = "lblHai"
+        Me.lblHai.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblHai.Size = New System.Drawing.Size(120, 20)
+        Me.lblHai.TabIndex = 7
+        Me.lblHai.Text = "\0"
+        Me.lblHai.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        '_Label4_2
+        '
+        Me._Label4_2.BackColor = System.Drawing.SystemColors.Control
+        Me._Label4_2.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label4_2.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Label4_2.Location = New System.Drawing.Point(464, 68)
+        Me._Label4_2.Name = "_Label4_2"
+        Me._Label4_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label4_2.Size = New System.Drawing.Size(80, 17)
+        Me._Label4_2.TabIndex = 8
+        Me._Label4_2.Text = "売上合計"
+        Me._Label4_2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblUriTotal
+        '
+        Me.lblUriTotal.BackColor = System.Drawing.SystemColors.Window
+        Me.lblUriTotal.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblUriTotal.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblUriTotal.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblUriTotal.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblUriTotal.Location = New System.Drawing.Point(548, 68)
+        Me.lblUriTotal.Name = "lblUriTotal"
+        Me.lblUriTotal.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblUriTotal.Size = New System.Drawing.Size(120, 20)
+        Me.lblUriTotal.TabIndex = 9
+        Me.lblUriTotal.Text = "\0"
+        Me.lblUriTotal.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'frmOutTotal
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
-        Me.ClientSize = New System.Drawing.Size(880, 604)
+        Me.ClientSize = New System.Drawing.Size(696, 484)
         Me.Controls.Add(Me._Label1_0)
         Me.Controls.Add(Me.dtpStart)
         Me.Controls.Add(Me._Label1_1)
