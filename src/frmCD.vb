@@ -20,7 +20,6 @@ Friend Class frmCD
 		Dim strMsg As String
 
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-		Me.Refresh()
 
 		strMsg = "レシートプリンタとの接続に失敗しました。" & vbNewLine & _
 				 "物理デバイス名が[DeliPR]に設定されているか確認して下さい。"
