@@ -22,7 +22,7 @@ Friend Class frmLicense
 		pstrKey = txtKey.Text
 		SaveSetting(MY_APPNAME, "PROKEY", "USER", pstrKey)
 		
-		Me.Dispose()
+		Me.Close()
 	End Sub
 	
 	Private Sub txtKey_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtKey.TextChanged
@@ -32,5 +32,11 @@ Friend Class frmLicense
 		Else
 			cmdOK.Enabled = True
 		End If
+	End Sub
+
+	' Mono leaves the calling window disabled when a dialog disposes itself inside ShowDialog, so
+	' the dialog is closed first and disposed here; the next opening starts empty.
+	Private Sub frmLicense_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+		Me.Dispose()
 	End Sub
 End Class

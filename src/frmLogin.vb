@@ -8,8 +8,7 @@ Friend Class frmLogin
 	Inherits System.Windows.Forms.Form
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
-		' 入力したパスワードを次回に残さない
-		Me.Dispose()
+		Me.Close()
 	End Sub
 	
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
@@ -24,6 +23,12 @@ Friend Class frmLogin
 		
 		blnRootLogin = True
 		
+		Me.Close()
+	End Sub
+
+	' Mono leaves the calling window disabled when a dialog disposes itself inside ShowDialog, so
+	' the dialog is closed first and disposed here; the next opening starts empty.
+	Private Sub frmLogin_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 		Me.Dispose()
 	End Sub
 End Class

@@ -39,7 +39,7 @@ Friend Class frmStaffName
 		frmStaffSet._cmdSave_0.Enabled = True
 		frmStaffSet._cmdSave_1.Enabled = True
 		
-		Me.Dispose()
+		Me.Close()
 	End Sub
 	
 	Private Sub frmStaffName_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
@@ -64,5 +64,11 @@ Friend Class frmStaffName
 		Else
 			cmdOK.Enabled = True
 		End If
+	End Sub
+
+	' Mono leaves the calling window disabled when a dialog disposes itself inside ShowDialog, so
+	' the dialog is closed first and disposed here; the next opening starts empty.
+	Private Sub frmStaffName_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+		Me.Dispose()
 	End Sub
 End Class

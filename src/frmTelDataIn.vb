@@ -181,6 +181,12 @@ NextData:
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        Me.Close()
+    End Sub
+
+    ' Mono leaves the calling window disabled when a dialog disposes itself inside ShowDialog, so
+    ' the dialog is closed first and disposed here; the next opening starts empty.
+    Private Sub frmTelDataIn_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
     End Sub
 
