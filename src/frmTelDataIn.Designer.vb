@@ -106,7 +106,7 @@ Partial Class frmTelDataIn
         Me.Label6.Location = New System.Drawing.Point(8, 56)
         Me.Label6.Name = "Label6"
         Me.Label6.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label6.Size = New System.Drawing.Size(345, 17)
+        Me.Label6.Size = New System.Drawing.Size(505, 17)
         Me.Label6.TabIndex = 20
         Me.Label6.Text = "１．インポートしたい電話帳データ（CSV形式）を指定してください。"
         '
