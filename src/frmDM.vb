@@ -112,8 +112,60 @@ Partial Friend Class frmDM
 
     End Sub
 
-    ' SCAFFOLD: written by the direct-mail work
+    ''' <summary>
+    ''' Unbinds the grid and puts back its fixed columns, so it can be called again before every
+    ''' new list. dgvList's column 1 and dgvID's column 0 hold the customer ID, which the buttons
+    ''' and the label layouts read by index; dgvRireki's hidden column 0 holds the DMID.
+    ''' </summary>
     Sub init_dgv(ByVal pControl As DataGridView)
+        With pControl
+            .DataSource = Nothing
+            .Columns.Clear()
+            .AllowUserToAddRows = False
+            .AllowUserToDeleteRows = False
+            .AllowUserToResizeRows = False
+            .MultiSelect = False
+            .ReadOnly = True
+            .RowHeadersVisible = False
+            .SelectionMode = DataGridViewSelectionMode.FullRowSelect
+        End With
+
+        Select Case pControl.Name
+            Case "dgvList"
+                '抽出顧客リスト（cmdPic_Click の CustData の列名に合わせる）
+                AddColumn(pControl, "Ranking", "順位", 46, DataGridViewContentAlignment.MiddleRight)
+                AddColumn(pControl, "ID", "ID", 46, DataGridViewContentAlignment.MiddleCenter)
+                AddColumn(pControl, "NameKana", "氏名", 120, DataGridViewContentAlignment.MiddleLeft)
+                AddColumn(pControl, "FirstDay", "初回利用日", 80, DataGridViewContentAlignment.MiddleCenter)
+                AddColumn(pControl, "LastDay", "最終利用日", 80, DataGridViewContentAlignment.MiddleCenter)
+                AddColumn(pControl, "Num", "利用回数", 64, DataGridViewContentAlignment.MiddleRight)
+                AddColumn(pControl, "Rank1", "ランク", 46, DataGridViewContentAlignment.MiddleCenter)
+                AddColumn(pControl, "Uri", "利用総額", 80, DataGridViewContentAlignment.MiddleRight)
+
+            Case "dgvRireki"
+                'DM発行履歴（KEYカラムはDMID:見えなくする）
+                AddColumn(pControl, "COL0", "KEY", 5, DataGridViewContentAlignment.MiddleCenter)
+                AddColumn(pControl, "COL1", "DM発行日", 127, DataGridViewContentAlignment.MiddleLeft)
+                AddColumn(pControl, "COL2", "目的", 100, DataGridViewContentAlignment.MiddleLeft)
+                AddColumn(pControl, "COL3", "手段", 70, DataGridViewContentAlignment.MiddleLeft)
+                AddColumn(pControl, "COL4", "件数", 50, DataGridViewContentAlignment.MiddleRight)
+                AddColumn(pControl, "COL5", "条件", 240, DataGridViewContentAlignment.MiddleLeft)
+                pControl.Columns(0).Visible = False
+
+            Case "dgvID"
+                '対象顧客ID
+                AddColumn(pControl, "ID", "ID", 58, DataGridViewContentAlignment.MiddleCenter)
+        End Select
+    End Sub
+
+    Private Sub AddColumn(ByVal pControl As DataGridView, ByVal pProperty As String, ByVal pHeader As String, ByVal pWidth As Integer, ByVal pAlign As DataGridViewContentAlignment)
+        Dim MyColumn As New DataGridViewTextBoxColumn
+        MyColumn.DataPropertyName = pProperty
+        MyColumn.Name = pHeader
+        MyColumn.Width = pWidth
+        MyColumn.HeaderCell.Style.Alignment = pAlign
+        MyColumn.DefaultCellStyle.Alignment = pAlign
+        pControl.Columns.Add(MyColumn)
     End Sub
 
 End Class
