@@ -112,19 +112,25 @@ Public Class DMTests
                        Assert.Equal("2", f.lblNum.Text)
                        Assert.True(f.cmdMail.Enabled)
                    End Sub)
+            ' 送信設定 on the mail screen: the local SMTP server, no authentication
+            UI.WhenShown(Of deli.frmDMSMTP)(Sub(s)
+                                                s.txtSMTP.Text = "127.0.0.1"
+                                                s.txtPort.Text = CStr(SMTP_PORT)
+                                                s._cmdOk_0.PerformClick()
+                                            End Sub)
+            ' Xvfb has no window manager to activate the history dialog, so its Activated (which
+            ' turns mail mode on) is raised as activation raises it
+            UI.WhenShown(Of deli.frmDMRireki)(Sub(r)
+                                                  GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(r, New Object() {EventArgs.Empty})
+                                                  r.cmdGo.PerformClick()
+                                              End Sub)
             UI.WhenShown(Of deli.frmDMMail)(Sub(m)
-                                                UI.WhenShown(Of deli.frmDMSMTP)(Sub(s)
-                                                                                    s.txtSMTP.Text = "127.0.0.1"
-                                                                                    s.txtPort.Text = CStr(SMTP_PORT)
-                                                                                    s._cmdOk_0.PerformClick()
-                                                                                End Sub)
                                                 m.cmdSMTP.PerformClick()
                                                 m.txtKen.Text = "秋の感謝セール"
                                                 m.txtHon.Text = "いつもありがとうございます。" & vbCrLf & "全品10%引き"
                                                 ' send (OK), then record the mailing in the DM history (Yes)
                                                 UI.Answers.Enqueue(DialogResult.OK)
                                                 UI.Answers.Enqueue(DialogResult.Yes)
-                                                UI.WhenShown(Of deli.frmDMRireki)(Sub(r) r.cmdGo.PerformClick())
                                                 m.cmdGo.PerformClick()
                                             End Sub)
             UI.Messages.Clear()
