@@ -145,7 +145,7 @@ Partial Friend Class frmDM
             Case "dgvRireki"
                 'DM発行履歴（KEYカラムはDMID:見えなくする）
                 AddColumn(pControl, "COL0", "KEY", 5, DataGridViewContentAlignment.MiddleCenter)
-                AddColumn(pControl, "COL1", "DM発行日", 127, DataGridViewContentAlignment.MiddleLeft)
+                AddColumn(pControl, "COL1", "DM発行日", 150, DataGridViewContentAlignment.MiddleLeft)
                 AddColumn(pControl, "COL2", "目的", 100, DataGridViewContentAlignment.MiddleLeft)
                 AddColumn(pControl, "COL3", "手段", 70, DataGridViewContentAlignment.MiddleLeft)
                 AddColumn(pControl, "COL4", "件数", 50, DataGridViewContentAlignment.MiddleRight)

@@ -195,7 +195,7 @@ Friend Class frmDMMail
 			If pRS.HasRows = True Then
 				While (pRS.Read())
 					count = count + 1
-					cboSan.Items.Add(pRS.Item("DMID") & "：" & Format(pRS.Item("Date"), "yyyy/MM/dd HH:mm（aaaa） ") & pRS.Item("Ken"))
+					cboSan.Items.Add(pRS.Item("DMID") & "：" & Format(pRS.Item("Date"), "yyyy/MM/dd HH:mm（dddd） ") & pRS.Item("Ken"))
 					' The check runs after Add, so the list holds at most 51 past campaigns,
 					' newest first.
 					If count > 50 Then Exit While

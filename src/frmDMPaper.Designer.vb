@@ -93,13 +93,12 @@ Partial Class frmDMPaper
         Me.udnUp.Maximum = New Decimal(New Integer() {200, 0, 0, 0})
         Me.udnUp.Minimum = New Decimal(New Integer() {0, 0, 0, 0})
         Me.udnUp.Name = "udnUp"
-        Me.udnUp.Size = New System.Drawing.Size(73, 19)
+        Me.udnUp.Size = New System.Drawing.Size(81, 19)
         Me.udnUp.TabIndex = 1
-        Me.udnUp.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         '_Label2_0
         '
-        Me._Label2_0.Location = New System.Drawing.Point(200, 43)
+        Me._Label2_0.Location = New System.Drawing.Point(208, 43)
         Me._Label2_0.Name = "_Label2_0"
         Me._Label2_0.Size = New System.Drawing.Size(33, 17)
         Me._Label2_0.TabIndex = 2
@@ -122,13 +121,12 @@ Partial Class frmDMPaper
         Me.udnLeft.Maximum = New Decimal(New Integer() {200, 0, 0, 0})
         Me.udnLeft.Minimum = New Decimal(New Integer() {0, 0, 0, 0})
         Me.udnLeft.Name = "udnLeft"
-        Me.udnLeft.Size = New System.Drawing.Size(73, 19)
+        Me.udnLeft.Size = New System.Drawing.Size(81, 19)
         Me.udnLeft.TabIndex = 4
-        Me.udnLeft.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         '_Label2_1
         '
-        Me._Label2_1.Location = New System.Drawing.Point(200, 71)
+        Me._Label2_1.Location = New System.Drawing.Point(208, 71)
         Me._Label2_1.Name = "_Label2_1"
         Me._Label2_1.Size = New System.Drawing.Size(33, 17)
         Me._Label2_1.TabIndex = 5
@@ -151,13 +149,12 @@ Partial Class frmDMPaper
         Me.udnWidth.Maximum = New Decimal(New Integer() {200, 0, 0, 0})
         Me.udnWidth.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.udnWidth.Name = "udnWidth"
-        Me.udnWidth.Size = New System.Drawing.Size(73, 19)
+        Me.udnWidth.Size = New System.Drawing.Size(81, 19)
         Me.udnWidth.TabIndex = 7
-        Me.udnWidth.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         '_Label2_2
         '
-        Me._Label2_2.Location = New System.Drawing.Point(200, 99)
+        Me._Label2_2.Location = New System.Drawing.Point(208, 99)
         Me._Label2_2.Name = "_Label2_2"
         Me._Label2_2.Size = New System.Drawing.Size(33, 17)
         Me._Label2_2.TabIndex = 8
@@ -180,13 +177,12 @@ Partial Class frmDMPaper
         Me.udnHeight.Maximum = New Decimal(New Integer() {200, 0, 0, 0})
         Me.udnHeight.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.udnHeight.Name = "udnHeight"
-        Me.udnHeight.Size = New System.Drawing.Size(73, 19)
+        Me.udnHeight.Size = New System.Drawing.Size(81, 19)
         Me.udnHeight.TabIndex = 10
-        Me.udnHeight.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         '_Label2_3
         '
-        Me._Label2_3.Location = New System.Drawing.Point(200, 127)
+        Me._Label2_3.Location = New System.Drawing.Point(208, 127)
         Me._Label2_3.Name = "_Label2_3"
         Me._Label2_3.Size = New System.Drawing.Size(33, 17)
         Me._Label2_3.TabIndex = 11
@@ -209,13 +205,12 @@ Partial Class frmDMPaper
         Me.udnTate.Maximum = New Decimal(New Integer() {30, 0, 0, 0})
         Me.udnTate.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.udnTate.Name = "udnTate"
-        Me.udnTate.Size = New System.Drawing.Size(73, 19)
+        Me.udnTate.Size = New System.Drawing.Size(81, 19)
         Me.udnTate.TabIndex = 13
-        Me.udnTate.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         '_Label2_4
         '
-        Me._Label2_4.Location = New System.Drawing.Point(200, 155)
+        Me._Label2_4.Location = New System.Drawing.Point(208, 155)
         Me._Label2_4.Name = "_Label2_4"
         Me._Label2_4.Size = New System.Drawing.Size(33, 17)
         Me._Label2_4.TabIndex = 14
