@@ -72,12 +72,24 @@ Public Module UI
         Return False
     End Function
 
+    ' A form counts as answered until it is hidden, so a dialog shown again is answered again
+    Private Sub MarkHandled(ByVal f As Form)
+        mHandled.Add(f)
+        Dim hidden As EventHandler = Nothing
+        hidden = Sub()
+                     If f.Visible Then Return
+                     mHandled.Remove(f)
+                     RemoveHandler f.VisibleChanged, hidden
+                 End Sub
+        AddHandler f.VisibleChanged, hidden
+    End Sub
+
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
         mHandled.RemoveAll(Function(x) x.IsDisposed OrElse Not x.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Visible OrElse mHandled.Contains(f) Then Continue For
             If f.GetType().Name.Contains("MessageBox") Then
-                mHandled.Add(f)
+                MarkHandled(f)
                 Messages.Add(MessageText(f))
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
                 Continue For
@@ -93,7 +105,7 @@ Public Module UI
                 Next
             End SyncLock
             If handler IsNot Nothing Then
-                mHandled.Add(f)
+                MarkHandled(f)
                 ' posted, so that a modal window the handler opens finds the timer free
                 Dim target = f
                 mHost.BeginInvoke(Sub() handler(target))
