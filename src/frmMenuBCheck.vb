@@ -30,10 +30,10 @@ Friend Class frmMenuBCheck
 	End Sub
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
-		Dispose()
+		Close()
 	End Sub
 	
-	Private Sub frmMenuBCheck_Activated(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Activated
+	Private Sub frmMenuBCheck_Activated(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Shown
         Dim TabNo As Short
 
         ' Data is looked up by the board's selected tab, so both handlers must see the same tab.
@@ -132,7 +132,7 @@ Friend Class frmMenuBCheck
 			Next No
 		End If
 		
-		Dispose()
+		Close()
 		
 	End Sub
 	

@@ -183,11 +183,11 @@ Friend Class frmMenuBoard
             With MenuBKariData(TabNo, i)
                 If .Name = "00000" Then
                     _cmdMenu(i).Text = vbNullString
-                    _cmdMenu(i).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                    _cmdMenu(i).BackColor = System.Drawing.Color.FromKnownColor(KnownColor.Control)
                 Else
                     _cmdMenu(i).Text = .View
                     If .Color = 0 Then
-                        _cmdMenu(i).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                        _cmdMenu(i).BackColor = System.Drawing.Color.FromKnownColor(KnownColor.Control)
                     Else
                         _cmdMenu(i).BackColor = System.Drawing.ColorTranslator.FromOle(CInt(.Color))
                     End If
@@ -243,6 +243,8 @@ Friend Class frmMenuBoard
         Dim TabNo As Short
         Dim asField As String()
         Dim blnSet As Boolean
+        Dim i As Short
+        Dim Mae(120) As MenuBTable
 
         TabNo = tabM.SelectedIndex
 
@@ -262,11 +264,15 @@ Friend Class frmMenuBoard
             Exit Sub
         End If
 
-        'ボタンの表示名・色・削除・行の入れ替え
+        'ボタンの表示名・色・削除・行の入れ替え。OK とｷｬﾝｾﾙはどちらも閉じるだけなので、変更は内容で見る
+        For i = 1 To 120
+            Mae(i) = MenuBKariData(TabNo, i)
+        Next i
         frmMenuBCheck.Tag = CStr(Index)
-        If frmMenuBCheck.ShowDialog() <> System.Windows.Forms.DialogResult.Cancel Then
-            blnSet = True
-        End If
+        frmMenuBCheck.ShowDialog()
+        For i = 1 To 120
+            If Not Mae(i).Equals(MenuBKariData(TabNo, i)) Then blnSet = True
+        Next i
 
         Call Board_View()
         If blnSet Then
