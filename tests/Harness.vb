@@ -35,17 +35,35 @@ Public Module UI
         ready.WaitOne()
     End Sub
 
-    ''' <summary>Runs the action on the UI thread and rethrows what it throws.</summary>
+    Private mStuck As Boolean
+    Private mStuckForms As New List(Of String)
+
+    ''' <summary>
+    ''' Runs the action on the UI thread and rethrows what it throws. An action still running after
+    ''' two minutes is waiting on a window nobody answers: those windows are closed, and the test
+    ''' fails naming them, so the tests after it can run.
+    ''' </summary>
     Public Sub Run(ByVal action As Action)
         EnsureThread()
         Dim err As ExceptionDispatchInfo = Nothing
-        mHost.Invoke(Sub()
-                         Try
-                             action()
-                         Catch ex As Exception
-                             err = ExceptionDispatchInfo.Capture(ex)
-                         End Try
-                     End Sub)
+        Dim done As New ManualResetEvent(False)
+        mHost.BeginInvoke(Sub()
+                              Try
+                                  action()
+                              Catch ex As Exception
+                                  err = ExceptionDispatchInfo.Capture(ex)
+                              Finally
+                                  done.Set()
+                              End Try
+                          End Sub)
+        If Not done.WaitOne(120000) Then
+            mStuck = True
+            done.WaitOne()
+            mStuck = False
+            Dim names = String.Join(", ", mStuckForms)
+            mStuckForms.Clear()
+            Throw New TimeoutException("no answer from: " & names)
+        End If
         If err IsNot Nothing Then err.Throw()
     End Sub
 
@@ -86,6 +104,15 @@ Public Module UI
 
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
         mHandled.RemoveAll(Function(x) x.IsDisposed OrElse Not x.Visible)
+        If mStuck Then
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                If f.Visible AndAlso f.Modal Then
+                    mStuckForms.Add(f.GetType().Name & " " & f.Text)
+                    f.DialogResult = DialogResult.Cancel
+                End If
+            Next
+            Return
+        End If
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Visible OrElse mHandled.Contains(f) Then Continue For
             If f.GetType().Name.Contains("MessageBox") Then

@@ -27,11 +27,11 @@ for i in $(seq 1 50); do (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null && break; 
 cd tests/bin/Debug/net48
 # Mono keeps the runner alive after the last test (a thread of the X11 driver), so it is ended
 # once it has written its results.
-xvfb-run -a -s "-screen 0 1280x1024x24" timeout 2400 mono xunit.console.exe deli.Tests.dll -noshadow -noappdomain -parallel none -xml "$work/results.xml" "$@" &
+xvfb-run -a -s "-screen 0 1280x1024x24" timeout 2400 mono xunit.console.exe deli.Tests.dll -noshadow -noappdomain -parallel none -verbose -xml "$work/results.xml" "$@" &
 runner=$!
 while kill -0 $runner 2>/dev/null && [ ! -s "$work/results.xml" ]; do sleep 1; done
 sleep 3
-pkill -P $runner 2>/dev/null; pkill -f "xunit.console.exe deli.Tests.dll -noshadow -noappdomain -parallel none -xml $work" 2>/dev/null
+pkill -P $runner 2>/dev/null; pkill -f "xunit.console.exe deli.Tests.dll -noshadow -noappdomain -parallel none -verbose -xml $work" 2>/dev/null
 wait $runner 2>/dev/null
 cd "$root"
 kill $sql 2>/dev/null
