@@ -634,7 +634,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_1.Location = New System.Drawing.Point(3, 3)
         Me._cmdMenu_1.Name = "_cmdMenu_1"
         Me._cmdMenu_1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_1.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_1.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_1.TabIndex = 0
         Me._cmdMenu_1.Tag = "1"
         Me._cmdMenu_1.UseVisualStyleBackColor = False
@@ -648,7 +648,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_2.Location = New System.Drawing.Point(87, 3)
         Me._cmdMenu_2.Name = "_cmdMenu_2"
         Me._cmdMenu_2.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_2.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_2.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_2.TabIndex = 1
         Me._cmdMenu_2.Tag = "2"
         Me._cmdMenu_2.UseVisualStyleBackColor = False
@@ -662,7 +662,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_3.Location = New System.Drawing.Point(132, 3)
         Me._cmdMenu_3.Name = "_cmdMenu_3"
         Me._cmdMenu_3.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_3.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_3.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_3.TabIndex = 2
         Me._cmdMenu_3.Tag = "3"
         Me._cmdMenu_3.UseVisualStyleBackColor = False
@@ -676,7 +676,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_4.Location = New System.Drawing.Point(177, 3)
         Me._cmdMenu_4.Name = "_cmdMenu_4"
         Me._cmdMenu_4.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_4.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_4.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_4.TabIndex = 3
         Me._cmdMenu_4.Tag = "4"
         Me._cmdMenu_4.UseVisualStyleBackColor = False
@@ -690,7 +690,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_5.Location = New System.Drawing.Point(222, 3)
         Me._cmdMenu_5.Name = "_cmdMenu_5"
         Me._cmdMenu_5.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_5.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_5.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_5.TabIndex = 4
         Me._cmdMenu_5.Tag = "5"
         Me._cmdMenu_5.UseVisualStyleBackColor = False
@@ -704,7 +704,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_6.Location = New System.Drawing.Point(3, 25)
         Me._cmdMenu_6.Name = "_cmdMenu_6"
         Me._cmdMenu_6.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_6.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_6.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_6.TabIndex = 5
         Me._cmdMenu_6.Tag = "6"
         Me._cmdMenu_6.UseVisualStyleBackColor = False
@@ -718,7 +718,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_7.Location = New System.Drawing.Point(87, 25)
         Me._cmdMenu_7.Name = "_cmdMenu_7"
         Me._cmdMenu_7.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_7.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_7.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_7.TabIndex = 6
         Me._cmdMenu_7.Tag = "7"
         Me._cmdMenu_7.UseVisualStyleBackColor = False
@@ -732,7 +732,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_8.Location = New System.Drawing.Point(132, 25)
         Me._cmdMenu_8.Name = "_cmdMenu_8"
         Me._cmdMenu_8.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_8.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_8.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_8.TabIndex = 7
         Me._cmdMenu_8.Tag = "8"
         Me._cmdMenu_8.UseVisualStyleBackColor = False
@@ -746,7 +746,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_9.Location = New System.Drawing.Point(177, 25)
         Me._cmdMenu_9.Name = "_cmdMenu_9"
         Me._cmdMenu_9.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_9.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_9.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_9.TabIndex = 8
         Me._cmdMenu_9.Tag = "9"
         Me._cmdMenu_9.UseVisualStyleBackColor = False
@@ -760,7 +760,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_10.Location = New System.Drawing.Point(222, 25)
         Me._cmdMenu_10.Name = "_cmdMenu_10"
         Me._cmdMenu_10.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_10.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_10.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_10.TabIndex = 9
         Me._cmdMenu_10.Tag = "10"
         Me._cmdMenu_10.UseVisualStyleBackColor = False
@@ -774,7 +774,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_11.Location = New System.Drawing.Point(3, 47)
         Me._cmdMenu_11.Name = "_cmdMenu_11"
         Me._cmdMenu_11.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_11.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_11.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_11.TabIndex = 10
         Me._cmdMenu_11.Tag = "11"
         Me._cmdMenu_11.UseVisualStyleBackColor = False
@@ -788,7 +788,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_12.Location = New System.Drawing.Point(87, 47)
         Me._cmdMenu_12.Name = "_cmdMenu_12"
         Me._cmdMenu_12.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_12.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_12.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_12.TabIndex = 11
         Me._cmdMenu_12.Tag = "12"
         Me._cmdMenu_12.UseVisualStyleBackColor = False
@@ -802,7 +802,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_13.Location = New System.Drawing.Point(132, 47)
         Me._cmdMenu_13.Name = "_cmdMenu_13"
         Me._cmdMenu_13.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_13.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_13.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_13.TabIndex = 12
         Me._cmdMenu_13.Tag = "13"
         Me._cmdMenu_13.UseVisualStyleBackColor = False
@@ -816,7 +816,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_14.Location = New System.Drawing.Point(177, 47)
         Me._cmdMenu_14.Name = "_cmdMenu_14"
         Me._cmdMenu_14.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_14.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_14.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_14.TabIndex = 13
         Me._cmdMenu_14.Tag = "14"
         Me._cmdMenu_14.UseVisualStyleBackColor = False
@@ -830,7 +830,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_15.Location = New System.Drawing.Point(222, 47)
         Me._cmdMenu_15.Name = "_cmdMenu_15"
         Me._cmdMenu_15.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_15.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_15.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_15.TabIndex = 14
         Me._cmdMenu_15.Tag = "15"
         Me._cmdMenu_15.UseVisualStyleBackColor = False
@@ -844,7 +844,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_16.Location = New System.Drawing.Point(3, 69)
         Me._cmdMenu_16.Name = "_cmdMenu_16"
         Me._cmdMenu_16.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_16.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_16.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_16.TabIndex = 15
         Me._cmdMenu_16.Tag = "16"
         Me._cmdMenu_16.UseVisualStyleBackColor = False
@@ -858,7 +858,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_17.Location = New System.Drawing.Point(87, 69)
         Me._cmdMenu_17.Name = "_cmdMenu_17"
         Me._cmdMenu_17.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_17.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_17.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_17.TabIndex = 16
         Me._cmdMenu_17.Tag = "17"
         Me._cmdMenu_17.UseVisualStyleBackColor = False
@@ -872,7 +872,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_18.Location = New System.Drawing.Point(132, 69)
         Me._cmdMenu_18.Name = "_cmdMenu_18"
         Me._cmdMenu_18.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_18.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_18.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_18.TabIndex = 17
         Me._cmdMenu_18.Tag = "18"
         Me._cmdMenu_18.UseVisualStyleBackColor = False
@@ -886,7 +886,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_19.Location = New System.Drawing.Point(177, 69)
         Me._cmdMenu_19.Name = "_cmdMenu_19"
         Me._cmdMenu_19.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_19.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_19.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_19.TabIndex = 18
         Me._cmdMenu_19.Tag = "19"
         Me._cmdMenu_19.UseVisualStyleBackColor = False
@@ -900,7 +900,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_20.Location = New System.Drawing.Point(222, 69)
         Me._cmdMenu_20.Name = "_cmdMenu_20"
         Me._cmdMenu_20.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_20.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_20.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_20.TabIndex = 19
         Me._cmdMenu_20.Tag = "20"
         Me._cmdMenu_20.UseVisualStyleBackColor = False
@@ -914,7 +914,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_21.Location = New System.Drawing.Point(3, 91)
         Me._cmdMenu_21.Name = "_cmdMenu_21"
         Me._cmdMenu_21.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_21.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_21.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_21.TabIndex = 20
         Me._cmdMenu_21.Tag = "21"
         Me._cmdMenu_21.UseVisualStyleBackColor = False
@@ -928,7 +928,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_22.Location = New System.Drawing.Point(87, 91)
         Me._cmdMenu_22.Name = "_cmdMenu_22"
         Me._cmdMenu_22.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_22.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_22.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_22.TabIndex = 21
         Me._cmdMenu_22.Tag = "22"
         Me._cmdMenu_22.UseVisualStyleBackColor = False
@@ -942,7 +942,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_23.Location = New System.Drawing.Point(132, 91)
         Me._cmdMenu_23.Name = "_cmdMenu_23"
         Me._cmdMenu_23.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_23.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_23.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_23.TabIndex = 22
         Me._cmdMenu_23.Tag = "23"
         Me._cmdMenu_23.UseVisualStyleBackColor = False
@@ -956,7 +956,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_24.Location = New System.Drawing.Point(177, 91)
         Me._cmdMenu_24.Name = "_cmdMenu_24"
         Me._cmdMenu_24.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_24.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_24.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_24.TabIndex = 23
         Me._cmdMenu_24.Tag = "24"
         Me._cmdMenu_24.UseVisualStyleBackColor = False
@@ -970,7 +970,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_25.Location = New System.Drawing.Point(222, 91)
         Me._cmdMenu_25.Name = "_cmdMenu_25"
         Me._cmdMenu_25.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_25.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_25.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_25.TabIndex = 24
         Me._cmdMenu_25.Tag = "25"
         Me._cmdMenu_25.UseVisualStyleBackColor = False
@@ -984,7 +984,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_26.Location = New System.Drawing.Point(3, 113)
         Me._cmdMenu_26.Name = "_cmdMenu_26"
         Me._cmdMenu_26.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_26.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_26.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_26.TabIndex = 25
         Me._cmdMenu_26.Tag = "26"
         Me._cmdMenu_26.UseVisualStyleBackColor = False
@@ -998,7 +998,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_27.Location = New System.Drawing.Point(87, 113)
         Me._cmdMenu_27.Name = "_cmdMenu_27"
         Me._cmdMenu_27.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_27.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_27.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_27.TabIndex = 26
         Me._cmdMenu_27.Tag = "27"
         Me._cmdMenu_27.UseVisualStyleBackColor = False
@@ -1012,7 +1012,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_28.Location = New System.Drawing.Point(132, 113)
         Me._cmdMenu_28.Name = "_cmdMenu_28"
         Me._cmdMenu_28.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_28.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_28.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_28.TabIndex = 27
         Me._cmdMenu_28.Tag = "28"
         Me._cmdMenu_28.UseVisualStyleBackColor = False
@@ -1026,7 +1026,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_29.Location = New System.Drawing.Point(177, 113)
         Me._cmdMenu_29.Name = "_cmdMenu_29"
         Me._cmdMenu_29.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_29.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_29.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_29.TabIndex = 28
         Me._cmdMenu_29.Tag = "29"
         Me._cmdMenu_29.UseVisualStyleBackColor = False
@@ -1040,7 +1040,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_30.Location = New System.Drawing.Point(222, 113)
         Me._cmdMenu_30.Name = "_cmdMenu_30"
         Me._cmdMenu_30.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_30.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_30.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_30.TabIndex = 29
         Me._cmdMenu_30.Tag = "30"
         Me._cmdMenu_30.UseVisualStyleBackColor = False
@@ -1054,7 +1054,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_31.Location = New System.Drawing.Point(3, 135)
         Me._cmdMenu_31.Name = "_cmdMenu_31"
         Me._cmdMenu_31.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_31.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_31.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_31.TabIndex = 30
         Me._cmdMenu_31.Tag = "31"
         Me._cmdMenu_31.UseVisualStyleBackColor = False
@@ -1068,7 +1068,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_32.Location = New System.Drawing.Point(87, 135)
         Me._cmdMenu_32.Name = "_cmdMenu_32"
         Me._cmdMenu_32.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_32.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_32.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_32.TabIndex = 31
         Me._cmdMenu_32.Tag = "32"
         Me._cmdMenu_32.UseVisualStyleBackColor = False
@@ -1082,7 +1082,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_33.Location = New System.Drawing.Point(132, 135)
         Me._cmdMenu_33.Name = "_cmdMenu_33"
         Me._cmdMenu_33.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_33.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_33.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_33.TabIndex = 32
         Me._cmdMenu_33.Tag = "33"
         Me._cmdMenu_33.UseVisualStyleBackColor = False
@@ -1096,7 +1096,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_34.Location = New System.Drawing.Point(177, 135)
         Me._cmdMenu_34.Name = "_cmdMenu_34"
         Me._cmdMenu_34.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_34.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_34.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_34.TabIndex = 33
         Me._cmdMenu_34.Tag = "34"
         Me._cmdMenu_34.UseVisualStyleBackColor = False
@@ -1110,7 +1110,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_35.Location = New System.Drawing.Point(222, 135)
         Me._cmdMenu_35.Name = "_cmdMenu_35"
         Me._cmdMenu_35.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_35.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_35.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_35.TabIndex = 34
         Me._cmdMenu_35.Tag = "35"
         Me._cmdMenu_35.UseVisualStyleBackColor = False
@@ -1124,7 +1124,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_36.Location = New System.Drawing.Point(3, 157)
         Me._cmdMenu_36.Name = "_cmdMenu_36"
         Me._cmdMenu_36.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_36.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_36.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_36.TabIndex = 35
         Me._cmdMenu_36.Tag = "36"
         Me._cmdMenu_36.UseVisualStyleBackColor = False
@@ -1138,7 +1138,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_37.Location = New System.Drawing.Point(87, 157)
         Me._cmdMenu_37.Name = "_cmdMenu_37"
         Me._cmdMenu_37.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_37.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_37.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_37.TabIndex = 36
         Me._cmdMenu_37.Tag = "37"
         Me._cmdMenu_37.UseVisualStyleBackColor = False
@@ -1152,7 +1152,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_38.Location = New System.Drawing.Point(132, 157)
         Me._cmdMenu_38.Name = "_cmdMenu_38"
         Me._cmdMenu_38.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_38.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_38.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_38.TabIndex = 37
         Me._cmdMenu_38.Tag = "38"
         Me._cmdMenu_38.UseVisualStyleBackColor = False
@@ -1166,7 +1166,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_39.Location = New System.Drawing.Point(177, 157)
         Me._cmdMenu_39.Name = "_cmdMenu_39"
         Me._cmdMenu_39.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_39.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_39.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_39.TabIndex = 38
         Me._cmdMenu_39.Tag = "39"
         Me._cmdMenu_39.UseVisualStyleBackColor = False
@@ -1180,7 +1180,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_40.Location = New System.Drawing.Point(222, 157)
         Me._cmdMenu_40.Name = "_cmdMenu_40"
         Me._cmdMenu_40.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_40.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_40.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_40.TabIndex = 39
         Me._cmdMenu_40.Tag = "40"
         Me._cmdMenu_40.UseVisualStyleBackColor = False
@@ -1194,7 +1194,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_41.Location = New System.Drawing.Point(3, 179)
         Me._cmdMenu_41.Name = "_cmdMenu_41"
         Me._cmdMenu_41.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_41.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_41.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_41.TabIndex = 40
         Me._cmdMenu_41.Tag = "41"
         Me._cmdMenu_41.UseVisualStyleBackColor = False
@@ -1208,7 +1208,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_42.Location = New System.Drawing.Point(87, 179)
         Me._cmdMenu_42.Name = "_cmdMenu_42"
         Me._cmdMenu_42.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_42.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_42.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_42.TabIndex = 41
         Me._cmdMenu_42.Tag = "42"
         Me._cmdMenu_42.UseVisualStyleBackColor = False
@@ -1222,7 +1222,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_43.Location = New System.Drawing.Point(132, 179)
         Me._cmdMenu_43.Name = "_cmdMenu_43"
         Me._cmdMenu_43.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_43.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_43.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_43.TabIndex = 42
         Me._cmdMenu_43.Tag = "43"
         Me._cmdMenu_43.UseVisualStyleBackColor = False
@@ -1236,7 +1236,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_44.Location = New System.Drawing.Point(177, 179)
         Me._cmdMenu_44.Name = "_cmdMenu_44"
         Me._cmdMenu_44.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_44.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_44.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_44.TabIndex = 43
         Me._cmdMenu_44.Tag = "44"
         Me._cmdMenu_44.UseVisualStyleBackColor = False
@@ -1250,7 +1250,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_45.Location = New System.Drawing.Point(222, 179)
         Me._cmdMenu_45.Name = "_cmdMenu_45"
         Me._cmdMenu_45.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_45.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_45.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_45.TabIndex = 44
         Me._cmdMenu_45.Tag = "45"
         Me._cmdMenu_45.UseVisualStyleBackColor = False
@@ -1264,7 +1264,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_46.Location = New System.Drawing.Point(3, 201)
         Me._cmdMenu_46.Name = "_cmdMenu_46"
         Me._cmdMenu_46.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_46.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_46.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_46.TabIndex = 45
         Me._cmdMenu_46.Tag = "46"
         Me._cmdMenu_46.UseVisualStyleBackColor = False
@@ -1278,7 +1278,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_47.Location = New System.Drawing.Point(87, 201)
         Me._cmdMenu_47.Name = "_cmdMenu_47"
         Me._cmdMenu_47.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_47.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_47.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_47.TabIndex = 46
         Me._cmdMenu_47.Tag = "47"
         Me._cmdMenu_47.UseVisualStyleBackColor = False
@@ -1292,7 +1292,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_48.Location = New System.Drawing.Point(132, 201)
         Me._cmdMenu_48.Name = "_cmdMenu_48"
         Me._cmdMenu_48.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_48.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_48.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_48.TabIndex = 47
         Me._cmdMenu_48.Tag = "48"
         Me._cmdMenu_48.UseVisualStyleBackColor = False
@@ -1306,7 +1306,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_49.Location = New System.Drawing.Point(177, 201)
         Me._cmdMenu_49.Name = "_cmdMenu_49"
         Me._cmdMenu_49.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_49.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_49.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_49.TabIndex = 48
         Me._cmdMenu_49.Tag = "49"
         Me._cmdMenu_49.UseVisualStyleBackColor = False
@@ -1320,7 +1320,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_50.Location = New System.Drawing.Point(222, 201)
         Me._cmdMenu_50.Name = "_cmdMenu_50"
         Me._cmdMenu_50.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_50.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_50.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_50.TabIndex = 49
         Me._cmdMenu_50.Tag = "50"
         Me._cmdMenu_50.UseVisualStyleBackColor = False
@@ -1334,7 +1334,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_51.Location = New System.Drawing.Point(3, 223)
         Me._cmdMenu_51.Name = "_cmdMenu_51"
         Me._cmdMenu_51.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_51.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_51.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_51.TabIndex = 50
         Me._cmdMenu_51.Tag = "51"
         Me._cmdMenu_51.UseVisualStyleBackColor = False
@@ -1348,7 +1348,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_52.Location = New System.Drawing.Point(87, 223)
         Me._cmdMenu_52.Name = "_cmdMenu_52"
         Me._cmdMenu_52.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_52.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_52.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_52.TabIndex = 51
         Me._cmdMenu_52.Tag = "52"
         Me._cmdMenu_52.UseVisualStyleBackColor = False
@@ -1362,7 +1362,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_53.Location = New System.Drawing.Point(132, 223)
         Me._cmdMenu_53.Name = "_cmdMenu_53"
         Me._cmdMenu_53.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_53.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_53.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_53.TabIndex = 52
         Me._cmdMenu_53.Tag = "53"
         Me._cmdMenu_53.UseVisualStyleBackColor = False
@@ -1376,7 +1376,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_54.Location = New System.Drawing.Point(177, 223)
         Me._cmdMenu_54.Name = "_cmdMenu_54"
         Me._cmdMenu_54.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_54.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_54.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_54.TabIndex = 53
         Me._cmdMenu_54.Tag = "54"
         Me._cmdMenu_54.UseVisualStyleBackColor = False
@@ -1390,7 +1390,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_55.Location = New System.Drawing.Point(222, 223)
         Me._cmdMenu_55.Name = "_cmdMenu_55"
         Me._cmdMenu_55.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_55.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_55.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_55.TabIndex = 54
         Me._cmdMenu_55.Tag = "55"
         Me._cmdMenu_55.UseVisualStyleBackColor = False
@@ -1404,7 +1404,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_56.Location = New System.Drawing.Point(3, 245)
         Me._cmdMenu_56.Name = "_cmdMenu_56"
         Me._cmdMenu_56.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_56.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_56.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_56.TabIndex = 55
         Me._cmdMenu_56.Tag = "56"
         Me._cmdMenu_56.UseVisualStyleBackColor = False
@@ -1418,7 +1418,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_57.Location = New System.Drawing.Point(87, 245)
         Me._cmdMenu_57.Name = "_cmdMenu_57"
         Me._cmdMenu_57.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_57.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_57.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_57.TabIndex = 56
         Me._cmdMenu_57.Tag = "57"
         Me._cmdMenu_57.UseVisualStyleBackColor = False
@@ -1432,7 +1432,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_58.Location = New System.Drawing.Point(132, 245)
         Me._cmdMenu_58.Name = "_cmdMenu_58"
         Me._cmdMenu_58.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_58.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_58.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_58.TabIndex = 57
         Me._cmdMenu_58.Tag = "58"
         Me._cmdMenu_58.UseVisualStyleBackColor = False
@@ -1446,7 +1446,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_59.Location = New System.Drawing.Point(177, 245)
         Me._cmdMenu_59.Name = "_cmdMenu_59"
         Me._cmdMenu_59.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_59.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_59.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_59.TabIndex = 58
         Me._cmdMenu_59.Tag = "59"
         Me._cmdMenu_59.UseVisualStyleBackColor = False
@@ -1460,7 +1460,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_60.Location = New System.Drawing.Point(222, 245)
         Me._cmdMenu_60.Name = "_cmdMenu_60"
         Me._cmdMenu_60.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_60.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_60.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_60.TabIndex = 59
         Me._cmdMenu_60.Tag = "60"
         Me._cmdMenu_60.UseVisualStyleBackColor = False
@@ -1474,7 +1474,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_61.Location = New System.Drawing.Point(3, 267)
         Me._cmdMenu_61.Name = "_cmdMenu_61"
         Me._cmdMenu_61.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_61.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_61.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_61.TabIndex = 60
         Me._cmdMenu_61.Tag = "61"
         Me._cmdMenu_61.UseVisualStyleBackColor = False
@@ -1488,7 +1488,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_62.Location = New System.Drawing.Point(87, 267)
         Me._cmdMenu_62.Name = "_cmdMenu_62"
         Me._cmdMenu_62.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_62.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_62.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_62.TabIndex = 61
         Me._cmdMenu_62.Tag = "62"
         Me._cmdMenu_62.UseVisualStyleBackColor = False
@@ -1502,7 +1502,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_63.Location = New System.Drawing.Point(132, 267)
         Me._cmdMenu_63.Name = "_cmdMenu_63"
         Me._cmdMenu_63.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_63.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_63.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_63.TabIndex = 62
         Me._cmdMenu_63.Tag = "63"
         Me._cmdMenu_63.UseVisualStyleBackColor = False
@@ -1516,7 +1516,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_64.Location = New System.Drawing.Point(177, 267)
         Me._cmdMenu_64.Name = "_cmdMenu_64"
         Me._cmdMenu_64.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_64.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_64.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_64.TabIndex = 63
         Me._cmdMenu_64.Tag = "64"
         Me._cmdMenu_64.UseVisualStyleBackColor = False
@@ -1530,7 +1530,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_65.Location = New System.Drawing.Point(222, 267)
         Me._cmdMenu_65.Name = "_cmdMenu_65"
         Me._cmdMenu_65.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_65.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_65.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_65.TabIndex = 64
         Me._cmdMenu_65.Tag = "65"
         Me._cmdMenu_65.UseVisualStyleBackColor = False
@@ -1544,7 +1544,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_66.Location = New System.Drawing.Point(3, 289)
         Me._cmdMenu_66.Name = "_cmdMenu_66"
         Me._cmdMenu_66.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_66.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_66.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_66.TabIndex = 65
         Me._cmdMenu_66.Tag = "66"
         Me._cmdMenu_66.UseVisualStyleBackColor = False
@@ -1558,7 +1558,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_67.Location = New System.Drawing.Point(87, 289)
         Me._cmdMenu_67.Name = "_cmdMenu_67"
         Me._cmdMenu_67.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_67.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_67.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_67.TabIndex = 66
         Me._cmdMenu_67.Tag = "67"
         Me._cmdMenu_67.UseVisualStyleBackColor = False
@@ -1572,7 +1572,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_68.Location = New System.Drawing.Point(132, 289)
         Me._cmdMenu_68.Name = "_cmdMenu_68"
         Me._cmdMenu_68.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_68.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_68.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_68.TabIndex = 67
         Me._cmdMenu_68.Tag = "68"
         Me._cmdMenu_68.UseVisualStyleBackColor = False
@@ -1586,7 +1586,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_69.Location = New System.Drawing.Point(177, 289)
         Me._cmdMenu_69.Name = "_cmdMenu_69"
         Me._cmdMenu_69.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_69.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_69.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_69.TabIndex = 68
         Me._cmdMenu_69.Tag = "69"
         Me._cmdMenu_69.UseVisualStyleBackColor = False
@@ -1600,7 +1600,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_70.Location = New System.Drawing.Point(222, 289)
         Me._cmdMenu_70.Name = "_cmdMenu_70"
         Me._cmdMenu_70.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_70.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_70.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_70.TabIndex = 69
         Me._cmdMenu_70.Tag = "70"
         Me._cmdMenu_70.UseVisualStyleBackColor = False
@@ -1614,7 +1614,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_71.Location = New System.Drawing.Point(3, 311)
         Me._cmdMenu_71.Name = "_cmdMenu_71"
         Me._cmdMenu_71.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_71.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_71.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_71.TabIndex = 70
         Me._cmdMenu_71.Tag = "71"
         Me._cmdMenu_71.UseVisualStyleBackColor = False
@@ -1628,7 +1628,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_72.Location = New System.Drawing.Point(87, 311)
         Me._cmdMenu_72.Name = "_cmdMenu_72"
         Me._cmdMenu_72.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_72.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_72.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_72.TabIndex = 71
         Me._cmdMenu_72.Tag = "72"
         Me._cmdMenu_72.UseVisualStyleBackColor = False
@@ -1642,7 +1642,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_73.Location = New System.Drawing.Point(132, 311)
         Me._cmdMenu_73.Name = "_cmdMenu_73"
         Me._cmdMenu_73.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_73.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_73.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_73.TabIndex = 72
         Me._cmdMenu_73.Tag = "73"
         Me._cmdMenu_73.UseVisualStyleBackColor = False
@@ -1656,7 +1656,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_74.Location = New System.Drawing.Point(177, 311)
         Me._cmdMenu_74.Name = "_cmdMenu_74"
         Me._cmdMenu_74.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_74.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_74.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_74.TabIndex = 73
         Me._cmdMenu_74.Tag = "74"
         Me._cmdMenu_74.UseVisualStyleBackColor = False
@@ -1670,7 +1670,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_75.Location = New System.Drawing.Point(222, 311)
         Me._cmdMenu_75.Name = "_cmdMenu_75"
         Me._cmdMenu_75.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_75.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_75.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_75.TabIndex = 74
         Me._cmdMenu_75.Tag = "75"
         Me._cmdMenu_75.UseVisualStyleBackColor = False
@@ -1684,7 +1684,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_76.Location = New System.Drawing.Point(3, 333)
         Me._cmdMenu_76.Name = "_cmdMenu_76"
         Me._cmdMenu_76.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_76.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_76.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_76.TabIndex = 75
         Me._cmdMenu_76.Tag = "76"
         Me._cmdMenu_76.UseVisualStyleBackColor = False
@@ -1698,7 +1698,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_77.Location = New System.Drawing.Point(87, 333)
         Me._cmdMenu_77.Name = "_cmdMenu_77"
         Me._cmdMenu_77.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_77.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_77.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_77.TabIndex = 76
         Me._cmdMenu_77.Tag = "77"
         Me._cmdMenu_77.UseVisualStyleBackColor = False
@@ -1712,7 +1712,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_78.Location = New System.Drawing.Point(132, 333)
         Me._cmdMenu_78.Name = "_cmdMenu_78"
         Me._cmdMenu_78.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_78.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_78.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_78.TabIndex = 77
         Me._cmdMenu_78.Tag = "78"
         Me._cmdMenu_78.UseVisualStyleBackColor = False
@@ -1726,7 +1726,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_79.Location = New System.Drawing.Point(177, 333)
         Me._cmdMenu_79.Name = "_cmdMenu_79"
         Me._cmdMenu_79.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_79.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_79.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_79.TabIndex = 78
         Me._cmdMenu_79.Tag = "79"
         Me._cmdMenu_79.UseVisualStyleBackColor = False
@@ -1740,7 +1740,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_80.Location = New System.Drawing.Point(222, 333)
         Me._cmdMenu_80.Name = "_cmdMenu_80"
         Me._cmdMenu_80.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_80.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_80.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_80.TabIndex = 79
         Me._cmdMenu_80.Tag = "80"
         Me._cmdMenu_80.UseVisualStyleBackColor = False
@@ -1754,7 +1754,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_81.Location = New System.Drawing.Point(3, 355)
         Me._cmdMenu_81.Name = "_cmdMenu_81"
         Me._cmdMenu_81.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_81.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_81.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_81.TabIndex = 80
         Me._cmdMenu_81.Tag = "81"
         Me._cmdMenu_81.UseVisualStyleBackColor = False
@@ -1768,7 +1768,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_82.Location = New System.Drawing.Point(87, 355)
         Me._cmdMenu_82.Name = "_cmdMenu_82"
         Me._cmdMenu_82.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_82.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_82.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_82.TabIndex = 81
         Me._cmdMenu_82.Tag = "82"
         Me._cmdMenu_82.UseVisualStyleBackColor = False
@@ -1782,7 +1782,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_83.Location = New System.Drawing.Point(132, 355)
         Me._cmdMenu_83.Name = "_cmdMenu_83"
         Me._cmdMenu_83.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_83.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_83.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_83.TabIndex = 82
         Me._cmdMenu_83.Tag = "83"
         Me._cmdMenu_83.UseVisualStyleBackColor = False
@@ -1796,7 +1796,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_84.Location = New System.Drawing.Point(177, 355)
         Me._cmdMenu_84.Name = "_cmdMenu_84"
         Me._cmdMenu_84.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_84.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_84.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_84.TabIndex = 83
         Me._cmdMenu_84.Tag = "84"
         Me._cmdMenu_84.UseVisualStyleBackColor = False
@@ -1810,7 +1810,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_85.Location = New System.Drawing.Point(222, 355)
         Me._cmdMenu_85.Name = "_cmdMenu_85"
         Me._cmdMenu_85.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_85.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_85.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_85.TabIndex = 84
         Me._cmdMenu_85.Tag = "85"
         Me._cmdMenu_85.UseVisualStyleBackColor = False
@@ -1824,7 +1824,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_86.Location = New System.Drawing.Point(3, 377)
         Me._cmdMenu_86.Name = "_cmdMenu_86"
         Me._cmdMenu_86.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_86.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_86.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_86.TabIndex = 85
         Me._cmdMenu_86.Tag = "86"
         Me._cmdMenu_86.UseVisualStyleBackColor = False
@@ -1838,7 +1838,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_87.Location = New System.Drawing.Point(87, 377)
         Me._cmdMenu_87.Name = "_cmdMenu_87"
         Me._cmdMenu_87.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_87.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_87.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_87.TabIndex = 86
         Me._cmdMenu_87.Tag = "87"
         Me._cmdMenu_87.UseVisualStyleBackColor = False
@@ -1852,7 +1852,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_88.Location = New System.Drawing.Point(132, 377)
         Me._cmdMenu_88.Name = "_cmdMenu_88"
         Me._cmdMenu_88.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_88.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_88.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_88.TabIndex = 87
         Me._cmdMenu_88.Tag = "88"
         Me._cmdMenu_88.UseVisualStyleBackColor = False
@@ -1866,7 +1866,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_89.Location = New System.Drawing.Point(177, 377)
         Me._cmdMenu_89.Name = "_cmdMenu_89"
         Me._cmdMenu_89.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_89.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_89.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_89.TabIndex = 88
         Me._cmdMenu_89.Tag = "89"
         Me._cmdMenu_89.UseVisualStyleBackColor = False
@@ -1880,7 +1880,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_90.Location = New System.Drawing.Point(222, 377)
         Me._cmdMenu_90.Name = "_cmdMenu_90"
         Me._cmdMenu_90.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_90.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_90.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_90.TabIndex = 89
         Me._cmdMenu_90.Tag = "90"
         Me._cmdMenu_90.UseVisualStyleBackColor = False
@@ -1894,7 +1894,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_91.Location = New System.Drawing.Point(3, 399)
         Me._cmdMenu_91.Name = "_cmdMenu_91"
         Me._cmdMenu_91.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_91.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_91.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_91.TabIndex = 90
         Me._cmdMenu_91.Tag = "91"
         Me._cmdMenu_91.UseVisualStyleBackColor = False
@@ -1908,7 +1908,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_92.Location = New System.Drawing.Point(87, 399)
         Me._cmdMenu_92.Name = "_cmdMenu_92"
         Me._cmdMenu_92.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_92.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_92.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_92.TabIndex = 91
         Me._cmdMenu_92.Tag = "92"
         Me._cmdMenu_92.UseVisualStyleBackColor = False
@@ -1922,7 +1922,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_93.Location = New System.Drawing.Point(132, 399)
         Me._cmdMenu_93.Name = "_cmdMenu_93"
         Me._cmdMenu_93.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_93.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_93.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_93.TabIndex = 92
         Me._cmdMenu_93.Tag = "93"
         Me._cmdMenu_93.UseVisualStyleBackColor = False
@@ -1936,7 +1936,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_94.Location = New System.Drawing.Point(177, 399)
         Me._cmdMenu_94.Name = "_cmdMenu_94"
         Me._cmdMenu_94.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_94.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_94.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_94.TabIndex = 93
         Me._cmdMenu_94.Tag = "94"
         Me._cmdMenu_94.UseVisualStyleBackColor = False
@@ -1950,7 +1950,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_95.Location = New System.Drawing.Point(222, 399)
         Me._cmdMenu_95.Name = "_cmdMenu_95"
         Me._cmdMenu_95.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_95.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_95.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_95.TabIndex = 94
         Me._cmdMenu_95.Tag = "95"
         Me._cmdMenu_95.UseVisualStyleBackColor = False
@@ -1964,7 +1964,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_96.Location = New System.Drawing.Point(3, 421)
         Me._cmdMenu_96.Name = "_cmdMenu_96"
         Me._cmdMenu_96.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_96.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_96.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_96.TabIndex = 95
         Me._cmdMenu_96.Tag = "96"
         Me._cmdMenu_96.UseVisualStyleBackColor = False
@@ -1978,7 +1978,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_97.Location = New System.Drawing.Point(87, 421)
         Me._cmdMenu_97.Name = "_cmdMenu_97"
         Me._cmdMenu_97.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_97.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_97.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_97.TabIndex = 96
         Me._cmdMenu_97.Tag = "97"
         Me._cmdMenu_97.UseVisualStyleBackColor = False
@@ -1992,7 +1992,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_98.Location = New System.Drawing.Point(132, 421)
         Me._cmdMenu_98.Name = "_cmdMenu_98"
         Me._cmdMenu_98.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_98.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_98.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_98.TabIndex = 97
         Me._cmdMenu_98.Tag = "98"
         Me._cmdMenu_98.UseVisualStyleBackColor = False
@@ -2006,7 +2006,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_99.Location = New System.Drawing.Point(177, 421)
         Me._cmdMenu_99.Name = "_cmdMenu_99"
         Me._cmdMenu_99.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_99.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_99.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_99.TabIndex = 98
         Me._cmdMenu_99.Tag = "99"
         Me._cmdMenu_99.UseVisualStyleBackColor = False
@@ -2020,7 +2020,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_100.Location = New System.Drawing.Point(222, 421)
         Me._cmdMenu_100.Name = "_cmdMenu_100"
         Me._cmdMenu_100.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_100.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_100.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_100.TabIndex = 99
         Me._cmdMenu_100.Tag = "100"
         Me._cmdMenu_100.UseVisualStyleBackColor = False
@@ -2034,7 +2034,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_101.Location = New System.Drawing.Point(3, 443)
         Me._cmdMenu_101.Name = "_cmdMenu_101"
         Me._cmdMenu_101.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_101.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_101.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_101.TabIndex = 100
         Me._cmdMenu_101.Tag = "101"
         Me._cmdMenu_101.UseVisualStyleBackColor = False
@@ -2048,7 +2048,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_102.Location = New System.Drawing.Point(87, 443)
         Me._cmdMenu_102.Name = "_cmdMenu_102"
         Me._cmdMenu_102.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_102.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_102.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_102.TabIndex = 101
         Me._cmdMenu_102.Tag = "102"
         Me._cmdMenu_102.UseVisualStyleBackColor = False
@@ -2062,7 +2062,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_103.Location = New System.Drawing.Point(132, 443)
         Me._cmdMenu_103.Name = "_cmdMenu_103"
         Me._cmdMenu_103.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_103.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_103.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_103.TabIndex = 102
         Me._cmdMenu_103.Tag = "103"
         Me._cmdMenu_103.UseVisualStyleBackColor = False
@@ -2076,7 +2076,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_104.Location = New System.Drawing.Point(177, 443)
         Me._cmdMenu_104.Name = "_cmdMenu_104"
         Me._cmdMenu_104.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_104.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_104.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_104.TabIndex = 103
         Me._cmdMenu_104.Tag = "104"
         Me._cmdMenu_104.UseVisualStyleBackColor = False
@@ -2090,7 +2090,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_105.Location = New System.Drawing.Point(222, 443)
         Me._cmdMenu_105.Name = "_cmdMenu_105"
         Me._cmdMenu_105.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_105.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_105.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_105.TabIndex = 104
         Me._cmdMenu_105.Tag = "105"
         Me._cmdMenu_105.UseVisualStyleBackColor = False
@@ -2104,7 +2104,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_106.Location = New System.Drawing.Point(3, 465)
         Me._cmdMenu_106.Name = "_cmdMenu_106"
         Me._cmdMenu_106.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_106.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_106.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_106.TabIndex = 105
         Me._cmdMenu_106.Tag = "106"
         Me._cmdMenu_106.UseVisualStyleBackColor = False
@@ -2118,7 +2118,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_107.Location = New System.Drawing.Point(87, 465)
         Me._cmdMenu_107.Name = "_cmdMenu_107"
         Me._cmdMenu_107.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_107.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_107.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_107.TabIndex = 106
         Me._cmdMenu_107.Tag = "107"
         Me._cmdMenu_107.UseVisualStyleBackColor = False
@@ -2132,7 +2132,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_108.Location = New System.Drawing.Point(132, 465)
         Me._cmdMenu_108.Name = "_cmdMenu_108"
         Me._cmdMenu_108.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_108.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_108.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_108.TabIndex = 107
         Me._cmdMenu_108.Tag = "108"
         Me._cmdMenu_108.UseVisualStyleBackColor = False
@@ -2146,7 +2146,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_109.Location = New System.Drawing.Point(177, 465)
         Me._cmdMenu_109.Name = "_cmdMenu_109"
         Me._cmdMenu_109.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_109.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_109.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_109.TabIndex = 108
         Me._cmdMenu_109.Tag = "109"
         Me._cmdMenu_109.UseVisualStyleBackColor = False
@@ -2160,7 +2160,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_110.Location = New System.Drawing.Point(222, 465)
         Me._cmdMenu_110.Name = "_cmdMenu_110"
         Me._cmdMenu_110.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_110.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_110.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_110.TabIndex = 109
         Me._cmdMenu_110.Tag = "110"
         Me._cmdMenu_110.UseVisualStyleBackColor = False
@@ -2174,7 +2174,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_111.Location = New System.Drawing.Point(3, 487)
         Me._cmdMenu_111.Name = "_cmdMenu_111"
         Me._cmdMenu_111.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_111.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_111.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_111.TabIndex = 110
         Me._cmdMenu_111.Tag = "111"
         Me._cmdMenu_111.UseVisualStyleBackColor = False
@@ -2188,7 +2188,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_112.Location = New System.Drawing.Point(87, 487)
         Me._cmdMenu_112.Name = "_cmdMenu_112"
         Me._cmdMenu_112.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_112.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_112.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_112.TabIndex = 111
         Me._cmdMenu_112.Tag = "112"
         Me._cmdMenu_112.UseVisualStyleBackColor = False
@@ -2202,7 +2202,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_113.Location = New System.Drawing.Point(132, 487)
         Me._cmdMenu_113.Name = "_cmdMenu_113"
         Me._cmdMenu_113.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_113.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_113.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_113.TabIndex = 112
         Me._cmdMenu_113.Tag = "113"
         Me._cmdMenu_113.UseVisualStyleBackColor = False
@@ -2216,7 +2216,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_114.Location = New System.Drawing.Point(177, 487)
         Me._cmdMenu_114.Name = "_cmdMenu_114"
         Me._cmdMenu_114.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_114.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_114.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_114.TabIndex = 113
         Me._cmdMenu_114.Tag = "114"
         Me._cmdMenu_114.UseVisualStyleBackColor = False
@@ -2230,7 +2230,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_115.Location = New System.Drawing.Point(222, 487)
         Me._cmdMenu_115.Name = "_cmdMenu_115"
         Me._cmdMenu_115.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_115.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_115.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_115.TabIndex = 114
         Me._cmdMenu_115.Tag = "115"
         Me._cmdMenu_115.UseVisualStyleBackColor = False
@@ -2244,7 +2244,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_116.Location = New System.Drawing.Point(3, 509)
         Me._cmdMenu_116.Name = "_cmdMenu_116"
         Me._cmdMenu_116.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_116.Size = New System.Drawing.Size(82, 20)
+        Me._cmdMenu_116.Size = New System.Drawing.Size(82, 21)
         Me._cmdMenu_116.TabIndex = 115
         Me._cmdMenu_116.Tag = "116"
         Me._cmdMenu_116.UseVisualStyleBackColor = False
@@ -2258,7 +2258,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_117.Location = New System.Drawing.Point(87, 509)
         Me._cmdMenu_117.Name = "_cmdMenu_117"
         Me._cmdMenu_117.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_117.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_117.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_117.TabIndex = 116
         Me._cmdMenu_117.Tag = "117"
         Me._cmdMenu_117.UseVisualStyleBackColor = False
@@ -2272,7 +2272,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_118.Location = New System.Drawing.Point(132, 509)
         Me._cmdMenu_118.Name = "_cmdMenu_118"
         Me._cmdMenu_118.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_118.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_118.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_118.TabIndex = 117
         Me._cmdMenu_118.Tag = "118"
         Me._cmdMenu_118.UseVisualStyleBackColor = False
@@ -2286,7 +2286,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_119.Location = New System.Drawing.Point(177, 509)
         Me._cmdMenu_119.Name = "_cmdMenu_119"
         Me._cmdMenu_119.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_119.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_119.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_119.TabIndex = 118
         Me._cmdMenu_119.Tag = "119"
         Me._cmdMenu_119.UseVisualStyleBackColor = False
@@ -2300,7 +2300,7 @@ Partial Class frmMenuBoard
         Me._cmdMenu_120.Location = New System.Drawing.Point(222, 509)
         Me._cmdMenu_120.Name = "_cmdMenu_120"
         Me._cmdMenu_120.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._cmdMenu_120.Size = New System.Drawing.Size(44, 20)
+        Me._cmdMenu_120.Size = New System.Drawing.Size(44, 21)
         Me._cmdMenu_120.TabIndex = 119
         Me._cmdMenu_120.Tag = "120"
         Me._cmdMenu_120.UseVisualStyleBackColor = False
