@@ -93,7 +93,7 @@ Friend Class frmMenuSet
                             ' adds the price, for example "Ramen (\800)".
                             nSubNode.Tag = pRS("Small") & vbTab & CInt(pRS("Money")) & vbTab & pRS("Kana") & vbTab & pRS("ItemNo")
 
-                            nNode.Nodes.Insert(iSeq + 1, nSubNode)
+                            nNode.Nodes.Insert(iSeq, nSubNode)
                             iSeq = iSeq + 1
 
                             nSubNode = Nothing
