@@ -106,9 +106,11 @@ Public Module UI
         mHandled.RemoveAll(Function(x) x.IsDisposed OrElse Not x.Visible)
         If mStuck Then
             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                If f.Visible AndAlso f.Modal Then
+                If f.Visible AndAlso f.Modal AndAlso Not mHandled.Contains(f) Then
                     mStuckForms.Add(f.GetType().Name & " " & f.Text)
-                    f.DialogResult = DialogResult.Cancel
+                    MarkHandled(f)
+                    Dim target = f
+                    mHost.BeginInvoke(Sub() target.DialogResult = DialogResult.Cancel)
                 End If
             Next
             Return
@@ -118,7 +120,8 @@ Public Module UI
             If f.GetType().Name.Contains("MessageBox") Then
                 MarkHandled(f)
                 Messages.Add(MessageText(f))
-                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+                Dim box = f, answer = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+                mHost.BeginInvoke(Sub() box.DialogResult = answer)
                 Continue For
             End If
             Dim handler As Action(Of Form) = Nothing
