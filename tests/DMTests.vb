@@ -50,13 +50,12 @@ Public Class DMTests
                                              End Sub)
             UI.Run(Sub() f.cmdPaper.PerformClick())
             Assert.Equal("1", GetSetting("Deli_taro", "PAPER", "TATE", ""))
-            Dim page As String = Nothing
-            UI.WhenShown(Of deli.frmPreview)(Sub(p)
-                                                 UI.WaitFor(Function() p.txtPage.Text <> "", 10)
-                                                 page = p.txtPage.Text
-                                                 p.btnClose.PerformClick()
-                                             End Sub)
-            UI.Run(Sub() f._cmdGo_0.PerformClick())
+            ' the click runs after this call returns, and the test watches the preview it opens
+            Dim preview = UI.Run(Function() deli.My.MyProject.Forms.frmPreview)
+            UI.Run(Sub() f.BeginInvoke(New MethodInvoker(AddressOf f._cmdGo_0.PerformClick)))
+            Assert.True(UI.WaitFor(Function() preview.Visible AndAlso preview.txtPage.Text Like "#*/#*"))
+            Dim page As String = UI.Run(Function() preview.txtPage.Text)
+            UI.Run(Sub() preview.btnClose.PerformClick())
             Assert.Equal("DM", deli.modCommon.strPrint)
             Assert.Equal("1/2", page)
             ' the last label drawn is the fourth customer's
@@ -170,6 +169,34 @@ Public Class DMTests
         UI.Run(Sub() f.cmdMail.PerformClick())
         Assert.Equal({"件名を入力して下さい。"}, UI.Messages.ToArray())
         Assert.True(Not Directory.Exists(que) OrElse Directory.GetFiles(que).Length = 0)
+    End Sub
+
+    <Fact>
+    Public Sub MailThatCannotReachTheServerIsReportedAndNotLeftQueued()
+        Shop.Start()
+        AddCustomers()
+        Dim f = Extract(True)
+        Dim que As String = CStr(deli.modCommon.pstrDataPath).Replace("\", "/") & "/data/mailque"
+        Dim shopMail As String = deli.modDB.ShopData.Mail
+        ' nothing listens on this port
+        SaveSetting("Deli_taro", "SMTP", "SERVER", "127.0.0.1")
+        SaveSetting("Deli_taro", "SMTP", "PORT", CStr(SMTP_PORT + 1))
+        Try
+            UI.Run(Sub() deli.modDB.ShopData.Mail = "shop@example.jp")
+            UI.WhenShown(Of deli.frmDMMail)(Sub(m)
+                                                m.txtKen.Text = "届かない"
+                                                m.txtHon.Text = "本文"
+                                                m.cmdGo.PerformClick()
+                                                m.cmdCancel.PerformClick()
+                                            End Sub)
+            UI.Messages.Clear()
+            UI.Run(Sub() f.cmdMail.PerformClick())
+            Assert.Equal("DMメール送信に失敗しました。" & vbNewLine & "ERROR:-1", UI.Messages.Last())
+            ' the queue is emptied, so a later mailing does not send these again
+            Assert.Empty(Directory.GetFiles(que))
+        Finally
+            UI.Run(Sub() deli.modDB.ShopData.Mail = shopMail)
+        End Try
     End Sub
 
     Private Shared Function RowOf(ByVal dgv As DataGridView, ByVal dmid As Integer) As Integer
