@@ -45,6 +45,10 @@ Public Module UI
     ''' </summary>
     Public Sub Run(ByVal action As Action)
         EnsureThread()
+        If Not mHost.InvokeRequired Then
+            action()
+            Return
+        End If
         Dim err As ExceptionDispatchInfo = Nothing
         Dim done As New ManualResetEvent(False)
         mHost.BeginInvoke(Sub()
@@ -85,7 +89,7 @@ Public Module UI
         Dim limit = Now.AddSeconds(seconds)
         Do While Now < limit
             If Run(Of Boolean)(cond) Then Return True
-            Thread.Sleep(100)
+            If mHost.InvokeRequired Then Thread.Sleep(100) Else Application.DoEvents()
         Loop
         Return False
     End Function
