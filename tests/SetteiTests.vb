@@ -8,8 +8,6 @@ Public Class SetteiTests
     Private Shared Sub OpenSettei(ByVal action As Action(Of deli.frmSettei))
         UI.WhenShown(Of deli.frmSettei)(action)
         UI.Run(Sub() deli.My.MyProject.Forms.frmMDI.mnuSettei.PerformClick())
-        ' the closed dialog is shown again by the next open: let the harness see it hidden first
-        Threading.Thread.Sleep(300)
     End Sub
 
     Private Shared Function Setting(ByVal section As String, ByVal key As String) As String
