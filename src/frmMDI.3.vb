@@ -34,55 +34,65 @@ Partial Friend Class frmMDI
             strREGI_M = GetSetting("Deli_taro", "SET", "REGI_M", "")
 
             If strREGITYPE = "0" Then Exit Sub
-            ' The greeting is sent only when the port, baud and message settings are all
-            ' non-empty. VB string comparison treats an empty registry value as equal to Nothing.
-            ' REGI is read but not needed here.
-            If strREGI_P = Nothing Or strREGI_S = Nothing Or strREGI_M = Nothing Then
-                MsgBox("レジ連動の設定エラーです。" & vbCrLf & Err.Description & vbCrLf & strFile, MsgBoxStyle.Exclamation, "通信不能") : Exit Sub
-            End If
+            Call Regi_Open_Serial(strREGI_P, strREGI_S, strREGI_M)
+        End If
+    End Sub
 
-            With SerialPort1
-                ' If this SerialPort1 is still open from an earlier call, no settings are applied
-                ' and nothing is sent.
-                If Not .IsOpen Then
-                    'シリアルポート情報
-                    .PortName = "COM" & strREGI_P   'ポート番号ここ数字
-                    ' The baud setting must be numeric text, e.g. "9600".
-                    .BaudRate = CInt(strREGI_S)          'ボーレート
-                    .Parity = Parity.None                  'パリティ
-                    .DataBits = 8                   'データビット
-                    .StopBits = StopBits.One               'ストップビット
+    ''' <summary>
+    ''' Sends the message to the register on the given COM port and speed (frmSettei's 開テスト
+    ''' uses it with the values on its screen).
+    ''' </summary>
+    Public Sub Regi_Open_Serial(ByVal strREGI_P As String, ByVal strREGI_S As String, ByVal strREGI_M As String)
+        Dim bytBuffer() As Byte
+        Dim strFile As String = Nothing
+        ' The greeting is sent only when the port, baud and message settings are all
+        ' non-empty. VB string comparison treats an empty registry value as equal to Nothing.
+        ' REGI is read but not needed here.
+        If strREGI_P = Nothing Or strREGI_S = Nothing Or strREGI_M = Nothing Then
+            MsgBox("レジ連動の設定エラーです。" & vbCrLf & Err.Description & vbCrLf & strFile, MsgBoxStyle.Exclamation, "通信不能") : Exit Sub
+        End If
 
-                    'シリアルポートオープン
-                    Try
-                        .Open()
-                        ' Pending output is discarded before the greeting is written.
-                        .DiscardOutBuffer()   '送信バッファをクリア
-                    Catch ex As Exception     'シリアルポートオープン例外
-                        MsgBox("通信できません。" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "通信不能")
-                        Exit Sub
-                    End Try
-                Else
-                    MsgBox("他のプログラムが指定ポートを使用しています。", MsgBoxStyle.Exclamation, "通信不能")
+        With SerialPort1
+            ' If this SerialPort1 is still open from an earlier call, no settings are applied
+            ' and nothing is sent.
+            If Not .IsOpen Then
+                'シリアルポート情報
+                .PortName = "COM" & strREGI_P   'ポート番号ここ数字
+                ' The baud setting must be numeric text, e.g. "9600".
+                .BaudRate = CInt(strREGI_S)          'ボーレート
+                .Parity = Parity.None                  'パリティ
+                .DataBits = 8                   'データビット
+                .StopBits = StopBits.One               'ストップビット
+
+                'シリアルポートオープン
+                Try
+                    .Open()
+                    ' Pending output is discarded before the greeting is written.
+                    .DiscardOutBuffer()   '送信バッファをクリア
+                Catch ex As Exception     'シリアルポートオープン例外
+                    MsgBox("通信できません。" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "通信不能")
                     Exit Sub
-                End If
-            End With
-
-            'シリアルポート送信
-            bytBuffer = System.Text.Encoding.ASCII.GetBytes(strREGI_M)
-            SerialPort1.Write(bytBuffer, 0, bytBuffer.GetLength(0))
-
-            'バッファの内容がすべて送信されるまで
-            Do While (SerialPort1.BytesToWrite > 0)
-                My.Application.DoEvents()
-            Loop
-
-            'シリアルポートクローズ
-            If Not SerialPort1 Is Nothing Then
-                ' The port is closed after each greeting, so the next call reopens it with the
-                ' current settings.
-                SerialPort1.Close()
+                End Try
+            Else
+                MsgBox("他のプログラムが指定ポートを使用しています。", MsgBoxStyle.Exclamation, "通信不能")
+                Exit Sub
             End If
+        End With
+
+        'シリアルポート送信
+        bytBuffer = System.Text.Encoding.ASCII.GetBytes(strREGI_M)
+        SerialPort1.Write(bytBuffer, 0, bytBuffer.GetLength(0))
+
+        'バッファの内容がすべて送信されるまで
+        Do While (SerialPort1.BytesToWrite > 0)
+            My.Application.DoEvents()
+        Loop
+
+        'シリアルポートクローズ
+        If Not SerialPort1 Is Nothing Then
+            ' The port is closed after each greeting, so the next call reopens it with the
+            ' current settings.
+            SerialPort1.Close()
         End If
     End Sub
 

@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports System.IO.Ports
 Imports VB = Microsoft.VisualBasic
 
 ''' <summary>
@@ -611,46 +610,7 @@ Friend Class frmSettei
     ''' 画面のポート設定で、frmMDI.Regi_Open のシリアル接続（DPレジ）と同じ手順で送信文字列を送る。
     ''' </summary>
     Private Sub cmdOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOpen.Click
-        Dim bytBuffer() As Byte
-
-        If cboPort.SelectedIndex < 0 Or cboSpeed.Text = Nothing Or txtOutput.Text = Nothing Then
-            MsgBox("レジ連動の設定エラーです。", MsgBoxStyle.Exclamation, "通信不能") : Exit Sub
-        End If
-
-        With SerialPort1
-            If Not .IsOpen Then
-                'シリアルポート情報
-                .PortName = "COM" & (cboPort.SelectedIndex + 1)
-                .BaudRate = CInt(cboSpeed.Text)
-                .Parity = Parity.None
-                .DataBits = 8
-                .StopBits = StopBits.One
-
-                'シリアルポートオープン
-                Try
-                    .Open()
-                    .DiscardOutBuffer()   '送信バッファをクリア
-                Catch ex As Exception     'シリアルポートオープン例外
-                    MsgBox("通信できません。" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "通信不能")
-                    Exit Sub
-                End Try
-            Else
-                MsgBox("他のプログラムが指定ポートを使用しています。", MsgBoxStyle.Exclamation, "通信不能")
-                Exit Sub
-            End If
-        End With
-
-        'シリアルポート送信
-        bytBuffer = System.Text.Encoding.ASCII.GetBytes(txtOutput.Text)
-        SerialPort1.Write(bytBuffer, 0, bytBuffer.GetLength(0))
-
-        'バッファの内容がすべて送信されるまで
-        Do While (SerialPort1.BytesToWrite > 0)
-            My.Application.DoEvents()
-        Loop
-
-        'シリアルポートクローズ
-        SerialPort1.Close()
+        Call frmMDI.Regi_Open_Serial(IIf(cboPort.SelectedIndex < 0, "", CStr(cboPort.SelectedIndex + 1)), cboSpeed.Text, txtOutput.Text)
     End Sub
 
     '■ディスプレイ
