@@ -588,7 +588,7 @@ Partial Friend Class frmKake
             With dgvTexCol1
                 .DataPropertyName = "KEY"
                 .Name = "KEY"
-                .Width = 1
+                .Width = 5 ' the smallest width a column takes (Windows raises 1 to it, Mono throws)
             End With
 
             Dim dgvTexCol2 As New DataGridViewTextBoxColumn

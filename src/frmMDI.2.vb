@@ -361,6 +361,7 @@ BufferErr:
         Dim ci As System.Globalization.CultureInfo = CType(System.Globalization.CultureInfo.CurrentCulture.Clone(), System.Globalization.CultureInfo)
         If ci.NumberFormat.CurrencySymbol = "￥" Then ci.NumberFormat.CurrencySymbol = "\"
         System.Threading.Thread.CurrentThread.CurrentCulture = ci
+        System.Globalization.CultureInfo.DefaultThreadCurrentCulture = ci
         pstrDataPath = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\でり太郎"
         Dim Dir As New DirectoryInfo(pstrDataPath)
 

@@ -352,6 +352,7 @@ Partial Class frmOrder
             'CTI(ダイヤルイン)''''''''''''''''''''''''''''''''
             Dim fno As Short                                    'ファイルオープン番号
             fno = FreeFile()
+            strInTel = vbNullString                             '読めなければ空のまま
             On Error Resume Next                                'エラー処理
             ' LockReadWrite keeps other processes from reading or writing the file while it is
             ' open. Only the first line is taken as the number.

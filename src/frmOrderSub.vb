@@ -348,7 +348,7 @@ Friend Class frmOrderSub
         Dim column1 As New DataGridViewTextBoxColumn()
         column1.DataPropertyName = "KEY"    ' バインドするDataSource のカラム名
         column1.Name = "KEY"                  ' DataGridView に表示するカラムのヘッダテキスト
-        column1.Width = 1
+        column1.Width = 5 ' the smallest width a column takes (Windows raises 1 to it, Mono throws)
 
         Dim column2 As New DataGridViewTextBoxColumn()
         column2.DataPropertyName = "COL1"

@@ -90,7 +90,7 @@ Friend Class frmWari
         Dim iAns As Decimal
 
         ' lblTotal must hold numeric text, or CDec throws here.
-        gokei = CDec(modCommon.formPreMenu.lblTotal.text)
+        gokei = CDec(CStr(modCommon.formPreMenu.lblTotal.text))
 
         Dim wTag As String
         wTag = modCommon.formPreMenu._lblKei_10.text
