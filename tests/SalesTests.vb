@@ -1,0 +1,217 @@
+''' <summary>
+''' Sales (売上管理): an order changed, reprinted and cancelled from the sales search, the item and
+''' reservation totals it opens, the rank analysis, and the credit sales (掛売り集計) searched,
+''' marked collected and previewed.
+''' </summary>
+Public Class SalesTests
+
+    Private Const NO_TIME As String = "1899/12/31 0:00:00"
+
+    Private Shared Sub AddCust(ByVal id As Integer, ByVal name As String, Optional ByVal kake As Integer = 0, Optional ByVal num As Integer = 0)
+        Shop.Exec("delete from Cust where ID = " & id)
+        Shop.Exec("delete from Sales where ID = " & id)
+        Shop.Exec("insert into Cust (ID,Tel1,Name,NameKana,Kake,Num,Poi,FirstDay,LastDay,Rank1,Rank2,Rank3,Rank4,Rank5,Rank6) values (" &
+                  id & ",'0339" & id & "','" & name & "','ｳﾘｱｹﾞ'," & kake & "," & num & ",-1,'2020/01/01','2020/01/01',7,7,7,7,7,7)")
+    End Sub
+
+    ''' <summary>An order as Order_go stores it: lines "name:price:count", delivered (status 0) or reserved at yo.</summary>
+    Private Shared Sub AddSale(ByVal skey As Integer, ByVal id As Integer, ByVal come As Date, ByVal status As Integer, ByVal yo As String,
+                               ByVal kake As Integer, ByVal ParamArray lines() As String)
+        Dim goods = "", num = "", money = "", menuSub = "", item = ""
+        For i = 0 To 49     ' the 50 slots RecData writes, unused ones blank
+            Dim p = If(i < lines.Length, lines(i).Split(":"c), {"", "0", "0"})
+            goods &= vbTab & p(0) : money &= vbTab & p(1) : num &= vbTab & p(2) : menuSub &= vbTab & If(i < lines.Length, "（なし）", "") : item &= vbTab
+        Next
+        Dim t = Format(come, "yyyy/MM/dd HH:mm:ss")
+        Dim done = If(status = 0, t, NO_TIME)
+        Dim day = Format(come, "yyyyMMdd")
+        Shop.Exec("delete from Kake where Day = '" & day & "' and SKey = " & skey)
+        Shop.Exec("insert into Sales (Day,SKey,ID,ComeTime,StaffOrder,Goods,Num,Money,MenuSub,ItemNo,Sitei,YoTime,DeliTime,DeliEndTime,OkeTime,Status,Tel,Kake,Poi,Wari,WariPo) values ('" &
+                  day & "'," & skey & "," & id & ",'" & t & "','','" & goods & "','" & num & "','" & money & "','" & menuSub & "','" & item & "','','" & yo & "','" &
+                  done & "','" & done & "','" & done & "'," & status & ",'0339" & id & "'," & kake & ",0,0,0)")
+        If kake = 1 Then
+            Dim total = lines.Sum(Function(l) CInt(l.Split(":"c)(1)) * CInt(l.Split(":"c)(2)))
+            Shop.Exec("insert into Kake (Day,SKey,Money,sFlag) values ('" & day & "'," & skey & "," & total & ",0)")
+        End If
+    End Sub
+
+    ''' <summary>売上検索 from the menu: today, all day, one customer; sales (0) or reservations (1).</summary>
+    Private Shared Function SearchToday(ByVal id As Integer, Optional ByVal reservations As Boolean = False) As deli.frmSalesView
+        Dim sv = UI.Run(Function()
+                            deli.My.MyProject.Forms.frmMDI.mnuSalesSearch.PerformClick()
+                            Dim f = deli.My.MyProject.Forms.frmSalesView
+                            f.sstSeach.SelectedIndex = 2
+                            f._optTime_0.Checked = True
+                            f.txtID.Text = CStr(id)
+                            f.cmdToday.PerformClick()
+                            ' each search button sits on its own tab (売上 / 予約)
+                            f.sstTotal.SelectedIndex = If(reservations, 1, 0)
+                            If reservations Then f._cmdGo_1.PerformClick() Else f._cmdGo_0.PerformClick()
+                            Return f
+                        End Function)
+        Threading.Thread.Sleep(300)
+        Return sv
+    End Function
+
+    Private Shared Function Rows(ByVal lv As ListView) As List(Of String)
+        Return (From i As ListViewItem In lv.Items Select String.Join("|", From s As ListViewItem.ListViewSubItem In i.SubItems Select s.Text)).ToList()
+    End Function
+
+    <Fact>
+    Public Sub ChangedOrderIsLoggedAndItsCreditFollowsTheNewTotal()
+        Shop.Start()
+        AddCust(9501, "変更 掛子", 1)
+        Dim day = Format(Today, "yyyyMMdd")
+        AddSale(51, 9501, Today.AddHours(12), 0, NO_TIME, 1, "天丼:1000:1", "かつ丼:800:1")
+        Dim f = SearchToday(9501)
+        UI.WhenShown(Of deli.frmOrderChange)(Sub(c)
+                                                 c.lsvMenu.Items(0).Selected = True
+                                                 c._cmdMai_1.PerformClick()     ' +1
+                                                 c.cmdGo.PerformClick()
+                                             End Sub)
+        UI.Run(Sub() f.cmdChange.PerformClick())
+        Assert.StartsWith(vbTab & "2" & vbTab & "1" & vbTab, CStr(Shop.Scalar("select Num from Sales where Day = '" & day & "' and SKey = 51")))
+        Assert.Equal(2800, CInt(Shop.Scalar("select Money from Kake where Day = '" & day & "' and SKey = 51")))
+        ' the order as it was is kept in the change log
+        Assert.StartsWith(vbTab & "1" & vbTab & "1" & vbTab, CStr(Shop.Scalar("select Num from Sales_log where Day = '" & day & "' and SKey = 51")))
+    End Sub
+
+    <Fact>
+    Public Sub SlipOfAPastOrderIsReprintedThroughThePreview()
+        Shop.Start()
+        AddCust(9502, "再発行 客")
+        AddSale(52, 9502, Today.AddHours(11), 0, NO_TIME, 0, "親子丼:700:2")
+        Dim f = SearchToday(9502)
+        Dim printed As String = Nothing, goods As String = Nothing
+        UI.WhenShown(Of deli.frmPreview)(Sub(p)
+                                             printed = deli.modCommon.strPrint
+                                             goods = deli.modDB.SalesData.Goods(1)
+                                             p.btnClose.PerformClick()
+                                         End Sub)
+        UI.Run(Sub() f.cmdPrint.PerformClick())
+        Assert.Equal("Nohin", printed)
+        Assert.Equal("親子丼", goods)
+    End Sub
+
+    <Fact>
+    Public Sub CancelledOrderMovesToTheLogAndTheCustomerCountsFollow()
+        Shop.Start()
+        AddCust(9503, "取消 客", 0, 2)
+        Dim day = Format(Today, "yyyyMMdd")
+        AddSale(41, 9503, Today.AddDays(-3).AddHours(12), 0, NO_TIME, 0, "天丼:1000:1")
+        AddSale(53, 9503, Today.AddHours(12), 0, NO_TIME, 1, "天丼:1000:1")
+        Dim f = SearchToday(9503)
+        ' 「いいえ」 keeps the order
+        UI.Answers.Enqueue(DialogResult.No)
+        UI.Run(Sub() f.cmdDel.PerformClick())
+        Assert.Equal(1, CInt(Shop.Scalar("select count(*) from Sales where Day = '" & day & "' and SKey = 53")))
+        UI.Answers.Enqueue(DialogResult.Yes)
+        UI.Run(Sub() f.cmdDel.PerformClick())
+        Assert.Equal(0, CInt(Shop.Scalar("select count(*) from Sales where Day = '" & day & "' and SKey = 53")))
+        Assert.Equal(0, CInt(Shop.Scalar("select count(*) from Kake where Day = '" & day & "' and SKey = 53")))
+        Assert.True(CInt(Shop.Scalar("select count(*) from Sales_log where Day = '" & day & "' and SKey = 53")) > 0)
+        Assert.Equal(1, CInt(Shop.Scalar("select Num from Cust where ID = 9503")))
+        Assert.Equal(Today.AddDays(-3), CDate(Shop.Scalar("select LastDay from Cust where ID = 9503")).Date)
+        Assert.Equal(0, UI.Run(Function() f.dgvSales.Rows.Count))
+    End Sub
+
+    <Fact>
+    Public Sub ItemTotalsAddUpEachItemOverTheListedOrders()
+        Shop.Start()
+        AddCust(9504, "集計 客")
+        AddSale(54, 9504, Today.AddHours(11), 0, NO_TIME, 0, "天丼:1000:2", "かつ丼:800:1")
+        AddSale(55, 9504, Today.AddHours(13), 0, NO_TIME, 0, "天丼:1000:1")
+        Dim f = SearchToday(9504)
+        Dim items As List(Of String) = Nothing
+        UI.WhenShown(Of deli.frmSalesM)(Sub(m)
+                                            items = Rows(m.lsvM)
+                                            m.btnClose.PerformClick()
+                                        End Sub)
+        UI.Run(Sub() f.cmdSales.PerformClick())
+        Assert.Contains(items, Function(r) r.StartsWith("天丼|3|\1,000|\3,000|"))
+        Assert.Contains(items, Function(r) r.StartsWith("かつ丼|1|\800|\800|"))
+    End Sub
+
+    <Fact>
+    Public Sub ReservationTotalsCountTheOrdersReservedForTheDay()
+        Shop.Start()
+        AddCust(9505, "予約 客")
+        AddSale(56, 9505, Today.AddHours(9), 1, Format(Today.AddHours(18), "yyyy/MM/dd HH:mm:ss"), 0, "寿司:2000:3")
+        Dim f = SearchToday(9505, True)
+        Assert.Equal(1, UI.Run(Function() f.dgvSales.Rows.Count))
+        Dim items As List(Of String) = Nothing
+        UI.WhenShown(Of deli.frmSalesY)(Sub(y)
+                                            items = Rows(y.lsvM)
+                                            y.btnClose.PerformClick()
+                                        End Sub)
+        UI.Run(Sub() f.cmdYo.PerformClick())
+        Assert.Contains(items, Function(r) r.StartsWith("寿司|3|\2,000|\6,000|"))
+    End Sub
+
+    <Fact>
+    Public Sub RankAnalysisSplitsLastMonthsSalesByRank()
+        Shop.Start()
+        Dim lastMonth = New Date(Today.Year, Today.Month, 10).AddMonths(-1)
+        AddCust(9507, "ランク 客")
+        Shop.Exec("update Cust set Rank1 = 1, FirstDay = '2020/01/01' where ID = 9507")
+        AddSale(57, 9507, lastMonth.AddHours(12), 0, NO_TIME, 0, "天丼:1000:3")
+        Shop.Exec("update Rank set YN = 1")
+        UI.Run(Sub()
+                   deli.modDB.RankData.YN = 1
+                   deli.My.MyProject.Forms.frmMDI.mnuSalesRank.PerformClick()
+               End Sub)
+        UI.Run(Sub()
+                   Dim r = deli.My.MyProject.Forms.frmChRank
+                   Dim row = r.lsvRankUri.Items(5)      ' the six months run oldest first: row 5 is last month
+                   Assert.Equal(Format(lastMonth, "MM") & "月", row.Text)
+                   Assert.True(CInt(row.SubItems(2).Text.Replace(",", "")) >= 3000)   ' S
+                   Assert.True(CInt(r.lsvRankNum.Items(5).SubItems(2).Text.Replace(",", "")) >= 1)
+                   r.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CreditSalesAreMarkedCollectedAndPreviewed()
+        Shop.Start()
+        AddCust(9506, "掛売 客", 1)
+        Dim day = Format(Today, "yyyyMMdd")
+        AddSale(58, 9506, Today.AddHours(11), 0, NO_TIME, 1, "天丼:1000:1")
+        AddSale(59, 9506, Today.AddHours(12), 0, NO_TIME, 1, "かつ丼:800:2")
+        Dim k = UI.Run(Function()
+                           deli.My.MyProject.Forms.frmMDI.mnuSalesKake.PerformClick()
+                           Dim f = deli.My.MyProject.Forms.frmKake
+                           f.sstSeach.SelectedIndex = 2
+                           f.cmdToday.PerformClick()
+                           f.cboCust.SelectedIndex = f.cboCust.Items.Cast(Of String).ToList().FindIndex(Function(s) s.StartsWith("09506"))
+                           f.chkKake.Checked = True
+                           f.cmdGo.PerformClick()
+                           Return f
+                       End Function)
+        UI.Run(Sub()
+                   Assert.Equal(2, k.dgvKake.Rows.Count)
+                   k.dgvKake.CurrentCell = k.dgvKake.Rows(0).Cells(1)
+                   k.chkAll.Checked = True
+                   k._cmdSumi_0.PerformClick()          ' 回収済みにする: all of the customer's credit in the period
+               End Sub)
+        Assert.True(CBool(Shop.Scalar("select sFlag from Kake where Day = '" & day & "' and SKey = 58")))
+        Assert.True(CBool(Shop.Scalar("select sFlag from Kake where Day = '" & day & "' and SKey = 59")))
+        UI.Run(Sub()
+                   k.chkAll.Checked = False
+                   k.dgvKake.CurrentCell = k.dgvKake.Rows(1).Cells(1)
+                   k._cmdSumi_1.PerformClick()          ' 未回収にする: this order only
+               End Sub)
+        Assert.False(CBool(Shop.Scalar("select sFlag from Kake where Day = '" & day & "' and SKey = 58")))
+        Assert.True(CBool(Shop.Scalar("select sFlag from Kake where Day = '" & day & "' and SKey = 59")))
+        Dim printed As String = Nothing
+        UI.WhenShown(Of deli.frmPreview)(Sub(p)
+                                             printed = deli.modCommon.strPrint
+                                             p.btnClose.PerformClick()
+                                         End Sub)
+        UI.Run(Sub()
+                   Assert.Equal({"済", "未"}, (From r As DataGridViewRow In k.dgvKake.Rows Select CStr(r.Cells(4).Value)).ToArray())
+                   k.cmdPre.PerformClick()
+               End Sub)
+        Assert.Equal("Kake", printed)
+        UI.Run(Sub() k.Close())
+    End Sub
+End Class
