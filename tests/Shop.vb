@@ -7,6 +7,7 @@ Public Module Shop
     Public Started As Boolean
     Public OhatsuShown As Boolean
     Public ZipDBShown As Boolean
+    Public FirstScreen As String
 
     Public Sub Start()
         If Started Then Return
@@ -25,7 +26,10 @@ Public Module Shop
                                            ZipDBShown = True
                                            f.btnGo.PerformClick()
                                        End Sub)
-        UI.Run(Sub() deli.My.MyProject.Forms.frmMDI.Show())
+        UI.Run(Sub()
+                   deli.My.MyProject.Forms.frmMDI.Show()
+                   FirstScreen = TypeName(deli.My.MyProject.Forms.frmMDI.ActiveMdiChild)
+               End Sub)
     End Sub
 
     ''' <summary>Runs SQL on the program's own connection and returns the first value.</summary>

@@ -10,7 +10,7 @@ Public Class StartTests
                    Assert.Equal("TEST-KEY-0001", GetSetting("Deli_taro", "PROKEY", "USER"))
                    Assert.Equal("(local)", GetSetting("Deli_taro", "SERVER", "NAME"))
                    Assert.Equal("(local)\SQLEXPRESS", deli.modCommon.pConNameSQL)
-                   Assert.Equal("frmTop", TypeName(mdi.ActiveMdiChild))
+                   Assert.Equal("frmTop", Shop.FirstScreen)
                End Sub)
         ' the database Create_Table made is the one the program now uses
         Assert.NotNull(Shop.Scalar("select count(*) from Rank"))
