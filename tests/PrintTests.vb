@@ -55,12 +55,12 @@ Public Class PrintTests
     End Function
 
     Private Shared Sub WithSetting(ByVal section As String, ByVal key As String, ByVal value As String, ByVal action As Action)
-        Dim old = GetSetting("Deli_taro", section, key, "")
+        Dim old = GetSetting("Deli_taro", section, key, vbNullChar)
         SaveSetting("Deli_taro", section, key, value)
         Try
             action()
         Finally
-            SaveSetting("Deli_taro", section, key, old)
+            If old = vbNullChar Then DeleteSetting("Deli_taro", section, key) Else SaveSetting("Deli_taro", section, key, old)
         End Try
     End Sub
 
