@@ -25,6 +25,8 @@ Public Module UI
                                 Dim h = mHost.Handle
                                 mTimer = New System.Windows.Forms.Timer With {.Interval = 100}
                                 AddHandler mTimer.Tick, AddressOf Tick
+                                ' an exception the program leaves to the message loop fails the test that ran it
+                                AddHandler Application.ThreadException, Sub(s, e) mThreadError = ExceptionDispatchInfo.Capture(e.Exception)
                                 mTimer.Start()
                                 ready.Set()
                                 Application.Run()
@@ -36,6 +38,7 @@ Public Module UI
     End Sub
 
     Private mStuck As Boolean
+    Private mThreadError As ExceptionDispatchInfo
     Private mStuckForms As New List(Of String)
 
     ''' <summary>
@@ -68,6 +71,8 @@ Public Module UI
             mStuckForms.Clear()
             Throw New TimeoutException("no answer from: " & names)
         End If
+        If err Is Nothing Then err = mThreadError
+        mThreadError = Nothing
         If err IsNot Nothing Then err.Throw()
     End Sub
 
