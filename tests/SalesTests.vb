@@ -60,28 +60,28 @@ Public Class SalesTests
     <Fact>
     Public Sub ChangedOrderIsLoggedAndItsCreditFollowsTheNewTotal()
         Shop.Start()
-        AddCust(9501, "変更 掛子", 1)
+        AddCust(8501, "変更 掛子", 1)
         Dim day = Format(Today, "yyyyMMdd")
-        AddSale(51, 9501, Today.AddHours(12), 0, NO_TIME, 1, "天丼:1000:1", "かつ丼:800:1")
-        Dim f = SearchToday(9501)
+        AddSale(8551, 8501, Today.AddHours(12), 0, NO_TIME, 1, "天丼:1000:1", "かつ丼:800:1")
+        Dim f = SearchToday(8501)
         UI.WhenShown(Of deli.frmOrderChange)(Sub(c)
                                                  c.lsvMenu.Items(0).Selected = True
                                                  c._cmdMai_1.PerformClick()     ' +1
                                                  c.cmdGo.PerformClick()
                                              End Sub)
         UI.Run(Sub() f.cmdChange.PerformClick())
-        Assert.StartsWith(vbTab & "2" & vbTab & "1" & vbTab, CStr(Shop.Scalar("select Num from Sales where Day = '" & day & "' and SKey = 51")))
-        Assert.Equal(2800, CInt(Shop.Scalar("select Money from Kake where Day = '" & day & "' and SKey = 51")))
+        Assert.StartsWith(vbTab & "2" & vbTab & "1" & vbTab, CStr(Shop.Scalar("select Num from Sales where Day = '" & day & "' and SKey = 8551")))
+        Assert.Equal(2800, CInt(Shop.Scalar("select Money from Kake where Day = '" & day & "' and SKey = 8551")))
         ' the order as it was is kept in the change log
-        Assert.StartsWith(vbTab & "1" & vbTab & "1" & vbTab, CStr(Shop.Scalar("select Num from Sales_log where Day = '" & day & "' and SKey = 51")))
+        Assert.StartsWith(vbTab & "1" & vbTab & "1" & vbTab, CStr(Shop.Scalar("select Num from Sales_log where Day = '" & day & "' and SKey = 8551")))
     End Sub
 
     <Fact>
     Public Sub SlipOfAPastOrderIsReprintedThroughThePreview()
         Shop.Start()
-        AddCust(9502, "再発行 客")
-        AddSale(52, 9502, Today.AddHours(11), 0, NO_TIME, 0, "親子丼:700:2")
-        Dim f = SearchToday(9502)
+        AddCust(8502, "再発行 客")
+        AddSale(8552, 8502, Today.AddHours(11), 0, NO_TIME, 0, "親子丼:700:2")
+        Dim f = SearchToday(8502)
         Dim printed As String = Nothing, goods As String = Nothing
         UI.WhenShown(Of deli.frmPreview)(Sub(p)
                                              printed = deli.modCommon.strPrint
@@ -96,32 +96,32 @@ Public Class SalesTests
     <Fact>
     Public Sub CancelledOrderMovesToTheLogAndTheCustomerCountsFollow()
         Shop.Start()
-        AddCust(9503, "取消 客", 0, 2)
+        AddCust(8503, "取消 客", 0, 2)
         Dim day = Format(Today, "yyyyMMdd")
-        AddSale(41, 9503, Today.AddDays(-3).AddHours(12), 0, NO_TIME, 0, "天丼:1000:1")
-        AddSale(53, 9503, Today.AddHours(12), 0, NO_TIME, 1, "天丼:1000:1")
-        Dim f = SearchToday(9503)
+        AddSale(8541, 8503, Today.AddDays(-3).AddHours(12), 0, NO_TIME, 0, "天丼:1000:1")
+        AddSale(8553, 8503, Today.AddHours(12), 0, NO_TIME, 1, "天丼:1000:1")
+        Dim f = SearchToday(8503)
         ' 「いいえ」 keeps the order
         UI.Answers.Enqueue(DialogResult.No)
         UI.Run(Sub() f.cmdDel.PerformClick())
-        Assert.Equal(1, CInt(Shop.Scalar("select count(*) from Sales where Day = '" & day & "' and SKey = 53")))
+        Assert.Equal(1, CInt(Shop.Scalar("select count(*) from Sales where Day = '" & day & "' and SKey = 8553")))
         UI.Answers.Enqueue(DialogResult.Yes)
         UI.Run(Sub() f.cmdDel.PerformClick())
-        Assert.Equal(0, CInt(Shop.Scalar("select count(*) from Sales where Day = '" & day & "' and SKey = 53")))
-        Assert.Equal(0, CInt(Shop.Scalar("select count(*) from Kake where Day = '" & day & "' and SKey = 53")))
-        Assert.True(CInt(Shop.Scalar("select count(*) from Sales_log where Day = '" & day & "' and SKey = 53")) > 0)
-        Assert.Equal(1, CInt(Shop.Scalar("select Num from Cust where ID = 9503")))
-        Assert.Equal(Today.AddDays(-3), CDate(Shop.Scalar("select LastDay from Cust where ID = 9503")).Date)
+        Assert.Equal(0, CInt(Shop.Scalar("select count(*) from Sales where Day = '" & day & "' and SKey = 8553")))
+        Assert.Equal(0, CInt(Shop.Scalar("select count(*) from Kake where Day = '" & day & "' and SKey = 8553")))
+        Assert.True(CInt(Shop.Scalar("select count(*) from Sales_log where Day = '" & day & "' and SKey = 8553")) > 0)
+        Assert.Equal(1, CInt(Shop.Scalar("select Num from Cust where ID = 8503")))
+        Assert.Equal(Today.AddDays(-3), CDate(Shop.Scalar("select LastDay from Cust where ID = 8503")).Date)
         Assert.Equal(0, UI.Run(Function() f.dgvSales.Rows.Count))
     End Sub
 
     <Fact>
     Public Sub ItemTotalsAddUpEachItemOverTheListedOrders()
         Shop.Start()
-        AddCust(9504, "集計 客")
-        AddSale(54, 9504, Today.AddHours(11), 0, NO_TIME, 0, "天丼:1000:2", "かつ丼:800:1")
-        AddSale(55, 9504, Today.AddHours(13), 0, NO_TIME, 0, "天丼:1000:1")
-        Dim f = SearchToday(9504)
+        AddCust(8504, "集計 客")
+        AddSale(8554, 8504, Today.AddHours(11), 0, NO_TIME, 0, "天丼:1000:2", "かつ丼:800:1")
+        AddSale(8555, 8504, Today.AddHours(13), 0, NO_TIME, 0, "天丼:1000:1")
+        Dim f = SearchToday(8504)
         Dim items As List(Of String) = Nothing
         UI.WhenShown(Of deli.frmSalesM)(Sub(m)
                                             items = Rows(m.lsvM)
@@ -135,9 +135,9 @@ Public Class SalesTests
     <Fact>
     Public Sub ReservationTotalsCountTheOrdersReservedForTheDay()
         Shop.Start()
-        AddCust(9505, "予約 客")
-        AddSale(56, 9505, Today.AddHours(9), 1, Format(Today.AddHours(18), "yyyy/MM/dd HH:mm:ss"), 0, "寿司:2000:3")
-        Dim f = SearchToday(9505, True)
+        AddCust(8505, "予約 客")
+        AddSale(8556, 8505, Today.AddHours(9), 1, Format(Today.AddHours(18), "yyyy/MM/dd HH:mm:ss"), 0, "寿司:2000:3")
+        Dim f = SearchToday(8505, True)
         Assert.Equal(1, UI.Run(Function() f.dgvSales.Rows.Count))
         Dim items As List(Of String) = Nothing
         UI.WhenShown(Of deli.frmSalesY)(Sub(y)
@@ -146,15 +146,16 @@ Public Class SalesTests
                                         End Sub)
         UI.Run(Sub() f.cmdYo.PerformClick())
         Assert.Contains(items, Function(r) r.StartsWith("寿司|3|\2,000|\6,000|"))
+        UI.Run(Sub() f.sstTotal.SelectedIndex = 0)
     End Sub
 
     <Fact>
     Public Sub RankAnalysisSplitsLastMonthsSalesByRank()
         Shop.Start()
         Dim lastMonth = New Date(Today.Year, Today.Month, 10).AddMonths(-1)
-        AddCust(9507, "ランク 客")
-        Shop.Exec("update Cust set Rank1 = 1, FirstDay = '2020/01/01' where ID = 9507")
-        AddSale(57, 9507, lastMonth.AddHours(12), 0, NO_TIME, 0, "天丼:1000:3")
+        AddCust(8507, "ランク 客")
+        Shop.Exec("update Cust set Rank1 = 1, FirstDay = '2020/01/01' where ID = 8507")
+        AddSale(8557, 8507, lastMonth.AddHours(12), 0, NO_TIME, 0, "天丼:1000:3")
         Shop.Exec("update Rank set YN = 1")
         UI.Run(Sub()
                    deli.modDB.RankData.YN = 1
@@ -173,16 +174,16 @@ Public Class SalesTests
     <Fact>
     Public Sub CreditSalesAreMarkedCollectedAndPreviewed()
         Shop.Start()
-        AddCust(9506, "掛売 客", 1)
+        AddCust(8506, "掛売 客", 1)
         Dim day = Format(Today, "yyyyMMdd")
-        AddSale(58, 9506, Today.AddHours(11), 0, NO_TIME, 1, "天丼:1000:1")
-        AddSale(59, 9506, Today.AddHours(12), 0, NO_TIME, 1, "かつ丼:800:2")
+        AddSale(8558, 8506, Today.AddHours(11), 0, NO_TIME, 1, "天丼:1000:1")
+        AddSale(8559, 8506, Today.AddHours(12), 0, NO_TIME, 1, "かつ丼:800:2")
         Dim k = UI.Run(Function()
                            deli.My.MyProject.Forms.frmMDI.mnuSalesKake.PerformClick()
                            Dim f = deli.My.MyProject.Forms.frmKake
                            f.sstSeach.SelectedIndex = 2
                            f.cmdToday.PerformClick()
-                           f.cboCust.SelectedIndex = f.cboCust.Items.Cast(Of String).ToList().FindIndex(Function(s) s.StartsWith("09506"))
+                           f.cboCust.SelectedIndex = f.cboCust.Items.Cast(Of String).ToList().FindIndex(Function(s) s.StartsWith("08506"))
                            f.chkKake.Checked = True
                            f.cmdGo.PerformClick()
                            Return f
@@ -193,15 +194,15 @@ Public Class SalesTests
                    k.chkAll.Checked = True
                    k._cmdSumi_0.PerformClick()          ' 回収済みにする: all of the customer's credit in the period
                End Sub)
-        Assert.True(CBool(Shop.Scalar("select sFlag from Kake where Day = '" & day & "' and SKey = 58")))
-        Assert.True(CBool(Shop.Scalar("select sFlag from Kake where Day = '" & day & "' and SKey = 59")))
+        Assert.True(CBool(Shop.Scalar("select sFlag from Kake where Day = '" & day & "' and SKey = 8558")))
+        Assert.True(CBool(Shop.Scalar("select sFlag from Kake where Day = '" & day & "' and SKey = 8559")))
         UI.Run(Sub()
                    k.chkAll.Checked = False
                    k.dgvKake.CurrentCell = k.dgvKake.Rows(1).Cells(1)
                    k._cmdSumi_1.PerformClick()          ' 未回収にする: this order only
                End Sub)
-        Assert.False(CBool(Shop.Scalar("select sFlag from Kake where Day = '" & day & "' and SKey = 58")))
-        Assert.True(CBool(Shop.Scalar("select sFlag from Kake where Day = '" & day & "' and SKey = 59")))
+        Assert.False(CBool(Shop.Scalar("select sFlag from Kake where Day = '" & day & "' and SKey = 8558")))
+        Assert.True(CBool(Shop.Scalar("select sFlag from Kake where Day = '" & day & "' and SKey = 8559")))
         Dim printed As String = Nothing
         UI.WhenShown(Of deli.frmPreview)(Sub(p)
                                              printed = deli.modCommon.strPrint
