@@ -77,9 +77,9 @@ Public Class EventTests
     Public Sub SalesSearchListsTodayYesterdayAndTomorrow()
         Shop.Start()
         AddCust(9201, "日付客")
-        AddSale(1, 9201, Today.AddHours(12), "天丼:1000:1")
-        AddSale(1, 9201, Today.AddDays(-1).AddHours(12), "天丼:1000:1")
-        AddSale(1, 9201, Today.AddDays(1).AddHours(12), "天丼:1000:1")
+        AddSale(5001, 9201, Today.AddHours(12), "天丼:1000:1")
+        AddSale(5001, 9201, Today.AddDays(-1).AddHours(12), "天丼:1000:1")
+        AddSale(5001, 9201, Today.AddDays(1).AddHours(12), "天丼:1000:1")
 
         Assert.Equal({Format(Today, "yyyyMMdd")}, ListedDays(SearchDay(Function(f) f.cmdToday, 9201)))
         Assert.Equal({Format(Today.AddDays(-1), "yyyyMMdd")}, ListedDays(SearchDay(Function(f) f.btnBack, 9201)))
@@ -91,8 +91,8 @@ Public Class EventTests
         Shop.Start()
         AddCust(9301, "変更客")
         Dim day = Format(Today, "yyyyMMdd")
-        AddSale(11, 9301, Today.AddHours(11), "天丼:1000:1", "かつ丼:800:1")
-        AddSale(12, 9301, Today.AddHours(13), "親子丼:700:1")
+        AddSale(5011, 9301, Today.AddHours(11), "天丼:1000:1", "かつ丼:800:1")
+        AddSale(5012, 9301, Today.AddHours(13), "親子丼:700:1")
         Dim f = SearchDay(Function(x) x.cmdToday, 9301)
 
         UI.WhenShown(Of deli.frmOrderChange)(Sub(c)
@@ -107,16 +107,16 @@ Public Class EventTests
                    f.cmdChange.PerformClick()
                End Sub)
 
-        Assert.StartsWith(vbTab & "かつ丼" & vbTab, CStr(Shop.Scalar("select Goods from Sales where Day='" & day & "' and SKey=11")))
-        Assert.Equal(vbTab & "親子丼", CStr(Shop.Scalar("select Goods from Sales where Day='" & day & "' and SKey=12")))
+        Assert.StartsWith(vbTab & "かつ丼" & vbTab, CStr(Shop.Scalar("select Goods from Sales where Day='" & day & "' and SKey=5011")))
+        Assert.Equal(vbTab & "親子丼", CStr(Shop.Scalar("select Goods from Sales where Day='" & day & "' and SKey=5012")))
     End Sub
 
     <Fact>
     Public Sub CustomerHistoryTabTotalsEachOrderOnItsOwnLines()
         Shop.Start()
         AddCust(9401, "履歴客")
-        AddSale(21, 9401, Today.AddHours(11), "天丼:400:1")
-        AddSale(22, 9401, Today.AddHours(13), "かつ丼:500:1", "親子丼:300:2")
+        AddSale(5021, 9401, Today.AddHours(11), "天丼:400:1")
+        AddSale(5022, 9401, Today.AddHours(13), "かつ丼:500:1", "親子丼:300:2")
         Dim f = SearchDay(Function(x) x.cmdToday, 9401)
 
         Dim rows As New List(Of String)
@@ -140,8 +140,8 @@ Public Class EventTests
     Public Sub SalesListKeepsThePickedOrderWhenTheWindowComesBack()
         Shop.Start()
         AddCust(9501, "再表示客")
-        AddSale(31, 9501, Today.AddHours(11), "天丼:400:1")
-        AddSale(32, 9501, Today.AddHours(13), "かつ丼:500:1")
+        AddSale(5031, 9501, Today.AddHours(11), "天丼:400:1")
+        AddSale(5032, 9501, Today.AddHours(13), "かつ丼:500:1")
         Dim f = SearchDay(Function(x) x.cmdToday, 9501)
 
         ' the customer's history tab loads the other order into SalesData
@@ -159,7 +159,7 @@ Public Class EventTests
                    Dim mdi = deli.My.MyProject.Forms.frmMDI
                    GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mdi, {EventArgs.Empty})
                    Assert.Equal(1, f.dgvSales.CurrentCellAddress.Y)
-                   Assert.Equal(31, CInt(deli.modDB.SalesData.Skey))
+                   Assert.Equal(5031, CInt(deli.modDB.SalesData.Skey))
                End Sub)
     End Sub
 End Class
