@@ -1,7 +1,8 @@
 #!/usr/bin/env bash
-# Builds the program, the SQL Server stand-in and the tests; starts the stand-in on a fresh data
-# folder and runs the tests under Xvfb with a fresh settings store (HOME). Arguments go to the
-# xunit console runner (for example: -class StartTests).
+# Builds the program, the SQL Server stand-in and the tests, then runs the tests under Xvfb. Each
+# test class runs as a new install of the program: its own process, a fresh settings store
+# (HOME) and the stand-in on a fresh data folder, so no class sees another's settings or data.
+# Arguments go to the xunit console runner instead (one run; for example: -class deli.Tests.StartTests).
 set -u
 cd "$(dirname "$0")/.."
 # The stand-in owns 127.0.0.1:1433 and the SQL Browser port: each run gets a loopback of its own
@@ -19,29 +20,45 @@ root=$PWD
 dotnet build stubs/SqlServer/SqlServer.vbproj -v q -nologo || exit 1
 dotnet build tests/deli.Tests.vbproj -v q -nologo || exit 1
 work=$(mktemp -d)
-mkdir -p "$work/home" "$work/sql"
-export HOME=$work/home MONO_IOMAP=all LANG=ja_JP.UTF-8 POS_STANDIN_DIR=$work/pos
-dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --data "$work/sql" > "$work/sql.log" 2>&1 &
-sql=$!
-for i in $(seq 1 50); do (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null && break; sleep 0.2; done
-cd tests/bin/Debug/net48
-# Mono keeps the runner alive after the last test (a thread of the X11 driver), so it is ended
-# once it has written its results.
-xvfb-run -a -s "-screen 0 1280x1024x24" timeout 2400 mono xunit.console.exe deli.Tests.dll -noshadow -noappdomain -parallel none -verbose -xml "$work/results.xml" "$@" &
-runner=$!
-while kill -0 $runner 2>/dev/null && [ ! -s "$work/results.xml" ]; do sleep 1; done
-sleep 3
-pkill -P $runner 2>/dev/null; pkill -f "xunit.console.exe deli.Tests.dll -noshadow -noappdomain -parallel none -verbose -xml $work" 2>/dev/null
-wait $runner 2>/dev/null
-cd "$root"
-kill $sql 2>/dev/null
-python3 - "$work/results.xml" <<'PY'
-import sys, xml.etree.ElementTree as ET
-try:
-    a = ET.parse(sys.argv[1]).getroot().find('assembly')
-    print(f"{a.get('passed')} passed, {a.get('failed')} failed, {a.get('skipped')} skipped")
-    sys.exit(1 if int(a.get('failed')) + int(a.get('errors') or 0) > 0 or int(a.get('total')) == 0 else 0)
-except Exception as e:
-    print(f"0 passed, 1 failed ({e})")
-    sys.exit(1)
+export MONO_IOMAP=all LANG=ja_JP.UTF-8
+
+run_one() {   # $1: name of this run; the rest: runner arguments
+    local name=$1 dir=$work/$1; shift
+    mkdir -p "$dir/home" "$dir/sql"
+    export HOME=$dir/home POS_STANDIN_DIR=$dir/pos
+    dotnet "$root/stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll" --data "$dir/sql" > "$dir/sql.log" 2>&1 &
+    local sql=$!
+    for i in $(seq 1 50); do (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null && break; sleep 0.2; done
+    cd "$root/tests/bin/Debug/net48"
+    # Mono keeps the runner alive after the last test (a thread of the X11 driver), so it is
+    # ended once it has written its results.
+    xvfb-run -a -s "-screen 0 1280x1024x24" timeout 1200 mono xunit.console.exe deli.Tests.dll -noshadow -noappdomain -parallel none -verbose -xml "$dir/results.xml" "$@" &
+    local runner=$!
+    while kill -0 $runner 2>/dev/null && [ ! -s "$dir/results.xml" ]; do sleep 1; done
+    sleep 3
+    pkill -f "xunit.console.exe deli.Tests.dll -noshadow -noappdomain -parallel none -verbose -xml $dir/" 2>/dev/null
+    wait $runner 2>/dev/null
+    cd "$root"
+    kill $sql 2>/dev/null; wait $sql 2>/dev/null
+}
+
+if [ $# -gt 0 ]; then
+    run_one all "$@"
+else
+    for class in $(sed -n 's/^Public Class \([A-Za-z]*Tests\)\b.*/\1/p' tests/*.vb); do
+        run_one "$class" -class "deli.Tests.$class"
+    done
+fi
+python3 - "$work" <<'PY'
+import sys, glob, xml.etree.ElementTree as ET
+passed = failed = skipped = 0
+for f in sorted(glob.glob(sys.argv[1] + '/*/')):
+    try:
+        a = ET.parse(f + 'results.xml').getroot().find('assembly')
+        passed += int(a.get('passed')); failed += int(a.get('failed')) + int(a.get('errors') or 0)
+        skipped += int(a.get('skipped'))
+    except Exception as e:
+        print(f"no results from {f}: {e}"); failed += 1
+print(f"{passed} passed, {failed} failed, {skipped} skipped")
+sys.exit(1 if failed or not passed else 0)
 PY
