@@ -21,6 +21,8 @@ Public Class clsBackup
             cmdData.Connection = pConnect
 
             Dim shtKari As String = pstrDataPath & "\backup\dbbackup.bkf"
+            ' The server writes only into an existing folder, and a new install has none yet.
+            System.IO.Directory.CreateDirectory(pstrDataPath & "\backup")
             ' Quotes are doubled because the path goes inside a T-SQL string literal, so O'Neil
             ' becomes O''Neil.
             Dim strKariSql As String = Replace(shtKari, "'", "''")

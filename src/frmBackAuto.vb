@@ -107,9 +107,9 @@ Friend Class frmBackAuto
             backup.CreateEmptyDirectories = False
             Try
                 ' Recurse is False, so only the top level of the backup folder is scanned and the
-                ' autobackup subfolder is not. The filter is a regular expression that admits only
-                ' dbbackup.bkf.
-                backup.CreateZip(strAutoFile, pstrDataPath & "\backup\", blnExcludingRoot, "\\dbbackup.bkf$", Nothing)
+                ' autobackup subfolder is not. The filter is a regular expression on the full path
+                ' (whose last separator is / under Mono) that admits only dbbackup.bkf.
+                backup.CreateZip(strAutoFile, pstrDataPath & "\backup\", blnExcludingRoot, "[\\/]dbbackup.bkf$", Nothing)
             Catch exp As Exception
                 MsgBox("バックアップファイルの圧縮に失敗しました。" & vbCrLf & exp.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "バックアップの失敗")
                 Cursor.Current = Cursors.Default

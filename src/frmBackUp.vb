@@ -49,7 +49,7 @@ Friend Class frmBackUp
         BackUpFileRead()
         'レジストリから取得してデータセット
 		If BackUpPosition(0) = Nothing Then
-			BackUpPosition(0) = pstrDataPath & "\Backup"
+			BackUpPosition(0) = pstrDataPath & "\backup"
 		End If
 		If BackUpPosition(1) = Nothing Then
 			BackUpPosition(1) = "deli.bak"
@@ -66,7 +66,7 @@ Friend Class frmBackUp
         On Error Resume Next
         ChDrive(pstrDataPath)
         ChDir(pstrDataPath & "\data")
-		lblDir.Text = pstrDataPath & "\Backup"
+		lblDir.Text = pstrDataPath & "\backup"
 		txtFile.Text = "deli.bak"
 		BackUpPosition(0) = lblDir.Text
 		BackUpPosition(1) = txtFile.Text
@@ -167,7 +167,7 @@ Friend Class frmBackUp
         Dim fz As New ICSharpCode.SharpZipLib.Zip.FastZip(fzEvents)
         fz.CreateEmptyDirectories = False
         Try
-            fz.CreateZip(strZipFile, pstrDataPath & "\backup\", booRecurse, "\\dbbackup.bkf$", Nothing)
+            fz.CreateZip(strZipFile, pstrDataPath & "\backup\", booRecurse, "[\\/]dbbackup.bkf$", Nothing)
         Catch ex As Exception
             MsgBox("バックアップファイルの圧縮に失敗しました。" & vbCrLf & ex.Message, Microsoft.VisualBasic.MsgBoxStyle.Exclamation, "バックアップの失敗")
             GoTo b_Exit
@@ -258,7 +258,7 @@ b_Exit:
         Dim fz As New ICSharpCode.SharpZipLib.Zip.FastZip(fzEvents)
         fz.CreateEmptyDirectories = False
         Try
-            fz.CreateZip(strZipFile, pstrDataPath & "\backup\", booRecurse, "\\dbbackup.bkf$", Nothing)
+            fz.CreateZip(strZipFile, pstrDataPath & "\backup\", booRecurse, "[\\/]dbbackup.bkf$", Nothing)
         Catch ex As Exception
             MsgBox("バックアップファイルの圧縮に失敗しました。" & vbCrLf & ex.Message, Microsoft.VisualBasic.MsgBoxStyle.Exclamation, "バックアップの失敗")
             GoTo b_Exit

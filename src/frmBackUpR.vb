@@ -17,7 +17,7 @@ Friend Class frmBackUpR
         hlb.SetShowHelp(Me, True)
         hlb.SetHelpKeyword(Me, "360_30_fuku.htm")
         Call BackUpFileRead()
-        If BackUpPosition(0) = Nothing Then BackUpPosition(0) = pstrDataPath & "\Backup"
+        If BackUpPosition(0) = Nothing Then BackUpPosition(0) = pstrDataPath & "\backup"
         If BackUpPosition(1) = Nothing Then BackUpPosition(1) = "deli.bak"
         lblDir.Text = BackUpPosition(0)
         lblFile.Text = BackUpPosition(1)
@@ -92,7 +92,7 @@ Friend Class frmBackUpR
         On Error Resume Next
         ChDrive(pstrDataPath)
         ChDir(pstrDataPath & "\data")
-        lblDir.Text = pstrDataPath & "\Backup"
+        lblDir.Text = pstrDataPath & "\backup"
         lblFile.Text = "deli.bak"
         BackUpPosition(0) = lblDir.Text
         BackUpPosition(1) = lblFile.Text

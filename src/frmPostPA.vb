@@ -27,9 +27,11 @@ Friend Class frmPostPA
         End Select
         System.Windows.Forms.Application.DoEvents()
 
-        ' The chooser is disposed before the lookup dialog opens, so only frmPost stays on screen.
-        Me.Dispose()
+        ' The chooser is hidden before the lookup dialog opens, so only frmPost stays on screen,
+        ' and disposed once it closes (disposed before, Mono's X11 driver fails in frmPost).
+        Me.Hide()
         frmPost.ShowDialog()
+        Me.Dispose()
 
     End Sub
 
