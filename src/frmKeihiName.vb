@@ -38,7 +38,7 @@ Friend Class frmKeihiName
 		frmOutSet._cmdSave_0.Enabled = True
 		frmOutSet._cmdSave_1.Enabled = True
 		
-		Me.Dispose()
+		Me.Close()
 	End Sub
 	
 	Private Sub frmKeihiName_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
@@ -69,4 +69,10 @@ Friend Class frmKeihiName
     Private Sub frmKeihiName_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
+
+	' Mono leaves the calling window disabled when a dialog disposes itself inside ShowDialog, so
+	' the dialog is closed first and disposed here; the next opening starts empty.
+	Private Sub frmKeihiName_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+		Me.Dispose()
+	End Sub
 End Class

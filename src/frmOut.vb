@@ -471,7 +471,7 @@ Friend Class frmOut
 							sWari = pRS.Item("Wari")
 						End If
 						
-						If .WariPo < 0 Then
+						If pRS.Item("WariPo") < 0 Then
 							sWari = sWari + pRS.Item("WariPo")
 						End If
 						
@@ -610,7 +610,7 @@ Friend Class frmOut
 							End If
 							
 							If ShopData.TaxView = 0 Then
-								kihon = Int(kihon * (1 + msmTax))
+								kihon = Int(kihon * (1 + msmTax)) + Wari
 							Else
 								kihon = kihon + Wari
 							End If

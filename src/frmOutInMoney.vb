@@ -21,6 +21,11 @@ Friend Class frmOutInMoney
         
     End Sub
     
+    ' 閉じた後に破棄し、次回は新しいインスタンスで前画面の選択を読み直す
+    Private Sub frmOutInMoney_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.Dispose()
+    End Sub
+    
     Private Sub cmdGo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdGo.Click
 
         Dim i As Short

@@ -27,6 +27,11 @@ Friend Class frmOutMoney
         Me.Close()      ' ＭＤＩメニューに戻す。
     End Sub
 
+    ' 閉じた後に破棄し、次回は新しいインスタンスで前画面の選択を読み直す
+    Private Sub frmOutMoney_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.Dispose()
+    End Sub
+
     '----------------------------------------------------------------------------
     ' 機能   : 「出金」ボタンのクリックイベント
     ' 機能説明: 同じ種別の出金処理を全て追加する
@@ -56,11 +61,9 @@ Friend Class frmOutMoney
             OutMoenyData.Money = CDec(txtMoney.Text)                          '金額を格納
 
             Dim sqlstr As String = "insert into OutMoney (Day,SKey,Name,Stype,OutTime,Money)" & _
-                                    " values(?,?,?,?,?,?)"
+                                    " values(@Day,@SKey,@Name,@Stype,@OutTime,@Money)"
 
             sqlCom.CommandText = sqlstr
-            ' OleDb binds each ? by position, not by name, so the AddWithValue calls must stay in
-            ' the same order as the column list.
             sqlCom.Parameters.Clear()
             sqlCom.Parameters.AddWithValue("@Day", OutMoenyData.Day)
             sqlCom.Parameters.AddWithValue("@SKey", OutMoenyData.Skey)
@@ -128,12 +131,12 @@ Friend Class frmOutMoney
 
                 ' Format "#,#" turns a stored 0 into empty text, which keeps the button disabled.
                 If pRS.HasRows = True Then  ' データが取得できた場合
-                    Do While pRS.Read = True
+                    If pRS.Read = True Then
                         '最新日時の金額取得
 
                         txtMoney.Text = CStr(Format(pRS.Item(0), "#,#"))
 
-                    Loop
+                    End If
                 Else                       ' データが取得できなかった場合
                     txtMoney.Text = Nothing
                 End If

@@ -57,7 +57,7 @@ Friend Class frmSalesStaff
 		Me.lsvStaff.Items.Clear()
 		
 		Dim StaffCnt As Short
-		StaffCnt = 0
+		StaffCnt = 1
 		
 		Dim i As Short
 		Dim j As Short

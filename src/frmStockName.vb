@@ -34,7 +34,7 @@ Friend Class frmStockName
 		
 		frmOutSet._cmdSave_0.Enabled = True
 		frmOutSet._cmdSave_1.Enabled = True
-		Me.Dispose()
+		Me.Close()
 		
 	End Sub
 	
@@ -65,5 +65,11 @@ Friend Class frmStockName
 	
 	Private Sub frmStockName_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		
+	End Sub
+
+	' Mono leaves the calling window disabled when a dialog disposes itself inside ShowDialog, so
+	' the dialog is closed first and disposed here; the next opening starts empty.
+	Private Sub frmStockName_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+		Me.Dispose()
 	End Sub
 End Class
