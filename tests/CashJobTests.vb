@@ -411,4 +411,31 @@ Public Class CashJobTests
                          Assert.Equal("3件 \3,750", total)
                      End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ExitAsksAboutTheBackupAndCancelKeepsTheProgramOpen()
+        Shop.Start()
+        Dim asked As Boolean
+        ' the database is on this PC ((local)), so 終了 goes through the automatic backup prompt
+        UI.WhenShown(Of deli.frmBackAuto)(Sub(b)
+                                              asked = True
+                                              b._cmdGO_2.PerformClick()
+                                          End Sub)
+        UI.Run(Sub() Mdi().mnuExit.PerformClick())
+        Assert.True(asked)
+        Assert.True(UI.Run(Function() Mdi().Visible AndAlso Not Mdi().IsDisposed))
+    End Sub
+
+    <Fact>
+    Public Sub HelpContentsAndWebPageAreHandedToTheSystem()
+        Shop.Start()
+        ' 目次: the HTML Help file beside the program, handed to Help.ShowHelp (a no-op under Mono)
+        UI.Run(Sub() Mdi().mnuMokuji.PerformClick())
+        Assert.EndsWith("\deli.chm", deli.modCommon.HELP_FILE_NAME)
+        ' WEB ﾍﾟｰｼﾞ: the vendor's URL handed to Process.Start, that is to the system's browser; Mono
+        ' 6.8 here finds no browser command and says so
+        Dim ex = Assert.Throws(Of ComponentModel.Win32Exception)(Sub() UI.Run(Sub() Mdi().mnuWeb.PerformClick()))
+        Assert.Contains("System.Diagnostics.Process.Start (System.String fileName)", ex.StackTrace)
+        Assert.Contains("deli.frmMDI.mnuWeb_Click", ex.StackTrace)
+    End Sub
 End Class
