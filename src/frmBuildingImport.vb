@@ -221,8 +221,14 @@ NextData:
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         frmShienSet.Re_View()
-        Me.Dispose()
+        Me.Close()
 
+    End Sub
+
+    ' Mono leaves the calling window disabled when a dialog disposes itself inside ShowDialog, so
+    ' the dialog is closed first and disposed here; the next opening starts empty.
+    Private Sub frmBuildingImport_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.Dispose()
     End Sub
     Dim arrCsvData As New System.Collections.ArrayList
 

@@ -146,6 +146,12 @@ Friend Class frmMenuImport
         ' The menu list form is refreshed before this form is disposed, so imported rows show
         ' there.
         frmMenuSet.Re_View()
+        Me.Close()
+    End Sub
+
+    ' Mono leaves the calling window disabled when a dialog disposes itself inside ShowDialog, so
+    ' the dialog is closed first and disposed here; the next opening starts empty.
+    Private Sub frmMenuImport_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
     End Sub
 
