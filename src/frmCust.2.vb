@@ -315,13 +315,13 @@ Partial Friend Class frmCust
                     ' File names are the ID padded to 8 digits, so ID 123 gives 00000123.bmp,
                     ' while lblID shows 5 digits. Delete errors are ignored so that a missing old
                     ' file does not stop the save.
-                    My.Computer.FileSystem.DeleteFile(strPath & "\" & Format(CurrentID, "00000000") & ".bmp", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                    System.IO.File.Delete(strPath & "\" & Format(CurrentID, "00000000") & ".bmp")
                 Catch ex As Exception
                 End Try
 
                 '保存
                 Try
-                    picDraw.Image.Save(strPath & "\" & Format(CurrentID, "00000000") & ".bmp")
+                    If Not picDraw.Image Is Nothing Then picDraw.Image.Save(strPath & "\" & Format(CurrentID, "00000000") & ".bmp")
                 Catch ex As Exception
                     MsgBox("画像の保存に失敗しました。フォルダへのパスを確認して下さい。", MsgBoxStyle.Exclamation)
                 End Try

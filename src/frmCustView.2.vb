@@ -150,7 +150,7 @@ Partial Friend Class frmCustView
         ' re-enables only those that can follow the current text.
         For k = 166 To 223
             _cmd50(k).Enabled = False
-            _cmd50(k).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            _cmd50(k).BackColor = System.Drawing.SystemColors.Control
         Next
 
 
