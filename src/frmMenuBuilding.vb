@@ -22,8 +22,8 @@ Friend Class frmMenuBuilding
 		If Me.Tag = "Add" Then
 			For Each objNode In tvw.Nodes(0).Nodes
 				sep = Split(objNode.tag, vbTab)
-				If UBound(sep) >= 3 Then
-					If sep(2) = Me.txtBuilding.Text Then
+				If UBound(sep) >= 1 Then
+					If sep(1) = Me.txtBuilding.Text Then
 						' Cancel leaves the tree unchanged and the dialog open. Each matching
 						' entry prompts again.
 						If MsgBox("同一の名称で既に登録されています。登録してもよろしいですか？", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, "マンション名等の重複") = MsgBoxResult.Cancel Then Exit Sub

@@ -31,7 +31,7 @@ Friend Class frmMenuGroup
 			frmMenuSet._cmdSave_0.Enabled = True
 			frmMenuSet._cmdSave_1.Enabled = True
 			
-			Me.Dispose()
+			Me.Close()
 
 		End With
 		
@@ -57,5 +57,11 @@ Friend Class frmMenuGroup
         Else
             cmdOK.Enabled = True
         End If
+	End Sub
+
+	' Mono leaves the calling window disabled when a dialog disposes itself inside ShowDialog, so
+	' the dialog is closed first and disposed here; the next opening starts empty.
+	Private Sub frmMenuGroup_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+		Me.Dispose()
 	End Sub
 End Class

@@ -62,7 +62,7 @@ Friend Class frmMenuName
         ' Enabling save marks the menu as changed.
         frmMenuSet._cmdSave_0.Enabled = True
         frmMenuSet._cmdSave_1.Enabled = True
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmMenuName_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
@@ -169,4 +169,9 @@ Friend Class frmMenuName
         End If
     End Sub
 
+    ' Mono leaves the calling window disabled when a dialog disposes itself inside ShowDialog, so
+    ' the dialog is closed first and disposed here; the next opening starts empty.
+    Private Sub frmMenuName_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.Dispose()
+    End Sub
 End Class

@@ -33,7 +33,7 @@ Friend Class frmMenuSiteiName
 
         '変更済みとする
         frmShienSet._cmdSave_0.Enabled = True
-        frmShienSet._cmdSave_0.Enabled = True
+        frmShienSet._cmdSave_1.Enabled = True
         Me.Close()
 
 

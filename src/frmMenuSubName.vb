@@ -38,7 +38,7 @@ Friend Class frmMenuSubName
         '変更済みとする
         frmMenuSet._cmdSave_0.Enabled = True
         frmMenuSet._cmdSave_1.Enabled = True
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmMenuSubName_Activated(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
@@ -71,5 +71,11 @@ Friend Class frmMenuSubName
 
     Private Sub frmMenuSubName_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+    End Sub
+
+    ' Mono leaves the calling window disabled when a dialog disposes itself inside ShowDialog, so
+    ' the dialog is closed first and disposed here; the next opening starts empty.
+    Private Sub frmMenuSubName_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.Dispose()
     End Sub
 End Class

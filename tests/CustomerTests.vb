@@ -230,4 +230,104 @@ Public Class CustomerTests
         Assert.Contains("frmCust.cmdMap_Click", handOver.StackTrace)
         Assert.True(Said("顧客情報に住所が入力されていないため、表示できません。"))
     End Sub
+
+    <Fact>
+    Public Sub BuildingPickedForTheCustomerIsRegisteredOnce()
+        Shop.Start()
+        AddCust(161, "0511110001", "建物一郎", "ﾀﾃﾓﾉｲﾁﾛｳ")
+        AddCust(162, "0511110002", "建物二郎", "ﾀﾃﾓﾉｼﾞﾛｳ")
+        Dim shown As New List(Of String)
+        For Each id In {161, 162}
+            UI.WhenShown(Of deli.frmOrderBuilding)(Sub(b)
+                                                       b.txtBuilding.Text = "メゾン西新宿"
+                                                       b.cmdGo.PerformClick()
+                                                   End Sub)
+            UI.WhenShown(Of deli.frmCust)(Sub(c)
+                                              c.cmdBuilding.PerformClick()
+                                              shown.Add(c.txtShiku.Text & c.txtBanchi.Text & c.txtBuilding.Text)
+                                              c._cmdOk_0.PerformClick()
+                                          End Sub)
+            OpenCust(id)
+        Next
+        Assert.Equal({"新宿区西新宿2-8-1メゾン西新宿", "新宿区西新宿2-8-1メゾン西新宿"}, shown)
+        Assert.Equal(1, UI.Messages.FindAll(Function(m) m = "マンション情報を登録しました。").Count)
+        Assert.Equal(1, CInt(Shop.Scalar("select count(*) from Building where Name = N'メゾン西新宿'")))
+        Assert.Equal("メゾン西新宿", CStr(Shop.Scalar("select Building from Cust where ID = 162")))
+    End Sub
+
+    ''' <summary>Opens 顧客ランク設定 and sets ranking by monthly orders S..D.</summary>
+    Private Shared Sub SetRank(ByVal ParamArray nums() As String)
+        UI.WhenShown(Of deli.frmCustRank)(Sub(r)
+                                              r._optRank_1.Checked = True
+                                              r._chkSyu_0.Checked = True
+                                              r._chkSyu_1.Checked = False
+                                              Dim boxes = {r._cboNum_0, r._cboNum_1, r._cboNum_2, r._cboNum_3, r._cboNum_4}
+                                              For i = 0 To 4
+                                                  boxes(i).Text = nums(i)
+                                              Next
+                                              r._cmdGo_0.PerformClick()
+                                              If r.Visible Then r.cmdCancel.PerformClick()
+                                          End Sub)
+        UI.Run(Sub() Mdi().mnuCustRank.PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub RankConditionsMustFallFromSToD()
+        Shop.Start()
+        UI.Answers.Enqueue(DialogResult.No)
+        SetRank("10", "10", "7", "5", "3")
+        Assert.True(Said("S > A > B > C > D になるように設定して下さい。"))
+        SetRank("20", "15", "10", "5", "3")
+        Assert.Equal("1,1,0,20,15,10,5,3", CStr(Shop.Scalar("select cast(YN as varchar) + ',' + cast(Num_Use as varchar) + ',' + cast(Money_Use as varchar) + ',' + cast(NumS as varchar) + ',' + cast(NumA as varchar) + ',' + cast(NumB as varchar) + ',' + cast(NumC as varchar) + ',' + cast(NumD as varchar) from Rank")))
+        Assert.Equal(1, CInt(UI.Run(Function() deli.modDB.RankData.YN)))
+    End Sub
+
+    <Fact>
+    Public Sub RanksAreRecalculatedFromLastMonthsOrders()
+        Shop.Start()
+        SetRank("20", "15", "10", "5", "3")
+        AddCust(171, "0521110001", "常連一郎", "ｼﾞｮｳﾚﾝｲﾁﾛｳ")
+        AddCust(172, "0521110002", "新顔二郎", "ｼﾝｶﾞｵｼﾞﾛｳ")
+        Shop.Exec("update Cust set FirstDay = '" & Format(Today.AddYears(-2), "yyyy/MM/dd") & "' where ID in (171, 172)")
+        Shop.Exec("update Cust set Tel1 = '000' where ID = 172")
+        Dim lastMonth = New Date(Today.Year, Today.Month, 10).AddMonths(-1)
+        For k = 1 To 6
+            Dim t = Format(lastMonth.AddHours(k), "yyyy/MM/dd HH:mm:ss")
+            Shop.Exec("insert into Sales (Day,SKey,ID,ComeTime,Goods,Num,Money,MenuSub,DeliEndTime,Status) values ('" &
+                      Format(lastMonth, "yyyyMMdd") & "'," & (70 + k) & "," & If(k = 6, 172, 171) & ",'" & t & "','" & vbTab & "天丼','" & vbTab & "1','" & vbTab & "800','" & vbTab & "（なし）','" & t & "',0)")
+        Next
+        UI.WhenShown(Of deli.frmCustRank)(Sub(r)
+                                              r.cmdRe.PerformClick()
+                                              r.cmdCancel.PerformClick()
+                                          End Sub)
+        UI.Run(Sub() Mdi().mnuCustRank.PerformClick())
+        Assert.True(Said("ランクの更新が完了しました。"))
+        ' five orders last month: C (5 or more), none in the months before: below D
+        Assert.Equal("4,6,6,6,6,6", CStr(Shop.Scalar("select cast(Rank1 as varchar) + ',' + cast(Rank2 as varchar) + ',' + cast(Rank3 as varchar) + ',' + cast(Rank4 as varchar) + ',' + cast(Rank5 as varchar) + ',' + cast(Rank6 as varchar) from Cust where ID = 171")))
+        Assert.Equal(7, CInt(Shop.Scalar("select Rank1 from Cust where ID = 172")))
+        Assert.Equal(CStr(Today.Month), GetSetting("Deli_taro", "CUST", "MONTH"))
+        Assert.True(UI.Run(Function() Mdi().Enabled))
+    End Sub
+
+    <Fact>
+    Public Sub CustomerChartsCountByMotiveAndOrderCount()
+        Shop.Start()
+        AddCust(181, "0531110001", "分析一郎", "ﾌﾞﾝｾｷｲﾁﾛｳ")
+        Shop.Exec("update Cust set Douki = 2, Num = 12 where ID = 181")
+        Dim legends = UI.Run(Function()
+                                 Mdi().mnuCustChart.PerformClick()
+                                 Dim f = deli.My.MyProject.Forms.frmChCust
+                                 Dim res As New List(Of String)
+                                 For Each syu In {1, 2, 0}
+                                     f.cboSyu.SelectedIndex = syu
+                                     f.cmdGo.PerformClick()
+                                     res.AddRange(From p In f.chCust.Series(0).Points Select p.LegendText)
+                                 Next
+                                 Return res
+                             End Function)
+        Dim total = CInt(Shop.Scalar("select count(*) from Cust"))
+        Assert.Contains(deli.modCommon.Douki(2) & " (" & Format(1 / total * 100, "#.0\%") & ")", legends)
+        Assert.Contains("12回 (" & Format(1 / total * 100, "#.0\%") & ")", legends)
+        Assert.Contains("未記入 (100.0%)", legends)
+    End Sub
 End Class
