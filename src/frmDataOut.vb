@@ -135,6 +135,8 @@ Log_Write:
             ' One log file per month, always appended; the name must keep its leading yyyy for the
             ' cleanup below.
             strLogFile = pstrDataPath & "\data\log\ftp\" & Format(Now, "yyyy_MM") & ".log"  'ファイル指定
+            ' A new install has no log folder yet, and StreamWriter makes none.
+            System.IO.Directory.CreateDirectory(pstrDataPath & "\data\log\ftp")
             '書き込みの準備を行います。（パス、追記の指定）
             Dim objStream = New System.IO.StreamWriter(strLogFile, True, System.Text.Encoding.GetEncoding("shift_jis"))
             objStream.Write(strLogText)
