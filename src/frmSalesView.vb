@@ -534,9 +534,9 @@ Partial Friend Class frmSalesView
                 strSkey = """" & dgvSales.Item(1, intCount).Value & """"
                 strOperation = """" & dgvSales.Item(2, intCount).Value & """"
 
-                ' Column 3 is split on spaces. Part 0 is written as the name and part 1 as the
-                ' phone number.
-                strAry = Split(dgvSales.Item(3, intCount).Value, " ")
+                ' Column 3 is "[操作] 名前": part 0 is written as the operation and the rest, spaces
+                ' and all, as the name.
+                strAry = Split(dgvSales.Item(3, intCount).Value, " ", 2)
                 strName = """" & strAry(0) & """"
                 strTel = """" & strAry(1) & """"
                 strPrice = """" & dgvSales.Item(4, intCount).Value & """"

@@ -6,7 +6,7 @@ Imports System.Text
 ''' CSV import and export through the screens that offer them: the menu (出前ﾒﾆｭｰ設定 › メニューデータ
 ''' のインポート/エクスポート), customers (新規顧客登録 › 外部データのインポート), building names
 ''' (入力支援設定), the extracted DM customers (DM発行 › 拡張データ), and from the sales search the item
-''' totals (four layouts) and the reservation totals.
+''' totals (four layouts), the reservation totals and the change/delete log.
 ''' </summary>
 Public Class ImportExportTests
     Private Shared Function Mdi() As deli.frmMDI
@@ -292,5 +292,22 @@ Public Class ImportExportTests
         UI.Run(Sub() f.cmdYo.PerformClick())
         Assert.True(Said("エクスポートが完了しました。"))
         Assert.Equal({"""寿司"",""3"",""2,000"",""6,000"",""A01"""}, File.ReadAllLines(outFile, Encoding.Default))
+    End Sub
+
+    <Fact>
+    Public Sub ChangeLogIsExportedWithTheTotalBeforeTheChange()
+        Shop.Start()
+        Shop.Exec("insert into Cust (ID,Tel1,Tel2,Name,NameKana,Poi) values (8641,'03008641','-1','修正 客','ｼｭｳｾｲ',0)")
+        AddSale("Sales_log", 81, 8641, Today.AddHours(11), 0, "1899/12/31 0:00:00", "天丼", 1000, 2, -200, Format(Today.AddHours(13), "yyyy/MM/dd HH:mm:ss"))
+        Dim outFile = Path.Combine(NewDir("log"), "log.csv")
+        Dim f = SearchToday(8641, 2)
+        UI.Messages.Clear()
+        AnswerFileDialog(outFile)
+        UI.Run(Sub() f.cmdLogExport.PerformClick())
+        Assert.True(Said("エクスポートが完了しました。"))
+        Assert.Equal({"""修正日時"",""売上番号"",""操作"",""名前"",""電話番号"",""操作前注文合計金額""",
+                      """" & Format(Today, "yyyy/MM/dd") & " 13:00"",""" & Format(Today, "MMdd") & "081"",""[修正]"",""修正 客"",""03008641"",""1800""", ""},
+                     File.ReadAllLines(outFile, Encoding.Default))
+        UI.Run(Sub() f.sstTotal.SelectedIndex = 0)
     End Sub
 End Class
