@@ -787,7 +787,11 @@ Module modDB
             ' 0 is left unused on both.
             ReDim CustRank(intCount, 6)
         Else
-            frmCustRankSub.Dispose()
+            ' Closed, not disposed: Mono leaves the calling window disabled when a dialog is
+            ' disposed inside its ShowDialog. Hidden, so it is not activated again (and rerun)
+            ' once the message closes.
+            frmCustRankSub.Close()
+            frmCustRankSub.Hide()
             MsgBox("顧客が未登録です。", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
@@ -797,7 +801,8 @@ Module modDB
 
         ' A YN of 0 means no rank conditions have been saved.
         If RankData.YN = 0 Then
-            frmCustRankSub.Dispose()
+            frmCustRankSub.Close()
+            frmCustRankSub.Hide()
             MsgBox("ランク分けの条件が設定されていません。", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
@@ -1032,8 +1037,10 @@ MakeSkip:
             pRS.Close()
         End Try
 
+        ' Mono ignores Close on a disabled form. Closed and hidden, not disposed, as above.
+        frmCustRankSub.Enabled = True
         frmCustRankSub.Close()
-        frmCustRankSub.Dispose()
+        frmCustRankSub.Hide()
         Cursor.Current = Cursors.Default
         ' Stores the month number of this run under CUST/MONTH.
         SaveSetting("Deli_taro", "CUST", "MONTH", Month(Date.Parse(Now)))

@@ -11,13 +11,6 @@ Public Class CustomerTests
         Return UI.Messages.Exists(Function(m) m IsNot Nothing AndAlso m.Contains(text))
     End Function
 
-    Public Shared Sub Shot(ByVal name As String)
-        Dim t = Now.AddSeconds(1.5)
-        Do While Now < t : Application.DoEvents() : Threading.Thread.Sleep(20) : Loop
-        Dim p = Process.Start("import", "-window root /tmp/shots/" & name & ".png")
-        p.WaitForExit()
-    End Sub
-
     <Fact>
     Public Sub NewCustomerIsRegisteredAndADuplicatePhoneRefused()
         Shop.Start()
@@ -27,7 +20,6 @@ Public Class CustomerTests
                                              f.txtNameKana.Text = "ﾔﾏﾀﾞﾀﾛｳ"
                                              f.txtShiku.Text = "千代田区千代田"
                                              f.txtBanchi.Text = "1-1"
-                                             Shot("custnew")
                                              f.cmdOk.PerformClick()
                                          End Sub)
         UI.Run(Sub() Mdi().mnuCustNew.PerformClick())
@@ -59,7 +51,6 @@ Public Class CustomerTests
                            res.Add(CStr(f.dgvCust.Item(2, 0).Value))
                            Return res
                        End Function)
-        Shot("custview")
         Assert.Equal({"ｻ:2:True", "2", "鈴木次郎"}, r)
     End Sub
 
@@ -97,7 +88,6 @@ Public Class CustomerTests
         AddCust(112, "0461110002", "田中二郎", "ﾀﾅｶｼﾞﾛｳ")
         Dim stillOpen As Boolean
         UI.WhenShown(Of deli.frmCust)(Sub(c)
-                                          Shot("cust")
                                           c.txtTel.Text = "0461110002"
                                           c._cmdOk_1.PerformClick()
                                           stillOpen = c.Visible
@@ -266,7 +256,7 @@ Public Class CustomerTests
                                                   boxes(i).Text = nums(i)
                                               Next
                                               r._cmdGo_0.PerformClick()
-                                              If r.Visible Then r.cmdCancel.PerformClick()
+                                              If r.Visible Then UI.Answers.Enqueue(DialogResult.No) : r.cmdCancel.PerformClick()
                                           End Sub)
         UI.Run(Sub() Mdi().mnuCustRank.PerformClick())
     End Sub
@@ -274,7 +264,6 @@ Public Class CustomerTests
     <Fact>
     Public Sub RankConditionsMustFallFromSToD()
         Shop.Start()
-        UI.Answers.Enqueue(DialogResult.No)
         SetRank("10", "10", "7", "5", "3")
         Assert.True(Said("S > A > B > C > D になるように設定して下さい。"))
         SetRank("20", "15", "10", "5", "3")
@@ -285,17 +274,32 @@ Public Class CustomerTests
     <Fact>
     Public Sub RanksAreRecalculatedFromLastMonthsOrders()
         Shop.Start()
-        SetRank("20", "15", "10", "5", "3")
+        ' Mono raises no Activated without a window manager: the test raises it, as showing would
+        Dim activate As Action(Of deli.frmCustRankSub) = Sub(s) GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {EventArgs.Empty})
         AddCust(171, "0521110001", "常連一郎", "ｼﾞｮｳﾚﾝｲﾁﾛｳ")
         AddCust(172, "0521110002", "新顔二郎", "ｼﾝｶﾞｵｼﾞﾛｳ")
         Shop.Exec("update Cust set FirstDay = '" & Format(Today.AddYears(-2), "yyyy/MM/dd") & "' where ID in (171, 172)")
         Shop.Exec("update Cust set Tel1 = '000' where ID = 172")
+        ' ranks switched on but not saved yet: nothing to rank by, and the dialog stays usable
+        UI.WhenShown(activate)
+        UI.WhenShown(Of deli.frmCustRank)(Sub(r)
+                                              r._optRank_0.Checked = True
+                                              r._cmdGo_1.PerformClick()
+                                              r._optRank_1.Checked = True
+                                              r.cmdRe.PerformClick()
+                                              UI.Answers.Enqueue(DialogResult.No)
+                                              r.cmdCancel.PerformClick()
+                                          End Sub)
+        UI.Run(Sub() Mdi().mnuCustRank.PerformClick())
+        Assert.True(Said("ランク分けの条件が設定されていません。"))
+        SetRank("20", "15", "10", "5", "3")
         Dim lastMonth = New Date(Today.Year, Today.Month, 10).AddMonths(-1)
         For k = 1 To 6
             Dim t = Format(lastMonth.AddHours(k), "yyyy/MM/dd HH:mm:ss")
             Shop.Exec("insert into Sales (Day,SKey,ID,ComeTime,Goods,Num,Money,MenuSub,DeliEndTime,Status) values ('" &
                       Format(lastMonth, "yyyyMMdd") & "'," & (70 + k) & "," & If(k = 6, 172, 171) & ",'" & t & "','" & vbTab & "天丼','" & vbTab & "1','" & vbTab & "800','" & vbTab & "（なし）','" & t & "',0)")
         Next
+        UI.WhenShown(activate)
         UI.WhenShown(Of deli.frmCustRank)(Sub(r)
                                               r.cmdRe.PerformClick()
                                               r.cmdCancel.PerformClick()
