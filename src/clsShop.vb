@@ -136,9 +136,9 @@ Public Class clsShop
 			pRS.Close()
 		Catch oExcept As Exception
 		End Try
-		' The update below has no WHERE clause. Several rows are replaced by one placeholder row
-		' so that it hits exactly one row.
-		If cnt > 1 Then
+		' The update below has no WHERE clause. Several rows (or none, as a new install has) are
+		' replaced by one placeholder row so that it hits exactly one row.
+		If cnt <> 1 Then
 			Try
 				strSQL = "delete from Shop"
 				sqlCom.CommandText = strSQL
@@ -175,8 +175,7 @@ Public Class clsShop
 		sqlCom.CommandText = strSQL
 		Try
 			Dim rno As Short = sqlCom.ExecuteNonQuery
-			' Succeeds only when exactly one row changed. An empty table updates 0 rows and
-			' returns False.
+			' Succeeds only when exactly one row changed.
 			If rno = 1 Then RecShopData = True
 		Catch oExcept As Exception
 			DB_Error(oExcept.Message & New StackFrame(1).GetMethod.Name)

@@ -20,8 +20,10 @@ Friend Class frmMenuGroup
 			Next 
 			
 			If Me.Tag = "Add" Then
-				' Index + 1 puts the new group right after the selection.
-				Dim n As Windows.Forms.TreeNode = .Nodes(0).Nodes.Insert(.SelectedNode.Index + 1, "", Me.txtGroup.Text, 2, 3)
+				' Index + 1 puts the new group right after the selection. Mono's Insert refuses an
+				' index past the end (with the root selected on an empty menu), where .NET adds at
+				' the end, so the index is capped at the count.
+				Dim n As Windows.Forms.TreeNode = .Nodes(0).Nodes.Insert(Math.Min(.SelectedNode.Index + 1, .Nodes(0).Nodes.Count), "", Me.txtGroup.Text, 2, 3)
 				n.Expand()
 				.SelectedNode = n
 			ElseIf Me.Tag = "Change" Then 

@@ -44,7 +44,9 @@ Friend Class frmMenuName
 
             If Me.Tag = "Add" Then
                 'メニューの追加
-                Node = Node.Nodes.Insert(.SelectedNode.Index + 1, "", txtName.Text & " (\" & txtMoney.Text & ")", 4, 0)
+                ' Mono's Insert refuses an index past the end (a group selected whose index is
+                ' beyond its item count), where .NET adds at the end, so the index is capped.
+                Node = Node.Nodes.Insert(Math.Min(.SelectedNode.Index + 1, Node.Nodes.Count), "", txtName.Text & " (\" & txtMoney.Text & ")", 4, 0)
                 ' Tag layout is name, price, reading, item number, separated by tabs, e.g.
                 ' "Ramen<TAB>800<TAB>ﾗｰﾒﾝ<TAB>A12". Activated reads the fields back by position
                 ' 0-3.

@@ -115,6 +115,12 @@ Friend Class frmShienSet
 	End Sub
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+		Me.Close()
+	End Sub
+
+	' Mono leaves the calling window disabled when a dialog disposes itself inside ShowDialog, so
+	' the dialog is closed first and disposed here; the next opening starts empty.
+	Private Sub frmShienSet_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 		Me.Dispose()
 	End Sub
 
