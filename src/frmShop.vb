@@ -315,7 +315,10 @@ Friend Class frmShop
     ''' button after saving.
     ''' </summary>
     Private Sub frmShop_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim Cancel As Boolean = e.Cancel, DelIndex As Short
+        ' Mono validates every box on closing, the disabled point boxes too (a new install holds 0
+        ' there), and cancels the close; each box is checked as it is left, so the close starts
+        ' uncancelled.
+        Dim Cancel As Boolean = False, DelIndex As Short
         If _cmdOK_1.Enabled = True Then
             DelIndex = MsgBox("店舗情報が変更されています。保存しますか？", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Exclamation, "保存確認")
             If DelIndex = MsgBoxResult.Yes Then

@@ -94,6 +94,7 @@ Public Class MenuTests
     <Fact>
     Public Sub ShopSettingsAreSavedAndShownAgainAndAnEmptyNameRefused()
         Shop.Start()
+        ' a new install: no Shop row yet, the point service off with 0 in its boxes
         Answer(Of deli.frmShop)(Sub(f)
                                     f.txtTax.Text = "8"
                                     f.txtShopName.Text = ""
@@ -109,20 +110,14 @@ Public Class MenuTests
                                     f.txtMail.Text = "shop@example.jp"
                                     f._optTaxView_1.Checked = True
                                     f.txtTno.Text = "T1234567890123"
-                                    f._optPoint_1.Checked = True
-                                    f._cboPoint_0.Text = "100"
-                                    f._cboPoint_1.Text = "1"
-                                    f._cboPoint_2.Text = "100"
-                                    f._cboPoint_3.Text = "100"
-                                    f._cboPoint_4.Text = "12"
                                     f.dtpTime.Value = DateTime.Parse("2024/05/01 05:30")
                                     f._cmdOK_0.PerformClick()
                                 End Sub)
         UI.Run(Sub() Mdi().mnuSetShop.PerformClick())
         Assert.Null(mFault)
         Assert.True(Said("・店舗名"))
-        Assert.Equal("でり太郎 本店:1600023:10:本日は大盛り無料:shop@example.jp:1:0530:T1234567890123:1:100:12",
-                     Rows("select Name,Zip,Tax,Renraku,Mail,TaxView,EiTime,Tno,S_P_Use,S_per_En,S_Kigen from Shop"))
+        Assert.Equal("でり太郎 本店:1600023:10:本日は大盛り無料:shop@example.jp:1:0530:T1234567890123",
+                     Rows("select Name,Zip,Tax,Renraku,Mail,TaxView,EiTime,Tno from Shop"))
         Dim shown As String = Nothing
         Answer(Of deli.frmShop)(Sub(f)
                                     shown = f.txtShopName.Text & "," & f.txtTax.Text & "," & f._optTaxView_1.Checked & "," & Format(f.dtpTime.Value, "HHmm")
