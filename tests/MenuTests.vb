@@ -171,17 +171,19 @@ Public Class MenuTests
                                                     b.cmdCancel.PerformClick()
                                                 End Sub)
                 s.btnManAdd.PerformClick()
-                ' the destination dialog opens modeless (Show); its answer saves with OK
+                ' the destination dialog opens modeless (Show); after it キャンセル asks to save: はい
                 Answer(Of deli.frmMenuSiteiName)(Sub(n)
                                                      n.txtSiteiName.Text = "総務部 鈴木様"
                                                      n.cmdOK.PerformClick()
-                                                     s._cmdSave_0.PerformClick()
+                                                     UI.Answers.Enqueue(DialogResult.Yes)
+                                                     s.cmdCancel.PerformClick()
                                                  End Sub)
                 s.btnSiteiAdd.PerformClick()
             End Sub)
         UI.Run(Sub() Mdi().mnuSetShien.PerformClick())
         Assert.Null(mFault)
         Assert.True(Said("同一の名称で既に登録されています。"))
+        Assert.True(Said("設定内容が変更されています。保存しますか？"))
         Assert.Equal("西新宿2-8:メゾン新宿:101", Rows("select Banchi,Name,Banchi2 from Building"))
         Assert.Equal("総務部 鈴木様", Rows("select Name from Sitei"))
         Assert.True(UI.Run(Function() Mdi().Enabled))
