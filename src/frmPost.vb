@@ -88,12 +88,12 @@ Friend Class frmPost
         strPno = Microsoft.VisualBasic.Left(lstPostView.SelectedItem, 3) & Mid$(lstPostView.SelectedItem, 5, 4)
         cntAddress.Text = Mid$(lstPostView.SelectedItem, 10)
         cntPostNo.Text = strPno
-        Dispose()
+        Close()
 
     End Sub
 	
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
-        Call Dispose()
+        Call Close()
     End Sub
 	
 	
@@ -134,8 +134,11 @@ Friend Class frmPost
 
     ''' <summary>
     ''' PostSerch leaves pConnect on ZipDB, so DB_Connect runs on close.
+    ''' Mono leaves the calling window disabled when a dialog disposes itself inside ShowDialog, so
+    ''' the dialog is closed first and disposed here; the next opening starts empty.
     ''' </summary>
     Private Sub frmPost_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         DB_Connect()
+        Me.Dispose()
     End Sub
 End Class

@@ -28,11 +28,17 @@ Friend Class frmPostPA
         System.Windows.Forms.Application.DoEvents()
 
         ' The chooser is hidden before the lookup dialog opens, so only frmPost stays on screen,
-        ' and disposed once it closes (disposed before, Mono's X11 driver fails in frmPost).
+        ' and closed once it returns (disposed before, Mono's X11 driver fails in frmPost).
         Me.Hide()
         frmPost.ShowDialog()
-        Me.Dispose()
+        Me.Close()
 
+    End Sub
+
+    ' Mono leaves the calling window disabled when a dialog disposes itself inside ShowDialog, so
+    ' the dialog is closed first and disposed here; the next opening starts empty.
+    Private Sub frmPostPA_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.Dispose()
     End Sub
 
 End Class
