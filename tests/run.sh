@@ -22,6 +22,7 @@ dotnet build tests/deli.Tests.vbproj -v q -nologo || exit 1
 work=$(mktemp -d)
 export MONO_IOMAP=all LANG=ja_JP.UTF-8
 
+display=99
 run_one() {   # $1: name of this run; the rest: runner arguments
     local name=$1 dir=$work/$1; shift
     mkdir -p "$dir/home" "$dir/sql"
@@ -30,9 +31,12 @@ run_one() {   # $1: name of this run; the rest: runner arguments
     local sql=$!
     for i in $(seq 1 50); do (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null && break; sleep 0.2; done
     cd "$root/tests/bin/Debug/net48"
+    # Each run takes a display number of its own: the last run's Xvfb may still be ending on its
+    # number and would take the new server's socket with it.
+    display=$((display + 1))
     # Mono keeps the runner alive after the last test (a thread of the X11 driver), so it is
     # ended once it has written its results.
-    xvfb-run -a -s "-screen 0 1280x1024x24" timeout 1200 mono xunit.console.exe deli.Tests.dll -noshadow -noappdomain -parallel none -verbose -xml "$dir/results.xml" "$@" &
+    xvfb-run -n $display -a -s "-screen 0 1280x1024x24" timeout 1200 mono xunit.console.exe deli.Tests.dll -noshadow -noappdomain -parallel none -verbose -xml "$dir/results.xml" "$@" &
     local runner=$!
     while kill -0 $runner 2>/dev/null && [ ! -s "$dir/results.xml" ]; do sleep 1; done
     sleep 3
