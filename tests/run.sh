@@ -5,20 +5,21 @@
 # Arguments go to the xunit console runner instead (one run; for example: -class deli.Tests.StartTests).
 set -u
 cd "$(dirname "$0")/.."
+root=$PWD
 # The stand-in owns 127.0.0.1:1433 and the SQL Browser port: each run gets a loopback of its own
-# where it can (root), else one run at a time
-if [ -z "${DELI_NETNS:-}" ] && unshare -n true 2>/dev/null; then
-    exec env DELI_NETNS=1 unshare -n bash "$0" "$@"
-fi
-if [ -n "${DELI_NETNS:-}" ]; then
-    ip link set lo up
-else
+# where it can (root), else one run at a time. The builds come first, outside it: they restore
+# NuGet packages, which needs the network.
+if [ -z "${DELI_NETNS:-}" ]; then
+    dotnet build stubs/SqlServer/SqlServer.vbproj -v q -nologo || exit 1
+    dotnet build tests/deli.Tests.vbproj -v q -nologo || exit 1
+    if unshare -n true 2>/dev/null; then
+        exec env DELI_NETNS=1 unshare -n bash "$0" "$@"
+    fi
     exec 9>/tmp/deli-tests.lock
     flock 9
+else
+    ip link set lo up
 fi
-root=$PWD
-dotnet build stubs/SqlServer/SqlServer.vbproj -v q -nologo || exit 1
-dotnet build tests/deli.Tests.vbproj -v q -nologo || exit 1
 work=$(mktemp -d)
 export MONO_IOMAP=all LANG=ja_JP.UTF-8
 
