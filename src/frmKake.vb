@@ -352,6 +352,8 @@ Partial Friend Class frmKake
             cmdCust.Enabled = False
             cmdPre.Enabled = False
             cmdPrint.Enabled = False
+            _cmdSumi(0).Enabled = False
+            _cmdSumi(1).Enabled = False
         End If
     End Sub
 

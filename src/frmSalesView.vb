@@ -310,12 +310,12 @@ Partial Friend Class frmSalesView
             ' next query while it is open.
             pRS.Close()
         End Try
+        lsvOrder.Items.Clear()
+        lsvStaff.Items.Clear()
         dgvSales.DataSource = dtTbl1
 
         ' COL1 text is yyyy/MM/dd HH:mm, so a descending text sort puts the newest rows first.
         dgvSales.Sort((dgvSales.Columns.Item(1)), System.ComponentModel.ListSortDirection.Descending)
-        lsvOrder.Items.Clear()
-        lsvStaff.Items.Clear()
         If dgvSales.Rows.Count > 0 Then
             cmdCust.Enabled = True
             cmdDel.Enabled = True

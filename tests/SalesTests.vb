@@ -116,6 +116,18 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub FirstOrderFoundShowsItsItemsAndStaff()
+        Shop.Start()
+        AddCust(8508, "先頭 客")
+        AddSale(8560, 8508, Today.AddHours(12), 0, NO_TIME, 0, "天ぷら:900:1")
+        Dim f = SearchToday(8508)
+        UI.Run(Sub()
+                   Assert.Equal("天ぷら", f.lsvOrder.Items(0).Text)
+                   Assert.Equal("注文受付", f.lsvStaff.Items(0).Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ItemTotalsAddUpEachItemOverTheListedOrders()
         Shop.Start()
         AddCust(8504, "集計 客")
@@ -214,5 +226,28 @@ Public Class SalesTests
                End Sub)
         Assert.Equal("Kake", printed)
         UI.Run(Sub() k.Close())
+    End Sub
+
+    <Fact>
+    Public Sub CollectedButtonsGoOffAfterASearchWithNoCredit()
+        Shop.Start()
+        AddCust(8509, "空振 客", 1)
+        AddSale(8561, 8509, Today.AddHours(11), 0, NO_TIME, 1, "天丼:1000:1")
+        UI.Run(Sub()
+                   deli.My.MyProject.Forms.frmMDI.mnuSalesKake.PerformClick()
+                   Dim k = deli.My.MyProject.Forms.frmKake
+                   k.sstSeach.SelectedIndex = 2
+                   k.cmdToday.PerformClick()
+                   k.cboCust.SelectedIndex = k.cboCust.Items.Cast(Of String).ToList().FindIndex(Function(s) s.StartsWith("08509"))
+                   k.dgvKake.CurrentCell = k.dgvKake.Rows(0).Cells(1)
+                   Assert.True(k._cmdSumi_0.Enabled)
+                   ' yesterday the customer had no credit
+                   k.cmdBack.PerformClick()
+                   k.cmdGo.PerformClick()
+                   Assert.Equal(0, k.dgvKake.Rows.Count)
+                   Assert.False(k._cmdSumi_0.Enabled OrElse k._cmdSumi_1.Enabled)
+                   k._cmdSumi_0.PerformClick()
+                   k.Close()
+               End Sub)
     End Sub
 End Class
