@@ -13,7 +13,7 @@ Friend Class frmKeihiName
 			' Only the children of the first root node are checked for a matching name.
 			For	Each i In .Nodes.Item(0).Nodes
 				If i.Text = txtKeihi.Text Then
-					MsgBox("同一の経費名称が既に存在します。", MsgBoxStyle.Exclamation, "入金項目名の重複")
+					MsgBox("同一の経費名称が既に存在します。", MsgBoxStyle.Exclamation, "経費名称の重複")
 					Exit Sub
 				End If
 			Next 

@@ -1019,7 +1019,7 @@ Friend Class frmOut
 
 		If lsvStaff.SelectedItems.Count > 0 Then
 			cmdHai.Enabled = True
-			cmdRegi.Enabled = True
+			cmdRegi.Enabled = lsvStaff.SelectedItems.Item(0).Text <> "配達記録なし"
 		Else
 			cmdHai.Enabled = False
 			cmdRegi.Enabled = False

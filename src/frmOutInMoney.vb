@@ -88,7 +88,7 @@ Friend Class frmOutInMoney
             End If
         Next
         
-        If frmOut.cboSyu.SelectedIndex = 0 Then
+        If frmOut.cboInSyu.SelectedIndex = 0 Then
             strSQL = "select Money from OutMoney where sType = 1 order by Day DESC"
             sqlCom.CommandText = strSQL
             Try

@@ -52,8 +52,6 @@ Friend Class frmSalesStaff
 		lblStartT.Text = Strings.Left(tmpStartT, 2) & ":" & Mid(tmpStartT, 3, 2)
 		lblEndT.Text = Strings.Left(tmpEndT, 2) & ":" & Mid(tmpEndT, 3, 2)
 		
-		Me.Text = "スタッフ別集金集計 [ " & Format(TmpStart, "yyyy/MM/dd HH:mm") & " ～ " & Format(DateAdd(Microsoft.VisualBasic.DateInterval.Minute, -1, TmpEnd), "yyyy/MM/dd HH:mm") & " ] ( " & lblStartT.Text & "-" & lblEndT.Text & " )"
-		
 		Me.lsvStaff.Items.Clear()
 		
 		Dim StaffCnt As Short
@@ -118,6 +116,7 @@ Friend Class frmSalesStaff
 		
 		TmpStart = GetEiKoe(TmpStart, 0)
 		TmpEnd = GetEiKoe(TmpEnd, 1)
+		Me.Text = "スタッフ別集金集計 [ " & Format(TmpStart, "yyyy/MM/dd HH:mm") & " ～ " & Format(DateAdd(Microsoft.VisualBasic.DateInterval.Minute, -1, TmpEnd), "yyyy/MM/dd HH:mm") & " ] ( " & lblStartT.Text & "-" & lblEndT.Text & " )"
 		
 		sql = "select StaffDemae,Sales.Num,Money,Sales.ID,Wari,WariPo,DeliEndTime , Tel1  from Sales LEFT OUTER JOIN Cust ON Sales.ID = Cust.ID where  (DeliEndTime >= '" & TmpStart & "')and(DeliEndTime < '" & TmpEnd & "')" & sqlID & strTime
 		

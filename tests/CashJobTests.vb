@@ -220,6 +220,33 @@ Public Class CashJobTests
     End Sub
 
     <Fact>
+    Public Sub OnlyTheFloatDepositOffersTheLastChangeTakenOut()
+        Shop.Start()
+        WithShopData(0, 1,
+                     Sub()
+                         Out(DAY, 1, 1, "配達A", 5000)
+                         Dim f = OpenRegister()
+                         Dim offered As New List(Of String)
+                         For Each syu In {0, 1}
+                             Dim s = syu
+                             UI.Run(Sub()
+                                        f.cboInSyu.SelectedIndex = s
+                                        f.lsvIn.Items(0).Selected = True
+                                        Raise(f.lsvIn, "OnClick", EventArgs.Empty)
+                                    End Sub)
+                             UI.WhenShown(Of deli.frmOutInMoney)(Sub(dlg)
+                                                                     offered.Add(dlg.txtMoney.Text)
+                                                                     dlg.cmdCancel.PerformClick()
+                                                                 End Sub)
+                             UI.Run(Sub() f.cmdInMoney.PerformClick())
+                         Next
+                         ' 営業前レジ入金 offers the 5,000 taken out; その他 opens empty
+                         Assert.Equal(New String() {"5,000", ""}, offered.ToArray())
+                         UI.Run(Sub() f.Close())
+                     End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DriverPaysInTheCashOnHandOnce()
         Shop.Start()
         WithShopData(0, 1,
@@ -238,6 +265,22 @@ Public Class CashJobTests
                          Assert.Equal("1:配達A:5000 201:配達A:6950", OutRows())
                          UI.Run(Sub() f.Close())
                      End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NothingIsPaidInOnADayWithoutDeliveries()
+        Shop.Start()
+        Dim f = OpenRegister()
+        UI.Run(Sub()
+                   f.dtpMoney.Value = #6/2/2023#
+                   f.cmdRe.PerformClick()
+               End Sub)
+        PickDriver(f, "配達記録なし")
+        UI.Run(Sub()
+                   Assert.False(f.cmdRegi.Enabled)
+                   f.cmdRegi.PerformClick()
+                   f.Close()
+               End Sub)
     End Sub
 
     <Fact>
@@ -352,10 +395,14 @@ Public Class CashJobTests
                                                                     If d.Visible Then d.cmdCancel.PerformClick()
                                                                 End Sub)
                          Next
-                         UI.WhenShown(Of deli.frmKeihiName)(Sub(d)
-                                                                d.txtKeihi.Text = "ガス代"
-                                                                d.cmdOK.PerformClick()
-                                                            End Sub)
+                         For Each name In {"ガス代", "ガス代"}
+                             Dim n = name
+                             UI.WhenShown(Of deli.frmKeihiName)(Sub(d)
+                                                                    d.txtKeihi.Text = n
+                                                                    d.cmdOK.PerformClick()
+                                                                    If d.Visible Then d.cmdCancel.PerformClick()
+                                                                End Sub)
+                         Next
                          UI.WhenShown(Of deli.frmKeihiName)(Sub(d)
                                                                 ' the name shown for change comes in with Activated
                                                                 Raise(d, "OnActivated", EventArgs.Empty)
@@ -366,6 +413,7 @@ Public Class CashJobTests
                                                              s.btnStockAdd.PerformClick()
                                                              s.btnStockAdd.PerformClick()
                                                              s.btnKeihiAdd.PerformClick()
+                                                             s.btnKeihiAdd.PerformClick()
                                                              ' 電気代 renamed
                                                              Dim node = s.tvwKeihi.Nodes(0).Nodes(0)
                                                              GetType(TreeView).GetMethod("OnNodeMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(
@@ -375,6 +423,7 @@ Public Class CashJobTests
                                                          End Sub)
                          UI.Run(Sub() Mdi().mnuRegiOutSet.PerformClick())
                          Assert.True(Said("同一の仕入先名が既に存在します。"))
+                         Assert.Contains("経費名称の重複", UI.Titles)
                          Assert.Equal("八百屋,酒屋,魚屋", String.Join(",", StockNames(1)))
                          Assert.Equal("ガス代,水道代", String.Join(",", StockNames(2)))
                          Assert.Equal("自販機", String.Join(",", StockNames(3)))
@@ -388,8 +437,9 @@ Public Class CashJobTests
                      Sub()
                          Sale(4, "0311112222", "配達B", "うどん", "2", "500", 0, 0, 0)
                          Dim listed As String() = Nothing
-                         Dim total As String = Nothing
+                         Dim total As String = Nothing, heading As String = Nothing
                          UI.WhenShown(Of deli.frmSalesStaff)(Sub(s)
+                                                                 heading = s.Text
                                                                  listed = Rows(s.lsvStaff).Where(Function(r) Not r.Contains("|0|")).OrderBy(Function(r) r).ToArray()
                                                                  total = s.lblKen.Text & " " & s.lblMoney.Text
                                                                  s.btnClose.PerformClick()
@@ -409,6 +459,7 @@ Public Class CashJobTests
                          ' the counter sale is nobody's delivery; each driver keeps his own name
                          Assert.Equal(New String() {"配達A|2|\2,900|-\150|\2,750", "配達B|1|\1,000|\0|\1,000"}, listed)
                          Assert.Equal("3件 \3,750", total)
+                         Assert.Contains("[ 2023/06/01 00:00 ～ 2023/06/01 23:59 ]", heading)
                      End Sub)
     End Sub
 

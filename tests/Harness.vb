@@ -6,11 +6,12 @@ Imports System.Runtime.ExceptionServices
 ''' <summary>
 ''' Runs the program's code on one UI thread, as the program runs it. A timer on that thread
 ''' answers the modal windows the program opens: message boxes (their texts are kept in
-''' Messages, the answer is taken from Answers, else OK) and the dialogs a test asked for with
-''' WhenShown.
+''' Messages, their titles in Titles, the answer is taken from Answers, else OK) and the dialogs
+''' a test asked for with WhenShown.
 ''' </summary>
 Public Module UI
     Public Messages As New List(Of String)
+    Public Titles As New List(Of String)
     Public Answers As New Queue(Of DialogResult)
     Private mHandlers As New List(Of KeyValuePair(Of Type, Action(Of Form)))
     Private mHandled As New List(Of Form)
@@ -129,6 +130,7 @@ Public Module UI
             If f.GetType().Name.Contains("MessageBox") Then
                 MarkHandled(f)
                 Messages.Add(MessageText(f))
+                Titles.Add(f.Text)
                 Dim box = f, answer = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
                 mHost.BeginInvoke(Sub() box.DialogResult = answer)
                 Continue For
