@@ -181,8 +181,7 @@ Aroha_Exit:
             pRS.Close()
         End Try
 
-        ' Adds the current seconds value to Now, so a call at 12:00:30 is stored as 12:01:00.
-        strTime = DateTime.Parse(DateAdd(DateInterval.Second, Second(Now), Now))
+        strTime = Now
 
         If strInTel <> strRecent Then
             strSQL = "insert into CTI (Time,Tel) values('" & strTime & "','" & Replace(strInTel, "'", "''") & "')"
@@ -620,11 +619,10 @@ Disp_Cust:
                     ChkData = Split(sptItemNo(s), ":")
                     txtItemNo.Text = ChkData(0)
                     Try
-                        ' With no third field the index error is swallowed and pstrMailOrderSub
-                        ' keeps its earlier value.
+                        ' With no third field the index error leaves the item without an option.
                         pstrMailOrderSub = ChkData(2)
                     Catch ex As Exception
-
+                        pstrMailOrderSub = Nothing
                     End Try
                     cmdNoGo_Click(cmdNoGo, New System.EventArgs())
 

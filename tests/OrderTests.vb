@@ -138,6 +138,32 @@ Public Class OrderTests
     End Sub
 
     <Fact>
+    Public Sub CallsAreLoggedAtTheTimeTheyCameIn()
+        Shop.Start()
+        AddShopData()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "cti" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        UI.Run(Sub()
+                   deli.modCommon.CtiData.Use = "2"
+                   deli.modCommon.CtiData.Path = dir
+               End Sub)
+        Dim f = OpenOrder()
+        For Each caller In {"0338100011", "0338100012"}
+            ' the log keeps whole seconds (its key): a second apart from any call before
+            Threading.Thread.Sleep(1100)
+            IO.File.WriteAllText(IO.Path.Combine(dir, "cti.dat"), caller & vbCrLf)
+            Dim before = Now.AddSeconds(-1)
+            UI.Run(Sub() f.cmdCTI.PerformClick())
+            Assert.InRange(CDate(Shop.Scalar("select Time from CTI where Tel = '" & caller & "'")), before, Now)
+        Next
+        Assert.Equal("0338100012", CStr(Shop.Scalar("select Tel from CTI order by Time desc")))
+        UI.Run(Sub()
+                   deli.modCommon.CtiData.Use = "0"
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub NumberPickedFromTheCallHistoryIsLookedUp()
         Shop.Start()
         AddShopData()
@@ -265,7 +291,7 @@ Public Class OrderTests
         Dim file = IO.Path.Combine(dir, "order.txt")
         IO.File.WriteAllLines(file, {"1:電話番号" & vbTab & "0338100003", "2:フリガナ" & vbTab & "ﾒｰﾙ ｼﾞﾛｳ", "3:お名前" & vbTab & "メール 次郎",
                                      "4:郵便番号" & vbTab & "1600022", "5:住所" & vbTab & "新宿区新宿", "6:番地" & vbTab & "3-3-3", "7:建物" & vbTab & "",
-                                     "8:メール" & vbTab & "jiro@example.com", "9:DM" & vbTab & "1", "10:品番" & vbTab & "8101:2,8102:1",
+                                     "8:メール" & vbTab & "jiro@example.com", "9:DM" & vbTab & "1", "10:品番" & vbTab & "8101:2:大盛り,8102:1",
                                      "11:配達時間" & vbTab & Format(Today.AddHours(19), "yyyy/MM/dd HH:mm")}, Text.Encoding.GetEncoding("shift_jis"))
         Dim f = OpenOrder()
         UI.Run(Sub()
@@ -276,7 +302,8 @@ Public Class OrderTests
                    Assert.Equal("メール 次郎", f.txtName.Text)
                    Assert.Equal("ﾒｰﾙ ｼﾞﾛｳ", f.txtNameKana.Text)
                    Assert.Equal("3-3-3", f.txtBanchi.Text)
-                   Assert.Equal(2, f.lsvMenu.Items.Count)
+                   ' the option belongs to its item only
+                   Assert.Equal({"天丼(大盛り)", "かつ丼"}, From i As ListViewItem In f.lsvMenu.Items Select i.Text)
                    Assert.Equal("\2,800", f.lblTotal.Text)
                    Assert.True(f.chkTime.Checked)
                    Assert.Equal(Today.AddHours(19), f.dtpTime.Value)
