@@ -50,9 +50,10 @@ Friend Class frmDataOut
         strUploadFile = pstrDataPath & "\data\" & strShopNo & "_data.dat"
         Try '売上データ
             pRS = sqlCom.ExecuteReader      '出荷実績データを取得
+            ' Rewritten on every send, so a day without sales sends an empty file.
+            FileOpen(FileNo, strUploadFile, OpenMode.Output)
 
             If pRS.HasRows = True Then  'データがある場合
-                FileOpen(FileNo, strUploadFile, OpenMode.Output)
 
                 Do While pRS.Read = True
                     ' Flag fields are written as "1" or "0": tel1 equal to "000", kake set, and
@@ -64,8 +65,8 @@ Friend Class frmDataOut
                               IIf(Format(pRS(10), "yyyyMMdd") = pRS(0), "1", "0"))
                 Loop
 
-                FileClose(FileNo)
             End If
+            FileClose(FileNo)
 
         Catch ex As Exception 'データベース処理中のエラー
             DB_Error(ex.Message & New System.Diagnostics.StackFrame(1).GetMethod.Name)

@@ -179,6 +179,13 @@ Public Class BackupTests
             Assert.Contains("""20240505"",1,""弁当""", sent)
             Dim log = File.ReadAllText(DataPath("\data\log\ftp\" & Format(Now, "yyyy_MM") & ".log"), Text.Encoding.GetEncoding("shift_jis"))
             Assert.Contains("・データ送信成功！", log)
+            ' a day without sales: that day's (empty) data goes, not the last day's again
+            OnShown(Of deli.frmDataOut)(Sub(f)
+                                            f.DTPicker1.Value = #5/6/2024#
+                                            f.cmdSend.PerformClick()
+                                        End Sub)
+            UI.Run(Sub() Mdi().mnuDataOut.PerformClick())
+            Assert.DoesNotContain("弁当", File.ReadAllText(Path.Combine(root, "deli-taro/data/1_data.dat")))
         Finally
             ftp.Kill()
             ftp.WaitForExit()
