@@ -394,8 +394,10 @@ Friend Class frmCustNew
         Call cmdSet_Click(cmdSet, New System.EventArgs())
     End Sub
 
+    ' Disposed on every close, so the next 新規登録 starts empty.
     Private Sub frmCustNew_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Cursor.Current = Cursors.Default
+        Me.Dispose()
     End Sub
 
     Private Sub frmCustNew_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

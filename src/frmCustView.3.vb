@@ -172,7 +172,7 @@ Partial Class frmCustView
 
     Private Sub btnDel_Click(ByVal sender As Object, _
                              ByVal e As System.EventArgs) Handles btnDel.Click
-        If MsgBox("顧客ID：" & dgvCust.Item(2, dgvCust.CurrentCellAddress.Y).Value & " を" & vbCrLf & _
+        If MsgBox("顧客ID：" & dgvCust.Item(0, dgvCust.CurrentCellAddress.Y).Value & " を" & vbCrLf & _
                   "削除してもよろしいですか？", _
                   MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "顧客データの削除確認") = MsgBoxResult.Yes Then
             CurrentID = dgvCust.Item(0, dgvCust.CurrentCellAddress.Y).Value

@@ -25,6 +25,14 @@ Public Class CustomerTests
         UI.Run(Sub() Mdi().mnuCustNew.PerformClick())
         Assert.True(Said("顧客登録が完了しました。"))
         Assert.Equal("山田太郎", CStr(Shop.Scalar("select Name from Cust where Tel1 = '0311112222'")))
+        ' the next 新規登録 starts empty
+        Dim shown As String = Nothing
+        UI.WhenShown(Of deli.frmCustNew)(Sub(f)
+                                             shown = f.txtName.Text & f.txtNameKana.Text & f.txtBanchi.Text
+                                             f.cmdCancel.PerformClick()
+                                         End Sub)
+        UI.Run(Sub() Mdi().mnuCustNew.PerformClick())
+        Assert.Equal("", shown)
     End Sub
 
     Private Shared Sub AddCust(ByVal id As Integer, ByVal tel As String, ByVal name As String, ByVal kana As String)
@@ -123,6 +131,7 @@ Public Class CustomerTests
                End Sub)
         UI.Answers.Enqueue(DialogResult.No)
         UI.Run(Sub() deli.My.MyProject.Forms.frmCustView.btnDel.PerformClick())
+        Assert.Contains("顧客ID：00121 を" & vbCrLf & "削除してもよろしいですか？", UI.Messages)
         Assert.Equal(1, CInt(Shop.Scalar("select count(*) from Cust where ID = 121")))
         UI.Answers.Enqueue(DialogResult.Yes)
         UI.Run(Sub()
