@@ -274,7 +274,7 @@ Partial Friend Class frmOrderChange
             If pRS.HasRows Then
                 Do Until Not pRS.Read
                     Dim serial As Short = cboStaff.Items.Add(pRS.Item(0))
-                    If frmTop.lblStaff.Text = pRS(0) Then cboStaff.SelectedIndex = serial
+                    If SalesData.StaffOrder = pRS(0) Then cboStaff.SelectedIndex = serial
                 Loop
             End If
         Catch EX As Exception

@@ -441,7 +441,7 @@ Partial Friend Class frmSalesView
         ' The points and the counts below are those of this order's customer.
         CustomerData.GetData(CurrentID)
 
-        If MsgBox(dgvSales.Item(1, dgvSales.CurrentCellAddress.Y).Value & " 「" & dgvSales.Item(2, dgvSales.CurrentCellAddress.Y).Value & "」" & " 様の売上履歴を削除しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation, "削除確認") = MsgBoxResult.Yes Then
+        If MsgBox(dgvSales.Item(1, dgvSales.CurrentCellAddress.Y).Value & " 「" & dgvSales.Item(3, dgvSales.CurrentCellAddress.Y).Value & "」" & " 様の売上履歴を削除しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation, "削除確認") = MsgBoxResult.Yes Then
             ' Points are handled only when point use is "1" and the balance is not negative, and
             ' always before the sale is deleted.
             If ShopData.S_P_Use = "1" And CustomerData.Poi >= 0 Then

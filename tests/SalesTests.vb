@@ -63,6 +63,8 @@ Public Class SalesTests
         AddCust(8501, "変更 掛子", 1)
         Dim day = Format(Today, "yyyyMMdd")
         AddSale(8551, 8501, Today.AddHours(12), 0, NO_TIME, 1, "天丼:1000:1", "かつ丼:800:1")
+        Shop.Exec("insert into Staff (Name) values ('佐藤')")
+        Shop.Exec("update Sales set StaffOrder = '佐藤' where Day = '" & day & "' and SKey = 8551")
         Dim f = SearchToday(8501)
         UI.WhenShown(Of deli.frmOrderChange)(Sub(c)
                                                  c.lsvMenu.Items(0).Selected = True
@@ -72,6 +74,7 @@ Public Class SalesTests
         UI.Run(Sub() f.cmdChange.PerformClick())
         Assert.StartsWith(vbTab & "2" & vbTab & "1" & vbTab, CStr(Shop.Scalar("select Num from Sales where Day = '" & day & "' and SKey = 8551")))
         Assert.Equal(2800, CInt(Shop.Scalar("select Money from Kake where Day = '" & day & "' and SKey = 8551")))
+        Assert.Equal("佐藤", CStr(Shop.Scalar("select StaffOrder from Sales where Day = '" & day & "' and SKey = 8551")))
         ' the order as it was is kept in the change log
         Assert.StartsWith(vbTab & "1" & vbTab & "1" & vbTab, CStr(Shop.Scalar("select Num from Sales_log where Day = '" & day & "' and SKey = 8551")))
     End Sub
@@ -104,6 +107,7 @@ Public Class SalesTests
         ' 「いいえ」 keeps the order
         UI.Answers.Enqueue(DialogResult.No)
         UI.Run(Sub() f.cmdDel.PerformClick())
+        Assert.Contains(UI.Messages, Function(m) m.EndsWith(" 「取消 客」 様の売上履歴を削除しますか？"))
         Assert.Equal(1, CInt(Shop.Scalar("select count(*) from Sales where Day = '" & day & "' and SKey = 8553")))
         UI.Answers.Enqueue(DialogResult.Yes)
         UI.Run(Sub() f.cmdDel.PerformClick())
