@@ -376,6 +376,8 @@ Next_End:
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 	End Sub
 	Private Sub _udnCopy_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles _udnCopy_0.ValueChanged, _udnCopy_1.ValueChanged
+		' Raised by the designer's values too, before Load reads the saved counts.
+		If _udnCopy.Count = 0 Then Exit Sub
 		Dim Index As Short = CType(sender, NumericUpDown).Tag
 		Select Case Index
 			Case 0

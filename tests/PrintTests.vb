@@ -126,6 +126,34 @@ Public Class PrintTests
         Assert.Contains("1,800", text)
     End Sub
     <Fact>
+    Public Sub ReceiptCopiesSetInSetteiHoldForEachReceipt()
+        Shop.Start()
+        Order(906)
+        ' 詳細設定: the order slip (ご注文書) on the receipt printer, two copies
+        UI.WhenShown(Of deli.frmSettei)(Sub(f)
+                                            f._chkSyu_0.Checked = True
+                                            f.udnCopy0.Value = 2
+                                            f._cmdOk_0.PerformClick()
+                                        End Sub)
+        UI.Run(Sub() deli.My.MyProject.Forms.frmMDI.mnuSettei.PerformClick())
+        Dim file = Path.Combine(Environment.GetEnvironmentVariable("POS_STANDIN_DIR"), "DeliPR.txt")
+        Dim before = If(IO.File.Exists(file), IO.File.ReadAllText(file).Length, 0)
+        Environment.SetEnvironmentVariable("POS_STANDIN_DEVICES", "DeliPR")
+        Try
+            ' the receipt window made anew, as the first receipt of a run makes it
+            UI.Run(Sub() deli.My.MyProject.Forms.frmPrinterR = Nothing)
+            For i = 1 To 2
+                UI.WhenShown(Of deli.frmPrinterR)(Sub(f) f.cmdPrint.PerformClick())
+                UI.Run(Sub() deli.My.MyProject.Forms.frmPrinterR.ShowDialog())
+            Next
+        Finally
+            Environment.SetEnvironmentVariable("POS_STANDIN_DEVICES", Nothing)
+        End Try
+        Assert.Equal("2", GetSetting("Deli_taro", "RP", "COPY0", ""))
+        Assert.Equal(4, System.Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(file).Substring(before), "唐揚げ弁当").Count)
+    End Sub
+
+    <Fact>
     Public Sub SalesTotalsPagePrintsTheDaysSum()
         Shop.Start()
         Shop.Exec("delete from Sales where Day = '20240501'")
