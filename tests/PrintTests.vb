@@ -150,6 +150,7 @@ Public Class PrintTests
             Environment.SetEnvironmentVariable("POS_STANDIN_DEVICES", Nothing)
         End Try
         Assert.Equal("2", GetSetting("Deli_taro", "RP", "COPY0", ""))
+        ' two receipts of two copies each
         Assert.Equal(4, System.Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(file).Substring(before), "唐揚げ弁当").Count)
     End Sub
 
