@@ -241,7 +241,7 @@ Friend Class frmMenuSet
     Private Sub mnuSubDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSubDel.Click, btnSubDel.Click
         If MsgBox("「" & tvwSub.SelectedNode.Text & "」を削除してもよろしいですか？", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "削除確認") = MsgBoxResult.No Then Exit Sub
 
-        tvwSub.Nodes.Remove(tvwSub.SelectedNode)
+        tvwSub.SelectedNode.Remove()
 
         buttonViewSub(tvwSub.SelectedNode)
         '保存を有効にする
@@ -282,7 +282,7 @@ Friend Class frmMenuSet
         buttonViewSub(node2)
 
         nnNode = Nothing
-        tvwSub.Nodes.Remove(nNode)
+        nNode.Remove()
         '保存を有効にする
         _cmdSave(0).Enabled = True
         _cmdSave(1).Enabled = True
@@ -626,7 +626,7 @@ Friend Class frmMenuSet
             End If
         End If
 
-        tvwMenu.Nodes.Remove(nNode)
+        nNode.Remove()
 
         tvwMenu.SelectedNode = showNode
         buttonView(showNode)

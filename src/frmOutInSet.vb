@@ -84,7 +84,7 @@ Friend Class frmOutInSet
     Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click, mnuInDel.Click
 
         If MsgBox("「" & tvwIn.SelectedNode.Text & "」を削除してもよろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "削除確認") = MsgBoxResult.No Then Exit Sub
-        tvwIn.Nodes.Remove(tvwIn.SelectedNode)
+        tvwIn.SelectedNode.Remove()
         Call buttonView(tvwIn.SelectedNode)
 
         _cmdSave(0).Enabled = True
@@ -201,7 +201,7 @@ Friend Class frmOutInSet
         Call buttonView(iNode)
 
         ' The original is removed only after the copy has been selected.
-        tvwIn.Nodes.Remove(nObj)
+        nObj.Remove()
         _cmdSave(0).Enabled = True
         _cmdSave(1).Enabled = True
     End Sub

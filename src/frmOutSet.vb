@@ -209,7 +209,7 @@ Friend Class frmOutSet
         If Rc = MsgBoxResult.No Then
             Exit Sub
         End If
-        tvwStock.Nodes.Remove(tvwStock.SelectedNode)
+        tvwStock.SelectedNode.Remove()
         buttonViewStock(tvwStock.SelectedNode)
         _cmdSave(0).Enabled = True
         _cmdSave(1).Enabled = True
@@ -235,7 +235,7 @@ Friend Class frmOutSet
         If Rc = MsgBoxResult.No Then
             Exit Sub
         End If
-        tvwKeihi.Nodes.Remove(tvwKeihi.SelectedNode)
+        tvwKeihi.SelectedNode.Remove()
         buttonViewKeihi(tvwKeihi.SelectedNode)
         _cmdSave(0).Enabled = True
         _cmdSave(1).Enabled = True
@@ -272,7 +272,7 @@ Friend Class frmOutSet
         buttonViewStock(nNode)
 
         NextNode = Nothing
-        tvwStock.Nodes.Remove(selNode)
+        selNode.Remove()
         _cmdSave(0).Enabled = True
         _cmdSave(1).Enabled = True
 		
@@ -310,7 +310,7 @@ Friend Class frmOutSet
         buttonViewKeihi(nNode)
 
         NextNode = Nothing
-        tvwKeihi.Nodes.Remove(selNode)
+        selNode.Remove()
         _cmdSave(0).Enabled = True
         _cmdSave(1).Enabled = True
 

@@ -370,7 +370,7 @@ Friend Class frmShienSet
 		' Moving works by inserting a copy and then removing the original. For example, in A,B,C,
 		' moving C up inserts a copy at B's index 1, giving A,C',B,C, and the removal leaves
 		' A,C',B. Moving A down inserts at B's index plus 1, giving B,A',C.
-		tvwBuilding.Nodes.Remove(currentNode)
+		currentNode.Remove()
         ' 設定保存ボタンを Enabled に
         _cmdSave(0).Enabled = True
         _cmdSave(1).Enabled = True
@@ -408,7 +408,7 @@ Friend Class frmShienSet
 		tvwSitei.SelectedNode = newNode
         buttonViewSitei(newNode)
 		
-		tvwSitei.Nodes.Remove(currentNode)
+		currentNode.Remove()
         ' 設定保存ボタンを Enabled に
         _cmdSave(0).Enabled = True
         _cmdSave(1).Enabled = True
@@ -428,7 +428,7 @@ Friend Class frmShienSet
 	
 	Private Sub mnuDel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuDel.Click, btnManDel.Click
 		If MsgBox("「" & tvwBuilding.SelectedNode.Text & "」を削除してもよろしいですか？", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "削除確認") = MsgBoxResult.No Then Exit Sub
-		tvwBuilding.Nodes.Remove(tvwBuilding.SelectedNode)
+		tvwBuilding.SelectedNode.Remove()
         buttonView(tvwBuilding.SelectedNode)
         ' 設定保存ボタンを Enabled に
         _cmdSave(0).Enabled = True
@@ -437,7 +437,7 @@ Friend Class frmShienSet
 	
 	Private Sub mnuSiteiDel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSiteiDel.Click, btnSiteiDel.Click
 		If MsgBox("「" & tvwSitei.SelectedNode.Text & "」を削除してもよろしいですか？", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "削除確認") = MsgBoxResult.No Then Exit Sub
-		tvwSitei.Nodes.Remove(tvwSitei.SelectedNode)
+		tvwSitei.SelectedNode.Remove()
 		buttonViewSitei(tvwSitei.SelectedNode)
         ' 設定保存ボタンを Enabled に
         _cmdSave(0).Enabled = True

@@ -81,7 +81,7 @@ Friend Class frmStaffSet
         '削除
 
         '削除予定
-        Call tvwStaff.Nodes.Remove(tvwStaff.SelectedNode)
+        Call tvwStaff.SelectedNode.Remove()
 
         'ノードのフォーカス移動
         Call buttonView(tvwStaff.SelectedNode)
@@ -227,7 +227,7 @@ Friend Class frmStaffSet
         'ノードのフォーカス移動
         Call buttonView(dstNode)
 
-        tvwStaff.Nodes.Remove(prvNode)
+        prvNode.Remove()
 
         _cmdSave(0).Enabled = True
         _cmdSave(1).Enabled = True

@@ -397,6 +397,9 @@ Module modCommon
         On Error GoTo 0
 
         oNode.Nodes.Clear()
+        ' Windows selects the parent when its selected child is cleared; Mono leaves no node
+        ' selected, and the callers read SelectedNode next.
+        oNode.TreeView.SelectedNode = oNode
 
         If updown = True Then
             For i = 0 To slSort.Count - 1

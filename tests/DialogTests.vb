@@ -87,6 +87,27 @@ Public Class DialogTests
     End Sub
 
     <Fact>
+    Public Sub StaffListMovesSortsAndDeletes()
+        Shop.Start()
+        Shop.Exec("delete from Staff")
+        For Each name In {"さとう", "あべ", "かとう"}
+            Shop.Exec("insert into Staff (Name) values (N'" & name & "')")
+        Next
+        Dim steps As String() = Nothing
+        UI.WhenShown(Of deli.frmStaffSet)(Sub(f)
+                                              steps = Trees.MoveSortAndDelete(f.tvwStaff, f.btnUp, f.btnDown, f.btnSort, f.btnDel)
+                                              f._cmdSave_0.PerformClick()
+                                          End Sub)
+        Try
+            UI.Run(Sub() Mdi().mnuSetStaff.PerformClick())
+            Assert.Equal({"あべ さとう かとう", "さとう あべ かとう", "あべ かとう さとう", "あべ さとう"}, steps)
+            Assert.Equal("あべ,さとう", Trees.Saved("select Name from Staff"))
+        Finally
+            Shop.Exec("delete from Staff")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PhoneBookCsvIsImportedAndNamesTheCallingNumber()
         Shop.Start()
         Dim csv As String = Path.Combine(Path.GetTempPath(), "telbook.csv")
