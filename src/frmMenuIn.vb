@@ -198,7 +198,6 @@ Friend Class frmMenuIn
             formPreMenu.txtMojiSearch.Text = Nothing
         End If
 
-		Me.Dispose()
 		Me.Close()
 	End Sub
 	

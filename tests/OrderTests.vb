@@ -79,6 +79,41 @@ Public Class OrderTests
     End Sub
 
     <Fact>
+    Public Sub OrdersTakenThroughTheItemDialogLeaveTheWindowsUsable()
+        Shop.Start()
+        AddShopData()
+        Dim before = CInt(Shop.Scalar("select count(*) from Sales where ID = " & CUST_ID))
+        For order = 1 To 2
+            ' 注文受付 again for each order (確定 closes it); each item number opens the
+            ' quantity/option dialog (SET/MENU not 1), and its OK adds the line
+            Dim f = OpenOrder()
+            UI.Run(Sub()
+                       SaveSetting("Deli_taro", "SET", "MENU", "0")
+                       f.txtTel.Text = TEL
+                       f.cmdCheck.PerformClick()
+                   End Sub)
+            For Each no In {"8101", "8102"}
+                UI.WhenShown(Of deli.frmMenuIn)(Sub(d)
+                                                    GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {EventArgs.Empty})
+                                                    d.cboNum.Text = "2"
+                                                    d.cmdOk.PerformClick()
+                                                End Sub)
+                UI.Run(Sub() AddItem(f, no))
+                Assert.True(UI.Run(Function() f.Enabled AndAlso deli.My.MyProject.Forms.frmMDI.Enabled))
+            Next
+            UI.Run(Sub()
+                       Assert.Equal(2, f.lsvMenu.Items.Count)
+                       f.btnGo.PerformClick()
+                   End Sub)
+            Assert.StartsWith(vbTab & "天丼" & vbTab & "かつ丼" & vbTab & vbTab, CStr(LastSale("Goods", CUST_ID)))
+            Assert.StartsWith(vbTab & "2" & vbTab & "2" & vbTab & "0", CStr(LastSale("Num", CUST_ID)))
+        Next
+        UI.Run(Sub() SaveSetting("Deli_taro", "SET", "MENU", "1"))
+        Assert.Equal(before + 2, CInt(Shop.Scalar("select count(*) from Sales where ID = " & CUST_ID)))
+        Assert.True(UI.Run(Function() deli.My.MyProject.Forms.frmMDI.Enabled))
+    End Sub
+
+    <Fact>
     Public Sub DiscountLargerThanTheOrderIsRefused()
         Shop.Start()
         AddShopData()
