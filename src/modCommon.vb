@@ -1291,9 +1291,11 @@ Module modCommon
         If data.Length < startIndex + length Then
             length = data.Length - startIndex
         End If
-        Dim ret As String = enc.GetString(data, startIndex, length)
+        ' Mono decodes a lone lead byte at the end as two characters, "・" and Chr(0); without the
+        ' Chr(0) a cut half counts as one character, as on Windows.
+        Dim ret As String = enc.GetString(data, startIndex, length).TrimEnd(ChrW(0))
         '最初の一文字が文字化けした場合は削除する。
-        Dim c As String = enc.GetString(data, 0, startIndex + 1)
+        Dim c As String = enc.GetString(data, 0, startIndex + 1).TrimEnd(ChrW(0))
         ' If a cut splits a two-byte character, its decoded half will not match the original
         ' character at that position and is dropped. For example, "あいう" with start 1 and length 4
         ' returns "い".
@@ -1301,7 +1303,7 @@ Module modCommon
             ret = ret.Substring(1)
         End If
         '最後の一文字が文字化けした場合は削除する。
-        c = enc.GetString(data, 0, startIndex + length)
+        c = enc.GetString(data, 0, startIndex + length).TrimEnd(ChrW(0))
         If 0 < ret.Length AndAlso value(c.Length - 1) <> ret(ret.Length - 1) Then
             ret = ret.Substring(0, ret.Length - 1)
         End If

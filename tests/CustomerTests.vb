@@ -112,6 +112,40 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
+    Public Sub NotesAndAttributeAreStoredWholeAndCutOnlyAtAWholeCharacter()
+        Shop.Start()
+        UI.WhenShown(Of deli.frmCustNew)(Sub(f)
+                                             f.txtTel.Text = "0461330001"
+                                             f.txtName.Text = "備考花子"
+                                             f.txtNameKana.Text = "ﾋﾞｺｳﾊﾅｺ"
+                                             f.txtAttr.Text = "常連"
+                                             f.cmdOk.PerformClick()
+                                         End Sub)
+        UI.Run(Sub() Mdi().mnuCustNew.PerformClick())
+        Dim id = CInt(Shop.Scalar("select ID from Cust where Tel1 = '0461330001'"))
+        Assert.Equal("常連", CStr(Shop.Scalar("select Attr from Cust where ID = " & id)))
+        ' 顧客詳細 saved twice: the second save writes back what the first stored
+        UI.WhenShown(Of deli.frmCust)(Sub(c)
+                                          c.txtEtc.Text = "オートロック、裏口から"
+                                          c._cmdOk_0.PerformClick()
+                                      End Sub)
+        OpenCust(id)
+        UI.WhenShown(Of deli.frmCust)(Sub(c)
+                                          c.txtName.Text = "備考 花子"
+                                          c._cmdOk_0.PerformClick()
+                                      End Sub)
+        OpenCust(id)
+        Assert.Equal("オートロック、裏口から|常連", CStr(Shop.Scalar("select Etc + '|' + Attr from Cust where ID = " & id)))
+        ' 51 bytes into 50: the double-byte character cut in the middle is left out whole
+        UI.WhenShown(Of deli.frmCust)(Sub(c)
+                                          c.txtEtc.Text = "a" & StrDup(25, "あ")
+                                          c._cmdOk_0.PerformClick()
+                                      End Sub)
+        OpenCust(id)
+        Assert.Equal("a" & StrDup(24, "あ"), CStr(Shop.Scalar("select Etc from Cust where ID = " & id)))
+    End Sub
+
+    <Fact>
     Public Sub CustomerIsDeletedAfterTheQuestion()
         Shop.Start()
         AddCust(121, "0471110001", "削除太郎", "ｻｸｼﾞｮﾀﾛｳ")
