@@ -248,6 +248,9 @@ Partial Class frmDM
 
     End Sub
     Private Sub cboRe_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboRe.Validating
+        ' Windows never validates a disabled box (再来店日 unchecked); Mono does, also when the
+        ' hidden screen is closed with the program.
+        If Not cboRe.Enabled Then Exit Sub
         ' Non-numeric text keeps focus in the box and stops the checks below.
         If Not IsNumeric(Me.cboRe.Text) Then
             '数字以外が入力された場合

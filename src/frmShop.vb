@@ -23,6 +23,8 @@ Friend Class frmShop
         ' The Tag ("0" to "4") picks the box in _cboPoint, so this depends on the list having been
         ' filled in Load.
         Dim Cancel As Boolean = e.Cancel, idx As Short = CShort(CType(sender, ComboBox).Tag)
+        ' Windows never validates a disabled box (the point service off); Mono does on closing.
+        If Not _cboPoint(idx).Enabled Then Exit Sub
         ' Empty passes here. cmdOK_Click rejects an empty box when the point service is on.
         If _cboPoint(idx).Text = "" Then
             Cancel = False
@@ -315,9 +317,8 @@ Friend Class frmShop
     ''' button after saving.
     ''' </summary>
     Private Sub frmShop_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        ' Mono validates every box on closing, the disabled point boxes too (a new install holds 0
-        ' there), and cancels the close; each box is checked as it is left, so the close starts
-        ' uncancelled.
+        ' Mono validates every box on closing and cancels the close when one fails; each box is
+        ' checked as it is left, so the close starts uncancelled.
         Dim Cancel As Boolean = False, DelIndex As Short
         If _cmdOK_1.Enabled = True Then
             DelIndex = MsgBox("店舗情報が変更されています。保存しますか？", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Exclamation, "保存確認")

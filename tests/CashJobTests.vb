@@ -415,14 +415,19 @@ Public Class CashJobTests
     <Fact>
     Public Sub ExitAsksAboutTheBackupAndCancelKeepsTheProgramOpen()
         Shop.Start()
-        Dim asked As Boolean
+        Dim asked As Boolean, saidBefore As String() = Nothing
         ' the database is on this PC ((local)), so 終了 goes through the automatic backup prompt
+        UI.Messages.Clear()
         UI.WhenShown(Of deli.frmBackAuto)(Sub(b)
                                               asked = True
+                                              saidBefore = UI.Messages.ToArray()
                                               b._cmdGO_2.PerformClick()
                                           End Sub)
         UI.Run(Sub() Mdi().mnuExit.PerformClick())
         Assert.True(asked)
+        ' straight to the prompt: no message from the hidden DM screen's disabled boxes
+        Assert.Empty(saidBefore)
+        Assert.Empty(UI.Messages)
         Assert.True(UI.Run(Function() Mdi().Visible AndAlso Not Mdi().IsDisposed))
     End Sub
 

@@ -126,6 +126,8 @@ Public Class MenuTests
         UI.Run(Sub() Mdi().mnuSetShop.PerformClick())
         Assert.Null(mFault)
         Assert.Equal("でり太郎 本店,10,True,0530", shown)
+        ' the disabled point boxes are not checked on closing, after OK nor after キャンセル
+        Assert.False(Said("０及びマイナスの値は入力できません。"))
         Assert.True(UI.Run(Function() Mdi().Enabled))
     End Sub
 
