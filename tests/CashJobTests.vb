@@ -325,6 +325,47 @@ Public Class CashJobTests
                      End Sub)
     End Sub
 
+    ''' <summary>Three entries of each of the given item kinds (Stock.sType), in no order.</summary>
+    Private Shared Sub ThreeItems(ParamArray ByVal sTypes As Integer())
+        Shop.Exec("delete from Stock")
+        For Each t In sTypes
+            For Each name In {"さ行", "あ行", "か行"}
+                Shop.Exec("insert into Stock (Name,sType) values (N'" & name & t & "'," & t & ")")
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DepositItemsMoveSortAndDelete()
+        Shop.Start()
+        ThreeItems(3)
+        Dim steps As String() = Nothing
+        UI.WhenShown(Of deli.frmOutInSet)(Sub(s)
+                                              steps = Trees.MoveSortAndDelete(s.tvwIn, s.btnUp, s.btnDown, s.btnSort, s.btnDel)
+                                              s._cmdSave_0.PerformClick()
+                                          End Sub)
+        UI.Run(Sub() Mdi().mnuRegiInSet.PerformClick())
+        Assert.Equal({"あ行3 さ行3 か行3", "さ行3 あ行3 か行3", "あ行3 か行3 さ行3", "あ行3 さ行3"}, steps)
+        Assert.Equal("あ行3,さ行3", Trees.Saved("select Name from Stock where sType = 3"))
+    End Sub
+
+    <Fact>
+    Public Sub SuppliersAndExpensesMoveSortAndDelete()
+        Shop.Start()
+        ThreeItems(1, 2)
+        Dim steps As New List(Of String)
+        UI.WhenShown(Of deli.frmOutSet)(Sub(s)
+                                            steps.AddRange(Trees.MoveSortAndDelete(s.tvwStock, s.btnStockUp, s.btnStockDown, s.btnStockSort, s.btnStockDel))
+                                            steps.AddRange(Trees.MoveSortAndDelete(s.tvwKeihi, s.btnKeihiUp, s.btnKeihiDown, s.btnKeihiSort, s.btnKeihiDel))
+                                            s._cmdSave_0.PerformClick()
+                                        End Sub)
+        UI.Run(Sub() Mdi().mnuRegiOutSet.PerformClick())
+        Assert.Equal({"あ行1 さ行1 か行1", "さ行1 あ行1 か行1", "あ行1 か行1 さ行1", "あ行1 さ行1",
+                      "あ行2 さ行2 か行2", "さ行2 あ行2 か行2", "あ行2 か行2 さ行2", "あ行2 さ行2"}, steps)
+        Assert.Equal("あ行1,さ行1", Trees.Saved("select Name from Stock where sType = 1"))
+        Assert.Equal("あ行2,さ行2", Trees.Saved("select Name from Stock where sType = 2"))
+    End Sub
+
     Private Shared Function StockNames(ByVal sType As Integer) As String()
         Return UI.Run(Function()
                           Dim r As New List(Of String)

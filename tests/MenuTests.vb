@@ -192,6 +192,58 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub BuildingNamesAndDestinationsMoveSortAndDelete()
+        Shop.Start()
+        Dim steps As New List(Of String)
+        Try
+            Shop.Exec("delete from Building")
+            Shop.Exec("delete from Sitei")
+            For Each k In {"さ", "あ", "か"}
+                Shop.Exec("insert into Building (Banchi,Name,Banchi2) values (N'" & k & "',N'館','1')")
+                Shop.Exec("insert into Sitei (Name) values (N'" & k & "様')")
+            Next
+            Answer(Of deli.frmShienSet)(Sub(s)
+                                            steps.AddRange(Trees.MoveSortAndDelete(s.tvwBuilding, s.btnManUp, s.btnManDown, s.btnManSort, s.btnManDel))
+                                            steps.AddRange(Trees.MoveSortAndDelete(s.tvwSitei, s.btnSiteiUp, s.btnSiteiDown, s.btnSiteiSort, s.btnSiteiDel))
+                                            s._cmdSave_0.PerformClick()
+                                        End Sub)
+            UI.Run(Sub() Mdi().mnuSetShien.PerformClick())
+            Assert.Null(mFault)
+            Assert.Equal({"あ1（館） さ1（館） か1（館）", "さ1（館） あ1（館） か1（館）", "あ1（館） か1（館） さ1（館）", "あ1（館） さ1（館）",
+                          "あ様 さ様 か様", "さ様 あ様 か様", "あ様 か様 さ様", "あ様 さ様"}, steps)
+            Assert.Equal("あ館1,さ館1", Trees.Saved("select Banchi + Name + Banchi2 from Building"))
+            Assert.Equal("あ様,さ様", Trees.Saved("select Name from Sitei"))
+        Finally
+            Shop.Exec("delete from Building")
+            Shop.Exec("delete from Sitei")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MenuGroupsAndOptionsMoveSortAndDelete()
+        Shop.Start()
+        Shop.Exec("delete from Menu")
+        Shop.Exec("delete from MenuSub")
+        For Each k In {"さ", "あ", "か"}
+            Shop.Exec("insert into Menu (Big,Small,Money,Kana,ItemNo) values (N'" & k & "組',N'" & k & "品',100,'ｱ','')")
+            Shop.Exec("insert into MenuSub (Name) values (N'" & k & "盛り')")
+        Next
+        Dim steps As New List(Of String)
+        Answer(Of deli.frmMenuSet)(Sub(m)
+                                       steps.AddRange(Trees.MoveSortAndDelete(m.tvwMenu, m.btnUp, m.btnDown, m.btnSort, m.btnDel))
+                                       ' the options' 50音順 shares the menu's order switch: now descending
+                                       steps.AddRange(Trees.MoveSortAndDelete(m.tvwSub, m.btnSubUp, m.btnSubDown, m.btnSubSort, m.btnSubDel))
+                                       m._cmdSave_0.PerformClick()
+                                   End Sub)
+        UI.Run(Sub() Mdi().mnuSetMenu.PerformClick())
+        Assert.Null(mFault)
+        Assert.Equal({"あ組 さ組 か組", "さ組 あ組 か組", "あ組 か組 さ組", "あ組 さ組",
+                      "あ盛り さ盛り か盛り", "さ盛り あ盛り か盛り", "さ盛り か盛り あ盛り", "さ盛り あ盛り"}, steps)
+        Assert.Equal("あ組あ品,さ組さ品", Trees.Saved("select Big + Small from Menu"))
+        Assert.Equal("あ盛り,さ盛り", Trees.Saved("select Name from MenuSub"))
+    End Sub
+
+    <Fact>
     Public Sub AreaPlaceNamesAreAddedFromZipDBAndDeleted()
         Shop.Start()
         Dim listed As String = Nothing
