@@ -8,6 +8,7 @@ Friend Class frmChCust
     ''' 1 to 29 plus one slot for entries 30 to 35.
     ''' </summary>
     Dim shtKen As Short = 30
+    Private bmpScreen As Bitmap
     Private Sub frmChCust_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim hp As New HelpProvider
         hp.HelpNamespace = HELP_FILE_NAME
@@ -364,11 +365,13 @@ Friend Class frmChCust
 
             ' The chart is written to a file in the current directory, named after this window's
             ' handle, and then loaded back. Image.FromFile keeps the file locked until the image
-            ' is disposed, which is why the load is wrapped in Using.
+            ' is disposed, which is why the load is wrapped in Using; the clipboard gets a copy it
+            ' keeps (Mono hands it out only when a paste asks), and the file is deleted.
             chCust.SaveImage(CStr(CInt(Handle)), DataVisualization.Charting.ChartImageFormat.Bmp)
             Using img As Image = Image.FromFile(CStr(CInt(Handle)))
-                My.Computer.Clipboard.SetImage(img)
+                My.Computer.Clipboard.SetImage(New Bitmap(img))
             End Using
+            Kill(CStr(CInt(Handle)))
         Catch ex As Exception
             MsgBox("クリップボードへのコピーに失敗しました。", MsgBoxStyle.Exclamation, "コピー失敗")
             Return
@@ -381,6 +384,12 @@ Friend Class frmChCust
         Dim pgsd As New PageSetupDialog()
         Dim ppvd As PrintPreviewDialog
 
+        ' The screen is taken before the dialogs cover it: Mono's DrawToBitmap paints only the
+        ' form's background, not its lists and chart.
+        bmpScreen = New Bitmap(ClientSize.Width, ClientSize.Height)
+        Using g As Graphics = Graphics.FromImage(bmpScreen)
+            g.CopyFromScreen(PointToScreen(Point.Empty), Point.Empty, ClientSize)
+        End Using
         ' The preview raises PrintPage to render, so the handler must be attached before the
         ' dialog is shown. Printing happens only from the preview window.
         AddHandler pd.PrintPage, AddressOf pd_PrintPage 'イベントに処理対象を追加
@@ -394,11 +403,9 @@ Friend Class frmChCust
 
     End Sub
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        ' Captures the whole form at its current size and draws it unscaled from the page origin.
+        ' Draws the screen taken at the click unscaled from the page origin.
         ' Anything larger than the page is cut off, and only one page is ever produced.
-        Dim bmp As New Bitmap(Me.Width, Me.Height) 'ビットマップを作成
-
-        DrawToBitmap(bmp, New Rectangle(0, 0, Me.Width, Me.Height))
+        Dim bmp As New Bitmap(bmpScreen) 'ビットマップを作成
 
         Dim img As Image = CType(bmp, Bitmap)
         e.Graphics.DrawImage(img, 0, 0, img.Width, img.Height)

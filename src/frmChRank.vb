@@ -1,5 +1,6 @@
 Friend Class frmChRank
     Inherits System.Windows.Forms.Form
+    Private bmpScreen As Bitmap
 
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
@@ -374,6 +375,12 @@ NEXT_Rec:
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         Dim pd As New Printing.PrintDocument
+        ' The screen is taken before the dialogs cover it: Mono's DrawToBitmap paints only the
+        ' form's background, not its lists and chart.
+        bmpScreen = New Bitmap(ClientSize.Width, ClientSize.Height)
+        Using g As Graphics = Graphics.FromImage(bmpScreen)
+            g.CopyFromScreen(PointToScreen(Point.Empty), Point.Empty, ClientSize)
+        End Using
         AddHandler pd.PrintPage, AddressOf pd_PrintPage
 
         Dim psdlg As New PageSetupDialog
@@ -388,10 +395,9 @@ NEXT_Rec:
     End Sub
 
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs)
-        ' The form's current image is drawn unscaled at the top-left of a single page, so a form
-        ' larger than the page is cut off.
-        Dim bmp As New Bitmap(Me.Width, Me.Height)
-        Me.DrawToBitmap(bmp, New Rectangle(0, 0, Me.Width, Me.Height))
+        ' The form's image taken at the click is drawn unscaled at the top-left of a single page,
+        ' so a form larger than the page is cut off.
+        Dim bmp As New Bitmap(bmpScreen)
 
         Dim img As Image = bmp
 

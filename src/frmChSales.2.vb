@@ -1,5 +1,6 @@
 Partial Friend Class frmChSales
     Inherits System.Windows.Forms.Form
+    Private bmpScreen As Bitmap
 
     Private Sub frmChSales_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim index As Integer
@@ -187,8 +188,9 @@ Partial Friend Class frmChSales
             ' frmChCust does.
             chSales.SaveImage(CStr(CInt(Handle)), DataVisualization.Charting.ChartImageFormat.Bmp)
             Using img As Image = Image.FromFile(CStr(CInt(Handle)))
-                My.Computer.Clipboard.SetImage(img)
+                My.Computer.Clipboard.SetImage(New Bitmap(img))
             End Using
+            Kill(CStr(CInt(Handle)))
         Catch ex As Exception
             MsgBox("クリップボードへのコピーに失敗しました。", MsgBoxStyle.Exclamation, "コピー失敗")
             Return
@@ -205,6 +207,12 @@ Partial Friend Class frmChSales
         Dim pgsd As New PageSetupDialog()
         Dim ppvd As PrintPreviewDialog
 
+        ' The screen is taken before the dialogs cover it: Mono's DrawToBitmap paints only the
+        ' form's background, not its lists and chart.
+        bmpScreen = New Bitmap(ClientSize.Width, ClientSize.Height)
+        Using g As Graphics = Graphics.FromImage(bmpScreen)
+            g.CopyFromScreen(PointToScreen(Point.Empty), Point.Empty, ClientSize)
+        End Using
         AddHandler pd.PrintPage, AddressOf pd_PrintPage 'イベントに処理対象を追加
         pgsd.Document = pd  'ページ設定
         If pgsd.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -216,10 +224,8 @@ Partial Friend Class frmChSales
     End Sub
 
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        ' The form as it is on screen, drawn unscaled from the page origin on one page.
-        Dim bmp As New Bitmap(Me.Width, Me.Height) 'ビットマップを作成
-
-        DrawToBitmap(bmp, New Rectangle(0, 0, Me.Width, Me.Height))
+        ' The form as it was on screen at the click, drawn unscaled from the page origin on one page.
+        Dim bmp As New Bitmap(bmpScreen) 'ビットマップを作成
 
         e.Graphics.DrawImage(bmp, 0, 0, bmp.Width, bmp.Height)
         e.HasMorePages = False 'もう一ページ印刷するか指示

@@ -67,8 +67,10 @@ Partial Friend Class frmCust
     End Sub
     'クリップボードの画像を張り付ける
     Private Sub btnPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPaste.Click
-        If My.Computer.Clipboard.ContainsImage = True Or My.Computer.Clipboard.ContainsImage = True Then
-            picDraw.Image = My.Computer.Clipboard.GetImage
+        ' GetImage is asked, not ContainsImage: under Mono it can give Nothing for an image there.
+        Dim imgPaste As Image = My.Computer.Clipboard.GetImage
+        If Not imgPaste Is Nothing Then
+            picDraw.Image = imgPaste
             picDraw.Visible = True
             ' blnPicChange records that the photo differs from the stored one.
             blnPicChange = True

@@ -334,4 +334,60 @@ Public Class CustomerTests
         Assert.Contains("12回 (" & Format(1 / total * 100, "#.0\%") & ")", legends)
         Assert.Contains("未記入 (100.0%)", legends)
     End Sub
+
+    ''' <summary>
+    ''' グラフのコピー, then the clipboard read by another program (xclip) and by the program: Mono
+    ''' hands the image out only when asked, so it must still be there; no bitmap file is left.
+    ''' </summary>
+    <Fact>
+    Public Sub CopiedChartIsPastedElsewhereAndLeavesNoFile()
+        Shop.Start()
+        AddCust(133, "0481110003", "写真三郎", "ｼｬｼﾝｻﾌﾞﾛｳ")
+        UI.Messages.Clear()
+        Dim f = UI.Run(Function()
+                           Mdi().mnuCustChart.PerformClick()
+                           Dim c = deli.My.MyProject.Forms.frmChCust
+                           c.cmdGo.PerformClick()
+                           c.cmdClip.PerformClick()
+                           Return c
+                       End Function)
+        Assert.True(Said("クリップボードへのコピーが完了しました。"))
+        Dim xclip As New ProcessStartInfo("xclip", "-o -selection clipboard -t TARGETS") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using p = Process.Start(xclip)
+            Assert.Contains("BITMAP", p.StandardOutput.ReadToEnd())
+        End Using
+        Assert.True(UI.Run(Function() Clipboard.ContainsImage()))
+        Assert.False(IO.File.Exists(CStr(UI.Run(Function() CInt(f.Handle)))))
+    End Sub
+
+    ''' <summary>
+    ''' A paste that brings no image back (Mono's GetImage gives Nothing for the chart copied in the
+    ''' program) says so, and 保存 after another change keeps the stored photo.
+    ''' </summary>
+    <Fact>
+    Public Sub FailedPhotoPasteKeepsTheStoredPhoto()
+        Shop.Start()
+        AddCust(132, "0481110002", "写真次郎", "ｼｬｼﾝｼﾞﾛｳ")
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "deli-pic-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        Dim file = IO.Path.Combine(dir, "00000132.bmp")
+        Using bmp As New Drawing.Bitmap(40, 30)
+            bmp.Save(file, Drawing.Imaging.ImageFormat.Bmp)
+        End Using
+        SaveSetting("Deli_taro", "SET", "PICPATH", dir)
+        UI.Run(Sub()
+                   Mdi().mnuCustChart.PerformClick()
+                   deli.My.MyProject.Forms.frmChCust.cmdGo.PerformClick()
+                   deli.My.MyProject.Forms.frmChCust.cmdClip.PerformClick()
+               End Sub)
+        UI.WhenShown(Of deli.frmCust)(Sub(c)
+                                          c.sstMain.SelectedIndex = 3
+                                          c.btnPaste.PerformClick()
+                                          c.txtAttr.Text = "写真あり"
+                                          c._cmdOk_0.PerformClick()
+                                      End Sub)
+        OpenCust(132)
+        Assert.True(Said("画像ファイルを貼り付けできませんでした。"))
+        Assert.True(IO.File.Exists(file))
+    End Sub
 End Class

@@ -171,6 +171,58 @@ Public Class SalesTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' 画面の印刷 on the three chart screens (売上分析, ランク分析, 顧客分析), page setup answered OK:
+    ''' the previewed page holds what the screen shows, lists and chart, not the bare background.
+    ''' </summary>
+    <Fact>
+    Public Sub ScreenPrintPageHoldsTheChartAndLists()
+        Shop.Start()
+        AddCust(8508, "印刷 客")
+        AddSale(8560, 8508, Today.AddHours(12), 0, NO_TIME, 0, "天丼:1000:1")
+        Shop.Exec("update Rank set YN = 1")
+        For Each open As Func(Of Button) In {Function()
+                                                 deli.My.MyProject.Forms.frmMDI.mnuSalesChart.PerformClick()
+                                                 deli.My.MyProject.Forms.frmChSales.cmdGo.PerformClick()
+                                                 Return deli.My.MyProject.Forms.frmChSales.cmdPrint
+                                             End Function,
+                                             Function()
+                                                 deli.modDB.RankData.YN = 1
+                                                 deli.My.MyProject.Forms.frmMDI.mnuSalesRank.PerformClick()
+                                                 Return deli.My.MyProject.Forms.frmChRank.cmdPrint
+                                             End Function,
+                                             Function()
+                                                 deli.My.MyProject.Forms.frmMDI.mnuCustChart.PerformClick()
+                                                 deli.My.MyProject.Forms.frmChCust.cmdGo.PerformClick()
+                                                 Return deli.My.MyProject.Forms.frmChCust.cmdPrint
+                                             End Function}
+            Dim colours As New HashSet(Of Integer)
+            UI.WhenShown(Of PrintPreviewDialog)(Sub(p)
+                                                    Dim pc As New Drawing.Printing.PreviewPrintController
+                                                    p.Document.PrintController = pc
+                                                    p.Document.Print()
+                                                    Using page As New Drawing.Bitmap(pc.GetPreviewPageInfo()(0).Image)
+                                                        For x = 0 To page.Width - 1 Step 3
+                                                            For y = 0 To page.Height - 1 Step 3
+                                                                colours.Add(page.GetPixel(x, y).ToArgb())
+                                                            Next
+                                                        Next
+                                                    End Using
+                                                    p.Close()
+                                                End Sub)
+            Dim print = UI.Run(open)
+            Dim click = Threading.Tasks.Task.Run(Sub() UI.Run(Sub() print.PerformClick()))
+            Dim setup As Form = Nothing
+            Assert.True(UI.WaitFor(Function()
+                                       setup = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Assembly Is GetType(Form).Assembly AndAlso Not TypeOf x Is PrintPreviewDialog)
+                                       Return setup IsNot Nothing
+                                   End Function))
+            UI.Run(Sub() setup.DialogResult = DialogResult.OK)
+            click.Wait()
+            Assert.True(colours.Count > 10, print.FindForm().Text & ": " & colours.Count)
+        Next
+    End Sub
+
     <Fact>
     Public Sub CreditSalesAreMarkedCollectedAndPreviewed()
         Shop.Start()
