@@ -398,7 +398,14 @@ BufferErr:
             System.Diagnostics.Process.GetCurrentProcess().ProcessName)
 
         'すでに起動していると判断
-        If UBound(ps) > 0 Then
+        Dim blnRun As Boolean = UBound(ps) > 0
+        ' Under Mono another copy is listed as mono-sgen, with this exe among its modules.
+        For Each p As Process In Process.GetProcessesByName("mono-sgen")
+            For Each m As ProcessModule In p.Modules
+                If p.Id <> Process.GetCurrentProcess().Id And m.ModuleName = Process.GetCurrentProcess().MainModule.ModuleName Then blnRun = True
+            Next
+        Next
+        If blnRun Then
             MsgBox("すでに「" & System.Windows.Forms.Application.ProductName & _
                         "」は起動されています。" & vbNewLine & vbNewLine & "ニ重起動はできません。", _
                         MsgBoxStyle.Exclamation, "起動できません")

@@ -602,7 +602,7 @@ Partial Class frmMDI
         '
         Me._cmdPanel_5.BackColor = System.Drawing.SystemColors.Control
         Me._cmdPanel_5.Cursor = System.Windows.Forms.Cursors.Default
-        Me._cmdPanel_5.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me._cmdPanel_5.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me._cmdPanel_5.ForeColor = System.Drawing.SystemColors.ControlText
         Me._cmdPanel_5.Location = New System.Drawing.Point(0, 0)
         Me._cmdPanel_5.Name = "_cmdPanel_5"
@@ -666,7 +666,7 @@ Partial Class frmMDI
         '
         Me._cmdPanel_4.BackColor = System.Drawing.SystemColors.Control
         Me._cmdPanel_4.Cursor = System.Windows.Forms.Cursors.Default
-        Me._cmdPanel_4.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me._cmdPanel_4.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me._cmdPanel_4.ForeColor = System.Drawing.SystemColors.ControlText
         Me._cmdPanel_4.Location = New System.Drawing.Point(0, 0)
         Me._cmdPanel_4.Name = "_cmdPanel_4"
@@ -921,7 +921,7 @@ Partial Class frmMDI
         '
         Me._cmdPanel_3.BackColor = System.Drawing.SystemColors.Control
         Me._cmdPanel_3.Cursor = System.Windows.Forms.Cursors.Default
-        Me._cmdPanel_3.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me._cmdPanel_3.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me._cmdPanel_3.ForeColor = System.Drawing.SystemColors.ControlText
         Me._cmdPanel_3.Location = New System.Drawing.Point(0, 0)
         Me._cmdPanel_3.Name = "_cmdPanel_3"
@@ -1077,7 +1077,7 @@ Partial Class frmMDI
         '
         Me._cmdPanel_2.BackColor = System.Drawing.SystemColors.Control
         Me._cmdPanel_2.Cursor = System.Windows.Forms.Cursors.Default
-        Me._cmdPanel_2.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me._cmdPanel_2.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me._cmdPanel_2.ForeColor = System.Drawing.SystemColors.ControlText
         Me._cmdPanel_2.Location = New System.Drawing.Point(0, 0)
         Me._cmdPanel_2.Name = "_cmdPanel_2"
@@ -1187,7 +1187,7 @@ Partial Class frmMDI
         '
         Me._cmdPanel_1.BackColor = System.Drawing.SystemColors.Control
         Me._cmdPanel_1.Cursor = System.Windows.Forms.Cursors.Default
-        Me._cmdPanel_1.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me._cmdPanel_1.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me._cmdPanel_1.ForeColor = System.Drawing.SystemColors.ControlText
         Me._cmdPanel_1.Location = New System.Drawing.Point(0, 0)
         Me._cmdPanel_1.Name = "_cmdPanel_1"
@@ -1448,7 +1448,7 @@ Partial Class frmMDI
         '
         Me._cmdPanel_0.BackColor = System.Drawing.SystemColors.Control
         Me._cmdPanel_0.Cursor = System.Windows.Forms.Cursors.Default
-        Me._cmdPanel_0.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me._cmdPanel_0.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me._cmdPanel_0.ForeColor = System.Drawing.SystemColors.ControlText
         Me._cmdPanel_0.Location = New System.Drawing.Point(0, 0)
         Me._cmdPanel_0.Name = "_cmdPanel_0"

@@ -7,13 +7,14 @@ set -u
 cd "$(dirname "$0")/.."
 root=$PWD
 # The stand-in owns 127.0.0.1:1433 and the SQL Browser port: each run gets a loopback of its own
-# where it can (root), else one run at a time. The builds come first, outside it: they restore
-# NuGet packages, which needs the network.
+# where it can (root), else one run at a time, and processes of its own: the program ends when it
+# sees another copy running (another run's test runner holds one). The builds come first, outside
+# it: they restore NuGet packages, which needs the network.
 if [ -z "${DELI_NETNS:-}" ]; then
     dotnet build stubs/SqlServer/SqlServer.vbproj -v q -nologo || exit 1
     dotnet build tests/deli.Tests.vbproj -v q -nologo || exit 1
-    if unshare -n true 2>/dev/null; then
-        exec env DELI_NETNS=1 unshare -n bash "$0" "$@"
+    if unshare -npf --mount-proc true 2>/dev/null; then
+        exec env DELI_NETNS=1 unshare -npf --mount-proc bash "$0" "$@"
     fi
     exec 9>/tmp/deli-tests.lock
     flock 9
