@@ -352,9 +352,9 @@ Public Class CustomerTests
                            Return c
                        End Function)
         Assert.True(Said("クリップボードへのコピーが完了しました。"))
-        Dim xclip As New ProcessStartInfo("xclip", "-o -selection clipboard -t TARGETS") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim xclip As New ProcessStartInfo("xclip", "-o -selection clipboard -t BITMAP") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using p = Process.Start(xclip)
-            Assert.Contains("BITMAP", p.StandardOutput.ReadToEnd())
+            Assert.NotEqual("", p.StandardOutput.ReadToEnd())
         End Using
         Assert.True(UI.Run(Function() Clipboard.ContainsImage()))
         Assert.False(IO.File.Exists(CStr(UI.Run(Function() CInt(f.Handle)))))
