@@ -211,6 +211,7 @@ Public Class SalesTests
                                                     p.Close()
                                                 End Sub)
             Dim print = UI.Run(open)
+            Threading.Thread.Sleep(2000)    ' the screen painted, as the user sees it before the click
             Dim click = Threading.Tasks.Task.Run(Sub() UI.Run(Sub() print.PerformClick()))
             Dim setup As Form = Nothing
             Assert.True(UI.WaitFor(Function()
