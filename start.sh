@@ -13,5 +13,5 @@ if ! (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null; then
     dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --data "$data" > "$data/server.log" 2>&1 &
     for i in $(seq 1 50); do (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null && break; sleep 0.2; done
 fi
-export MONO_IOMAP=all LANG=${LANG:-ja_JP.UTF-8}
+export MONO_IOMAP=all LANG=ja_JP.UTF-8
 exec mono src/bin/Debug/net48/deli.exe "$@"
