@@ -68,7 +68,12 @@ Partial Friend Class frmCust
     'クリップボードの画像を張り付ける
     Private Sub btnPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPaste.Click
         ' GetImage is asked, not ContainsImage: under Mono it can give Nothing for an image there.
-        Dim imgPaste As Image = My.Computer.Clipboard.GetImage
+        Dim imgPaste As Image = Nothing
+        ' Under Mono the read can throw on an image another program offers; that is no image.
+        Try
+            imgPaste = My.Computer.Clipboard.GetImage
+        Catch ex As Exception
+        End Try
         If Not imgPaste Is Nothing Then
             picDraw.Image = imgPaste
             picDraw.Visible = True

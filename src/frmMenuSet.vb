@@ -241,7 +241,7 @@ Friend Class frmMenuSet
     Private Sub mnuSubDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSubDel.Click, btnSubDel.Click
         If MsgBox("「" & tvwSub.SelectedNode.Text & "」を削除してもよろしいですか？", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "削除確認") = MsgBoxResult.No Then Exit Sub
 
-        tvwSub.SelectedNode.Remove()
+        RemoveNode(tvwSub.SelectedNode)
 
         buttonViewSub(tvwSub.SelectedNode)
         '保存を有効にする
@@ -526,7 +526,7 @@ Friend Class frmMenuSet
 
         ' Removing a group also removes all its items from the tree, and they are dropped from the
         ' database on the next save.
-        tvwMenu.SelectedNode.Remove()
+        RemoveNode(tvwMenu.SelectedNode)
 
         '保存を有効にする
         _cmdSave(1).Enabled = True

@@ -84,7 +84,7 @@ Friend Class frmOutInSet
     Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click, mnuInDel.Click
 
         If MsgBox("「" & tvwIn.SelectedNode.Text & "」を削除してもよろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "削除確認") = MsgBoxResult.No Then Exit Sub
-        tvwIn.SelectedNode.Remove()
+        RemoveNode(tvwIn.SelectedNode)
         Call buttonView(tvwIn.SelectedNode)
 
         _cmdSave(0).Enabled = True

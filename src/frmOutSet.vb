@@ -209,7 +209,7 @@ Friend Class frmOutSet
         If Rc = MsgBoxResult.No Then
             Exit Sub
         End If
-        tvwStock.SelectedNode.Remove()
+        RemoveNode(tvwStock.SelectedNode)
         buttonViewStock(tvwStock.SelectedNode)
         _cmdSave(0).Enabled = True
         _cmdSave(1).Enabled = True
@@ -235,7 +235,7 @@ Friend Class frmOutSet
         If Rc = MsgBoxResult.No Then
             Exit Sub
         End If
-        tvwKeihi.SelectedNode.Remove()
+        RemoveNode(tvwKeihi.SelectedNode)
         buttonViewKeihi(tvwKeihi.SelectedNode)
         _cmdSave(0).Enabled = True
         _cmdSave(1).Enabled = True

@@ -24,7 +24,7 @@ Friend Class frmSalesM
         'ソート用リストビューアダプタ生成
         AddHandler lsvM.ColumnClick, AddressOf lsvM_ColumnClick
         ' The list starts sorted on column 3, the subtotal, largest first.
-        lsvMSorter = New ListViewItemComparer(3, SortOrder.Descending, ListViewItemComparer.ComparerMode.Integer)
+        lsvMSorter = New ListViewItemComparer(3, System.Windows.Forms.SortOrder.Descending, ListViewItemComparer.ComparerMode.Integer)
         With lsvMSorter
             ' One mode per lsvM column, in column order: menu, quantity, unit price, subtotal,
             ' share. A new column needs a mode here.

@@ -39,7 +39,7 @@ Friend Class frmSalesY
         AddHandler lsvM.ColumnClick, AddressOf lsvM_ColumnClick
         'ソート用オブジェクトを生成
         lsvMSorter = New ListViewItemComparer( _
-            3, SortOrder.Descending, ListViewItemComparer.ComparerMode.Integer)
+            3, System.Windows.Forms.SortOrder.Descending, ListViewItemComparer.ComparerMode.Integer)
         '列クリック時にソートするオブジェクトを指定
         With lsvMSorter
             'ソートする方法を指定

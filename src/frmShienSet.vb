@@ -428,7 +428,7 @@ Friend Class frmShienSet
 	
 	Private Sub mnuDel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuDel.Click, btnManDel.Click
 		If MsgBox("「" & tvwBuilding.SelectedNode.Text & "」を削除してもよろしいですか？", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "削除確認") = MsgBoxResult.No Then Exit Sub
-		tvwBuilding.SelectedNode.Remove()
+		RemoveNode(tvwBuilding.SelectedNode)
         buttonView(tvwBuilding.SelectedNode)
         ' 設定保存ボタンを Enabled に
         _cmdSave(0).Enabled = True
@@ -437,7 +437,7 @@ Friend Class frmShienSet
 	
 	Private Sub mnuSiteiDel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSiteiDel.Click, btnSiteiDel.Click
 		If MsgBox("「" & tvwSitei.SelectedNode.Text & "」を削除してもよろしいですか？", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "削除確認") = MsgBoxResult.No Then Exit Sub
-		tvwSitei.SelectedNode.Remove()
+		RemoveNode(tvwSitei.SelectedNode)
 		buttonViewSitei(tvwSitei.SelectedNode)
         ' 設定保存ボタンを Enabled に
         _cmdSave(0).Enabled = True

@@ -81,7 +81,7 @@ Friend Class frmStaffSet
         '削除
 
         '削除予定
-        Call tvwStaff.SelectedNode.Remove()
+        Call RemoveNode(tvwStaff.SelectedNode)
 
         'ノードのフォーカス移動
         Call buttonView(tvwStaff.SelectedNode)

@@ -59,7 +59,7 @@ Friend Class frmTelIn
 
         'ListViewItem の並び替えを行うアイテムソーターオブジェクトを初期化する
         '最初にクリックされたとき降順ソート（大きい順）とする
-        Me.listViewItemSorter = New ListViewItemComparer(0, SortOrder.Descending, ListViewItemComparer.ComparerMode.DateTime)
+        Me.listViewItemSorter = New ListViewItemComparer(0, System.Windows.Forms.SortOrder.Descending, ListViewItemComparer.ComparerMode.DateTime)
 
         ' All columns compare as strings; column 0 still orders by time because "yyyy/MM/dd HH:mm"
         ' is zero-padded, so 2024/03/09 sorts before 2024/03/10.

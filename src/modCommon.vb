@@ -374,6 +374,15 @@ Module modCommon
 
     End Sub
 
+    ' Removes a node. Windows then selects the next sibling, else the parent, else the previous
+    ' sibling; Mono leaves no node selected after the last child, and the callers read SelectedNode next.
+    Public Sub RemoveNode(ByVal oNode As TreeNode)
+        Dim tvw As TreeView = oNode.TreeView
+        Dim nextNode As TreeNode = If(oNode.NextNode, If(oNode.Parent, oNode.PrevNode))
+        oNode.Remove()
+        tvw.SelectedNode = nextNode
+    End Sub
+
     Public Sub SortNode(ByVal oNode As TreeNode, _
     ByVal updown As Boolean, ByVal shtImgIndex As Short, _
         ByVal shtSelectedImgIndex As Short)
@@ -1303,8 +1312,9 @@ Module modCommon
             ret = ret.Substring(1)
         End If
         '最後の一文字が文字化けした場合は削除する。
+        ' A cut half of "・" matches its original, so the byte count is checked too.
         c = enc.GetString(data, 0, startIndex + length).TrimEnd(ChrW(0))
-        If 0 < ret.Length AndAlso value(c.Length - 1) <> ret(ret.Length - 1) Then
+        If 0 < ret.Length AndAlso (value(c.Length - 1) <> ret(ret.Length - 1) OrElse length < enc.GetByteCount(ret)) Then
             ret = ret.Substring(0, ret.Length - 1)
         End If
 

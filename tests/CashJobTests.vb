@@ -388,8 +388,8 @@ Public Class CashJobTests
                                               s._cmdSave_0.PerformClick()
                                           End Sub)
         UI.Run(Sub() Mdi().mnuRegiInSet.PerformClick())
-        Assert.Equal({"あ行3 さ行3 か行3", "さ行3 あ行3 か行3", "あ行3 か行3 さ行3", "あ行3 さ行3"}, steps)
-        Assert.Equal("あ行3,さ行3", Trees.Saved("select Name from Stock where sType = 3"))
+        Assert.Equal({"あ行3 さ行3 か行3", "さ行3 あ行3 か行3", "あ行3 か行3 さ行3", "あ行3 さ行3", "あ行3"}, steps)
+        Assert.Equal("あ行3", Trees.Saved("select Name from Stock where sType = 3"))
     End Sub
 
     <Fact>
@@ -403,10 +403,10 @@ Public Class CashJobTests
                                             s._cmdSave_0.PerformClick()
                                         End Sub)
         UI.Run(Sub() Mdi().mnuRegiOutSet.PerformClick())
-        Assert.Equal({"あ行1 さ行1 か行1", "さ行1 あ行1 か行1", "あ行1 か行1 さ行1", "あ行1 さ行1",
-                      "あ行2 さ行2 か行2", "さ行2 あ行2 か行2", "あ行2 か行2 さ行2", "あ行2 さ行2"}, steps)
-        Assert.Equal("あ行1,さ行1", Trees.Saved("select Name from Stock where sType = 1"))
-        Assert.Equal("あ行2,さ行2", Trees.Saved("select Name from Stock where sType = 2"))
+        Assert.Equal({"あ行1 さ行1 か行1", "さ行1 あ行1 か行1", "あ行1 か行1 さ行1", "あ行1 さ行1", "あ行1",
+                      "あ行2 さ行2 か行2", "さ行2 あ行2 か行2", "あ行2 か行2 さ行2", "あ行2 さ行2", "あ行2"}, steps)
+        Assert.Equal("あ行1", Trees.Saved("select Name from Stock where sType = 1"))
+        Assert.Equal("あ行2", Trees.Saved("select Name from Stock where sType = 2"))
     End Sub
 
     Private Shared Function StockNames(ByVal sType As Integer) As String()

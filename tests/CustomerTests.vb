@@ -151,6 +151,13 @@ Public Class CustomerTests
                                       End Sub)
         OpenCust(id)
         Assert.Equal("a" & StrDup(24, "あ"), CStr(Shop.Scalar("select Etc from Cust where ID = " & id)))
+        ' 33 bytes into 32, where the character cut in the middle is 「・」
+        UI.WhenShown(Of deli.frmCust)(Sub(c)
+                                          c.txtAttr.Text = "Aお得意様です毎週金曜日に大盛り・注文"
+                                          c._cmdOk_0.PerformClick()
+                                      End Sub)
+        OpenCust(id)
+        Assert.Equal("Aお得意様です毎週金曜日に大盛り", CStr(Shop.Scalar("select Attr from Cust where ID = " & id)))
     End Sub
 
     <Fact>
@@ -405,7 +412,8 @@ Public Class CustomerTests
 
     ''' <summary>
     ''' A paste that brings no image back (Mono's GetImage gives Nothing for the chart copied in the
-    ''' program) says so, and 保存 after another change keeps the stored photo.
+    ''' program, and throws on an image/png another program offers) says so, and 保存 after another
+    ''' change keeps the stored photo.
     ''' </summary>
     <Fact>
     Public Sub FailedPhotoPasteKeepsTheStoredPhoto()
@@ -413,24 +421,29 @@ Public Class CustomerTests
         AddCust(132, "0481110002", "写真次郎", "ｼｬｼﾝｼﾞﾛｳ")
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "deli-pic-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
-        Dim file = IO.Path.Combine(dir, "00000132.bmp")
+        Dim file = IO.Path.Combine(dir, "00000132.bmp"), png = IO.Path.Combine(dir, "other.png")
         Using bmp As New Drawing.Bitmap(40, 30)
             bmp.Save(file, Drawing.Imaging.ImageFormat.Bmp)
+            bmp.Save(png, Drawing.Imaging.ImageFormat.Png)
         End Using
+        Dim stored = IO.File.ReadAllBytes(file)
         SaveSetting("Deli_taro", "SET", "PICPATH", dir)
         UI.Run(Sub()
                    Mdi().mnuCustChart.PerformClick()
                    deli.My.MyProject.Forms.frmChCust.cmdGo.PerformClick()
                    deli.My.MyProject.Forms.frmChCust.cmdClip.PerformClick()
                End Sub)
+        UI.Messages.Clear()
         UI.WhenShown(Of deli.frmCust)(Sub(c)
                                           c.sstMain.SelectedIndex = 3
+                                          c.btnPaste.PerformClick()
+                                          Process.Start("xclip", "-selection clipboard -t image/png -i " & png).WaitForExit()
                                           c.btnPaste.PerformClick()
                                           c.txtAttr.Text = "写真あり"
                                           c._cmdOk_0.PerformClick()
                                       End Sub)
         OpenCust(132)
-        Assert.True(Said("画像ファイルを貼り付けできませんでした。"))
-        Assert.True(IO.File.Exists(file))
+        Assert.Equal(2, UI.Messages.FindAll(Function(m) m IsNot Nothing AndAlso m.Contains("画像ファイルを貼り付けできませんでした。")).Count)
+        Assert.Equal(stored, IO.File.ReadAllBytes(file))
     End Sub
 End Class

@@ -100,8 +100,8 @@ Public Class DialogTests
                                           End Sub)
         Try
             UI.Run(Sub() Mdi().mnuSetStaff.PerformClick())
-            Assert.Equal({"あべ さとう かとう", "さとう あべ かとう", "あべ かとう さとう", "あべ さとう"}, steps)
-            Assert.Equal("あべ,さとう", Trees.Saved("select Name from Staff"))
+            Assert.Equal({"あべ さとう かとう", "さとう あべ かとう", "あべ かとう さとう", "あべ さとう", "あべ"}, steps)
+            Assert.Equal("あべ", Trees.Saved("select Name from Staff"))
         Finally
             Shop.Exec("delete from Staff")
         End Try

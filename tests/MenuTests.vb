@@ -209,10 +209,10 @@ Public Class MenuTests
                                         End Sub)
             UI.Run(Sub() Mdi().mnuSetShien.PerformClick())
             Assert.Null(mFault)
-            Assert.Equal({"あ1（館） さ1（館） か1（館）", "さ1（館） あ1（館） か1（館）", "あ1（館） か1（館） さ1（館）", "あ1（館） さ1（館）",
-                          "あ様 さ様 か様", "さ様 あ様 か様", "あ様 か様 さ様", "あ様 さ様"}, steps)
-            Assert.Equal("あ館1,さ館1", Trees.Saved("select Banchi + Name + Banchi2 from Building"))
-            Assert.Equal("あ様,さ様", Trees.Saved("select Name from Sitei"))
+            Assert.Equal({"あ1（館） さ1（館） か1（館）", "さ1（館） あ1（館） か1（館）", "あ1（館） か1（館） さ1（館）", "あ1（館） さ1（館）", "あ1（館）",
+                          "あ様 さ様 か様", "さ様 あ様 か様", "あ様 か様 さ様", "あ様 さ様", "あ様"}, steps)
+            Assert.Equal("あ館1", Trees.Saved("select Banchi + Name + Banchi2 from Building"))
+            Assert.Equal("あ様", Trees.Saved("select Name from Sitei"))
         Finally
             Shop.Exec("delete from Building")
             Shop.Exec("delete from Sitei")
@@ -237,10 +237,10 @@ Public Class MenuTests
                                    End Sub)
         UI.Run(Sub() Mdi().mnuSetMenu.PerformClick())
         Assert.Null(mFault)
-        Assert.Equal({"あ組 さ組 か組", "さ組 あ組 か組", "あ組 か組 さ組", "あ組 さ組",
-                      "あ盛り さ盛り か盛り", "さ盛り あ盛り か盛り", "さ盛り か盛り あ盛り", "さ盛り あ盛り"}, steps)
-        Assert.Equal("あ組あ品,さ組さ品", Trees.Saved("select Big + Small from Menu"))
-        Assert.Equal("あ盛り,さ盛り", Trees.Saved("select Name from MenuSub"))
+        Assert.Equal({"あ組 さ組 か組", "さ組 あ組 か組", "あ組 か組 さ組", "あ組 さ組", "あ組",
+                      "あ盛り さ盛り か盛り", "さ盛り あ盛り か盛り", "さ盛り か盛り あ盛り", "さ盛り あ盛り", "さ盛り"}, steps)
+        Assert.Equal("あ組あ品", Trees.Saved("select Big + Small from Menu"))
+        Assert.Equal("さ盛り", Trees.Saved("select Name from MenuSub"))
     End Sub
 
     <Fact>

@@ -202,16 +202,22 @@ Public Class OrderTests
     Public Sub NumberPickedFromTheCallHistoryIsLookedUp()
         Shop.Start()
         AddShopData()
+        Shop.Exec("delete from CTI")
         Shop.Exec("insert into CTI (Time,Tel) values ('" & Format(Now.AddMinutes(-5), "yyyy/MM/dd HH:mm:ss") & "','" & TEL & "')")
         Shop.Exec("insert into CTI (Time,Tel) values ('" & Format(Now.AddMinutes(-1), "yyyy/MM/dd HH:mm:ss") & "','0399999999')")
+        Shop.Exec("insert into CTI (Time,Tel) values ('" & Format(Now.AddMinutes(-3), "yyyy/MM/dd HH:mm:ss") & "','0388888888')")
         UI.Run(Sub() deli.modCommon.CtiData.Use = "2")
         Dim f = OpenOrder()
+        Dim listed As String = Nothing
         UI.WhenShown(Of deli.frmTelIn)(Sub(t)
+                                           ' newest first, the newest picked
+                                           listed = String.Join(",", t.lsvTel.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text & If(i.Selected, "*", "")))
                                            Dim item = t.lsvTel.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = TEL)
                                            item.Focused = True
                                            t.cmdGo.PerformClick()
                                        End Sub)
         UI.Run(Sub() f.cmdRireki.PerformClick())
+        Assert.Equal("0399999999*,0388888888," & TEL, listed)
         UI.Run(Sub()
                    Assert.Equal(TEL, f.txtTel.Text)
                    Assert.Equal("注文 一郎", f.txtName.Text)

@@ -138,14 +138,18 @@ Public Class SalesTests
         AddSale(8554, 8504, Today.AddHours(11), 0, NO_TIME, 0, "天丼:1000:2", "かつ丼:800:1")
         AddSale(8555, 8504, Today.AddHours(13), 0, NO_TIME, 0, "天丼:1000:1")
         Dim f = SearchToday(8504)
-        Dim items As List(Of String) = Nothing
+        Dim items As List(Of String) = Nothing, turned As List(Of String) = Nothing
         UI.WhenShown(Of deli.frmSalesM)(Sub(m)
                                             items = Rows(m.lsvM)
+                                            ' a click on 小計: the list starts largest first, so it turns
+                                            GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.lsvM, {New ColumnClickEventArgs(3)})
+                                            turned = Rows(m.lsvM)
                                             m.btnClose.PerformClick()
                                         End Sub)
         UI.Run(Sub() f.cmdSales.PerformClick())
-        Assert.Contains(items, Function(r) r.StartsWith("天丼|3|\1,000|\3,000|"))
-        Assert.Contains(items, Function(r) r.StartsWith("かつ丼|1|\800|\800|"))
+        Assert.StartsWith("天丼|3|\1,000|\3,000|", items(0))
+        Assert.StartsWith("かつ丼|1|\800|\800|", items(1))
+        Assert.StartsWith("かつ丼", turned(0))
     End Sub
 
     <Fact>

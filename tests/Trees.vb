@@ -13,7 +13,7 @@ Public Module Trees
 
     ''' <summary>
     ''' On a list of three entries: 下へ and then 上へ on the first, 50音順 with the first picked,
-    ''' 削除 (answered はい) of the second. Returns the entries after each step, with a space
+    ''' 削除 (answered はい) of the second, then of the last. Returns the entries after each step, with a space
     ''' between them, and what a step threw.
     ''' </summary>
     Public Function MoveSortAndDelete(ByVal tvw As TreeView, ByVal up As Button, ByVal down As Button, ByVal sort As Button, ByVal del As Button) As String()
@@ -28,10 +28,12 @@ Public Module Trees
             Click(tvw, root.Nodes(0))
             sort.PerformClick()
             listed()
-            Click(tvw, root.Nodes(1))
-            UI.Answers.Enqueue(DialogResult.Yes)
-            del.PerformClick()
-            listed()
+            For Each i In {1, 1}
+                Click(tvw, root.Nodes(i))
+                UI.Answers.Enqueue(DialogResult.Yes)
+                del.PerformClick()
+                listed()
+            Next
         Catch ex As Exception
             ' named among the steps, so the test fails on it and the screen can still be closed
             steps.Add(ex.ToString())
