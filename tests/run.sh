@@ -53,6 +53,9 @@ if [ $# -gt 0 ]; then
 else
     for class in $(sed -n 's/^Public Class \([A-Za-z]*Tests\)\b.*/\1/p' tests/*.vb); do
         run_one "$class" -class "deli.Tests.$class"
+        # Seen once in many runs: Mono could not open the new Xvfb display and the runner ended
+        # with no results. Such a class is run once more, as a new install again.
+        [ -s "$work/$class/results.xml" ] || { rm -rf "$work/$class"; run_one "$class" -class "deli.Tests.$class"; }
     done
 fi
 python3 - "$work" <<'PY'
