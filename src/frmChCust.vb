@@ -384,12 +384,8 @@ Friend Class frmChCust
         Dim pgsd As New PageSetupDialog()
         Dim ppvd As PrintPreviewDialog
 
-        ' The screen is taken before the dialogs cover it: Mono's DrawToBitmap paints only the
-        ' form's background, not its lists and chart.
-        bmpScreen = New Bitmap(ClientSize.Width, ClientSize.Height)
-        Using g As Graphics = Graphics.FromImage(bmpScreen)
-            g.CopyFromScreen(PointToScreen(Point.Empty), Point.Empty, ClientSize)
-        End Using
+        ' The screen is taken before the dialogs cover it.
+        bmpScreen = CaptureClient(Me)
         ' The preview raises PrintPage to render, so the handler must be attached before the
         ' dialog is shown. Printing happens only from the preview window.
         AddHandler pd.PrintPage, AddressOf pd_PrintPage 'イベントに処理対象を追加

@@ -375,12 +375,8 @@ NEXT_Rec:
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         Dim pd As New Printing.PrintDocument
-        ' The screen is taken before the dialogs cover it: Mono's DrawToBitmap paints only the
-        ' form's background, not its lists and chart.
-        bmpScreen = New Bitmap(ClientSize.Width, ClientSize.Height)
-        Using g As Graphics = Graphics.FromImage(bmpScreen)
-            g.CopyFromScreen(PointToScreen(Point.Empty), Point.Empty, ClientSize)
-        End Using
+        ' The screen is taken before the dialogs cover it.
+        bmpScreen = CaptureClient(Me)
         AddHandler pd.PrintPage, AddressOf pd_PrintPage
 
         Dim psdlg As New PageSetupDialog

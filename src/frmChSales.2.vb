@@ -207,12 +207,8 @@ Partial Friend Class frmChSales
         Dim pgsd As New PageSetupDialog()
         Dim ppvd As PrintPreviewDialog
 
-        ' The screen is taken before the dialogs cover it: Mono's DrawToBitmap paints only the
-        ' form's background, not its lists and chart.
-        bmpScreen = New Bitmap(ClientSize.Width, ClientSize.Height)
-        Using g As Graphics = Graphics.FromImage(bmpScreen)
-            g.CopyFromScreen(PointToScreen(Point.Empty), Point.Empty, ClientSize)
-        End Using
+        ' The screen is taken before the dialogs cover it.
+        bmpScreen = CaptureClient(Me)
         AddHandler pd.PrintPage, AddressOf pd_PrintPage 'イベントに処理対象を追加
         pgsd.Document = pd  'ページ設定
         If pgsd.ShowDialog() = Windows.Forms.DialogResult.OK Then

@@ -383,6 +383,16 @@ Module modCommon
         tvw.SelectedNode = nextNode
     End Sub
 
+    ' A form's client area as the screen shows it: Mono's DrawToBitmap paints only the form's
+    ' background, not its lists and chart.
+    Public Function CaptureClient(ByVal f As Form) As Bitmap
+        Dim bmp As New Bitmap(f.ClientSize.Width, f.ClientSize.Height)
+        Using g As Graphics = Graphics.FromImage(bmp)
+            g.CopyFromScreen(f.PointToScreen(Point.Empty), Point.Empty, f.ClientSize)
+        End Using
+        Return bmp
+    End Function
+
     Public Sub SortNode(ByVal oNode As TreeNode, _
     ByVal updown As Boolean, ByVal shtImgIndex As Short, _
         ByVal shtSelectedImgIndex As Short)
