@@ -39,6 +39,7 @@ Partial Friend Class frmCust
 
         blnPicChange = False
         blnPicDraw = False
+        picDraw.Image = Nothing
 
         Dim i As Short = 0
         With cboDouki

@@ -287,7 +287,7 @@ Partial Friend Class frmCust
                             bmpImage = _
                                 Image.FromStream(objFileStream, False, False)
 
-                            picDraw.Image = bmpImage
+                            picDraw.Image = New Bitmap(bmpImage) ' Mono's PictureBox draws no 24-bit image as read from a file
                             Cursor.Current = Cursors.Default
                             picDraw.Visible = True
                             blnPicDraw = True

@@ -527,6 +527,7 @@ Friend Class frmMenuSet
         ' Removing a group also removes all its items from the tree, and they are dropped from the
         ' database on the next save.
         RemoveNode(tvwMenu.SelectedNode)
+        buttonView(tvwMenu.SelectedNode)
 
         '保存を有効にする
         _cmdSave(1).Enabled = True

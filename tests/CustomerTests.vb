@@ -218,6 +218,45 @@ Public Class CustomerTests
         Assert.False(Said("画像の保存に失敗しました"))
     End Sub
 
+    ''' <summary>
+    ''' 顧客詳細 is hidden, not disposed, after キャンセル and opened again for the next customer: the
+    ''' 画像 tab shows a 24-bit photo on the screen, and nothing for a customer with no photo file.
+    ''' </summary>
+    <Fact>
+    Public Sub PhotoTabShowsEachCustomersOwnPhotoOnTheScreen()
+        Shop.Start()
+        AddCust(135, "0481110005", "写真五郎", "ｼｬｼﾝｺﾞﾛｳ")
+        AddCust(136, "0481110006", "写真四郎", "ｼｬｼﾝｼﾛｳ")
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "deli-pic-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        Using bmp As New Drawing.Bitmap(40, 30, Drawing.Imaging.PixelFormat.Format24bppRgb)
+            Drawing.Graphics.FromImage(bmp).Clear(Drawing.Color.Red)
+            bmp.Save(IO.Path.Combine(dir, "00000135.bmp"), Drawing.Imaging.ImageFormat.Bmp)
+        End Using
+        SaveSetting("Deli_taro", "SET", "PICPATH", dir)
+        Dim shown As Boolean, left As Drawing.Image = Nothing
+        UI.WhenShown(Of deli.frmCust)(Sub(c)
+                                          c.sstMain.SelectedIndex = 3
+                                          ' the photo's middle, as the screen shows it once the tab is drawn
+                                          shown = UI.WaitFor(Function()
+                                                                 Using screen As New Drawing.Bitmap(1, 1)
+                                                                     Drawing.Graphics.FromImage(screen).CopyFromScreen(c.picDraw.PointToScreen(New Drawing.Point(20, 15)), Drawing.Point.Empty, New Drawing.Size(1, 1))
+                                                                     Return screen.GetPixel(0, 0).ToArgb() = Drawing.Color.Red.ToArgb()
+                                                                 End Using
+                                                             End Function, 5)
+                                          c.cmdCancel.PerformClick()
+                                      End Sub)
+        OpenCust(135)
+        UI.WhenShown(Of deli.frmCust)(Sub(c)
+                                          c.sstMain.SelectedIndex = 3
+                                          left = c.picDraw.Image
+                                          c.cmdCancel.PerformClick()
+                                      End Sub)
+        OpenCust(136)
+        Assert.True(shown)
+        Assert.Null(left)
+    End Sub
+
     <Fact>
     Public Sub PointsAreCorrectedOnlyAfterTheAdministratorLogsIn()
         Shop.Start()

@@ -231,15 +231,24 @@ Public Class MenuTests
         Dim steps As New List(Of String)
         Answer(Of deli.frmMenuSet)(Sub(m)
                                        steps.AddRange(Trees.MoveSortAndDelete(m.tvwMenu, m.btnUp, m.btnDown, m.btnSort, m.btnDel))
+                                       ' the last menu of the last group, then the group: the root is left, with グループ追加 alone on
+                                       Dim group = m.tvwMenu.Nodes(0).Nodes(0)
+                                       For Each node In {group.Nodes(0), group}
+                                           Trees.Click(m.tvwMenu, node)
+                                           UI.Answers.Enqueue(DialogResult.Yes)
+                                           m.btnDel.PerformClick()
+                                       Next
+                                       steps.Add(String.Join(" ", {m.btnGroupAdd, m.btnMenuAdd, m.btnChange, m.btnDel, m.btnUp, m.btnDown, m.btnSort}.Select(Function(b) b.Enabled)))
+                                       m._cmdSave_1.PerformClick()
                                        ' the options' 50音順 shares the menu's order switch: now descending
                                        steps.AddRange(Trees.MoveSortAndDelete(m.tvwSub, m.btnSubUp, m.btnSubDown, m.btnSubSort, m.btnSubDel))
                                        m._cmdSave_0.PerformClick()
                                    End Sub)
         UI.Run(Sub() Mdi().mnuSetMenu.PerformClick())
         Assert.Null(mFault)
-        Assert.Equal({"あ組 さ組 か組", "さ組 あ組 か組", "あ組 か組 さ組", "あ組 さ組", "あ組",
+        Assert.Equal({"あ組 さ組 か組", "さ組 あ組 か組", "あ組 か組 さ組", "あ組 さ組", "あ組", "True False False False False False False",
                       "あ盛り さ盛り か盛り", "さ盛り あ盛り か盛り", "さ盛り か盛り あ盛り", "さ盛り あ盛り", "さ盛り"}, steps)
-        Assert.Equal("あ組あ品", Trees.Saved("select Big + Small from Menu"))
+        Assert.Equal("", Trees.Saved("select Big + Small from Menu"))
         Assert.Equal("さ盛り", Trees.Saved("select Name from MenuSub"))
     End Sub
 
