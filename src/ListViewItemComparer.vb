@@ -109,13 +109,13 @@ Public Class ListViewItemComparer
             Case ComparerMode.Decimal
                 ' Removes "%", "|" and "\" before parsing. For example, "\1,200" becomes 1,200 and
                 ' "8%" becomes 8.
-                result = _
+                result = Decimal.Compare( _
                     Decimal.Parse(Regex.Replace( _
                     DirectCast(itemx.SubItems(_column).Text, _
-                    String), "[\%|\\]", "")) - _
+                    String), "[\%|\\]", "")), _
                     Decimal.Parse(Regex.Replace( _
                     DirectCast(itemy.SubItems(_column).Text, _
-                    String), "[\%|\\]", ""))
+                    String), "[\%|\\]", "")))
         End Select
 
         '降順にする
