@@ -7,6 +7,7 @@ Imports System.Data.SqlClient
 Public Class clsBackup
 
     Private prg As Object = New clsProgressBarControl
+    Private pstrSqlErr As String
     ''' <summary>
     ''' shtPara 0 runs a backup and any other value a restore. Returns False only after the outer
     ''' Catch has shown the error text.
@@ -92,14 +93,20 @@ Public Class clsBackup
 
             ' Errors below severity 17 now arrive through InfoMessage instead of as an exception,
             ' on the same path as the progress messages.
+            pstrSqlErr = Nothing
             pConnect.FireInfoMessageEventOnUserErrors = True
             AddHandler pConnect.InfoMessage, AddressOf SqlConnect_InfoMassage
             prg.Show()
             cmdData.ExecuteNonQuery()
+            If pstrSqlErr IsNot Nothing Then Throw New System.ApplicationException(pstrSqlErr)
         Catch er As Exception
             MsgBox(er.Message)
             Return False
         Finally
+            If pConnect Is Nothing = False Then
+                RemoveHandler pConnect.InfoMessage, AddressOf SqlConnect_InfoMassage
+                pConnect.FireInfoMessageEventOnUserErrors = False
+            End If
             If prg Is Nothing = False Then
                 Try
                     prg.Close()
@@ -126,6 +133,7 @@ Public Class clsBackup
                 ' できないので、ここで、処理を行う
                 cl.FireInfoMessageEventOnUserErrors = False
                 Dim ex As New System.ApplicationException(er.ToString)
+                pstrSqlErr = ex.Message
                 Exit Sub
             End If
         Next
