@@ -279,7 +279,7 @@ Public Class clsCust
             Call DB_Error(e.Message & New System.Diagnostics.StackFrame(1).GetMethod().Name)
         Finally
             'データリーダを閉じる
-            pRS.Close()
+            If pRS IsNot Nothing Then pRS.Close()
         End Try
 
     End Function
