@@ -9,6 +9,7 @@ Public Class clsProgressBarControl
 
     'メンバ変数
     Private m_statusForm As frmPgb = New frmPgb()          'スレッド用フォームのフィールド変数宣言
+    Private m_shown As New System.Threading.ManualResetEvent(False)
     ''' <summary>
     ''' This value goes to ProgressBar1.Value, so it must lie between the bar's Minimum and Maximum
     ''' or the assignment throws.
@@ -21,8 +22,8 @@ Public Class clsProgressBarControl
             Return m_ValuePercent
         End Get
         Set(ByVal Value As Integer)
-            ' Invoke needs the form's window handle. Set this only after the form from Show is on
-            ' screen, because Run replaces the instance created at the field.
+            ' Invoke needs the form's window handle, so Show returns only once Run's form is on
+            ' screen.
             m_ValuePercent = Value
             If Not (m_statusForm Is Nothing) Then
                 m_statusForm.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf SetProgressValuePercent))
@@ -48,6 +49,7 @@ Public Class clsProgressBarControl
         Dim mTread1 As New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf Run))
         'スレッドの開始
         mTread1.Start()
+        m_shown.WaitOne()
 
     End Sub
 
@@ -57,11 +59,18 @@ Public Class clsProgressBarControl
         '新しいインスタンスを生成して、フィールド変数に代入します。
         '通常のフォームを生成する場合と変わりません。
         m_statusForm = New frmPgb()
+        AddHandler m_statusForm.Shown, AddressOf StatusForm_Shown
+        Dim form As frmPgb = m_statusForm
         'モーダルで開きます。
-        m_statusForm.ShowDialog()
+        form.ShowDialog()
         '閉じられた場合、フォームを破棄します。
-        m_statusForm.Dispose()
+        m_statusForm = Nothing
+        form.Dispose()
 
+    End Sub
+
+    Private Sub StatusForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+        m_shown.Set()
     End Sub
 
     'プログレスバーコントロールのValueプロパティに値をセットするプロシージャです。
@@ -74,6 +83,7 @@ Public Class clsProgressBarControl
     '他のスレッドからこのプロシージャを呼ばれるので、直接処理を実行せず一度デリゲートを経由しています。
     Private Sub ProgressClose()
         m_statusForm.Close()
+        m_statusForm = Nothing
     End Sub
 
 End Class
