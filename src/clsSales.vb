@@ -411,6 +411,7 @@ Public Class clsSales
             pRS.Close()
         End Try
 
+        If Not DelData Then Exit Function
         sql = "delete from Sales where (Day = '" & SqlText(pDay) & "')and(SKey = '" & pSkey & "') "
         sqlCom.CommandText = sql
         Try
