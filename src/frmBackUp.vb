@@ -2,6 +2,7 @@ Option Strict Off
 Option Explicit On 
 Friend Class frmBackUp
 	Inherits System.Windows.Forms.Form
+	Private booZipFailed As Boolean
 
 	Private Sub cmdSan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSan.Click
 		Dim SVDlg As New SaveFileDialog
@@ -112,12 +113,14 @@ Friend Class frmBackUp
 		
 		'入力された場所は書き込み可能か
 		strParent = System.IO.Path.GetPathRoot(BackUpPosition(0))
+		If Not strParent.StartsWith("\\") Then
 		Dim dr As New System.IO.DriveInfo(strParent)
 		Do While Not dr.IsReady
 			If MsgBox(strParent & " にアクセスできません。" & vbCrLf & vbCrLf _
 				  & "デバイスの準備ができていません。" _
 				  , 5 + 16, "デバイスアクセスエラー") = MsgBoxResult.Cancel Then Exit Sub
 		Loop
+		End If
 		
 		booOver = False
         '同じファイルがある時の処理
@@ -160,6 +163,7 @@ Friend Class frmBackUp
         End If
         'コマンド実行
         Dim booRecurse As Boolean = False
+        booZipFailed = False
         Dim fzEvents As New ICSharpCode.SharpZipLib.Zip.FastZipEvents
         fzEvents.Progress = New ICSharpCode.SharpZipLib.Core.ProgressHandler(AddressOf Progress)
         fzEvents.CompletedFile = New ICSharpCode.SharpZipLib.Core.CompletedFileHandler(AddressOf CompletedFile)
@@ -172,6 +176,7 @@ Friend Class frmBackUp
             MsgBox("バックアップファイルの圧縮に失敗しました。" & vbCrLf & ex.Message, Microsoft.VisualBasic.MsgBoxStyle.Exclamation, "バックアップの失敗")
             GoTo b_Exit
         End Try
+        If booZipFailed Then GoTo b_Exit
         Try
             Kill(strBKFile)
         Catch ex As Exception
@@ -187,7 +192,7 @@ b_Exit:
 
     '#Region "バックアップを圧縮する"
     Private Sub Progress(ByVal sender As Object, ByVal e As ICSharpCode.SharpZipLib.Core.ProgressEventArgs)
-        ProgressBar1.Maximum = CInt(e.Target)
+        ProgressBar1.Maximum = 100
         ProgressBar1.Value = CInt(e.PercentComplete)
     End Sub
 
@@ -197,6 +202,7 @@ b_Exit:
 
     Private Sub FileFailure(ByVal sender As Object, ByVal e As ICSharpCode.SharpZipLib.Core.ScanFailureEventArgs)
         e.ContinueRunning = False
+        booZipFailed = True
         MsgBox("バックアップファイルの圧縮に失敗しました。" & vbCrLf & e.Exception.Message, Microsoft.VisualBasic.MsgBoxStyle.Exclamation, "バックアップの失敗")
     End Sub
 
@@ -251,6 +257,7 @@ b_Exit:
         lblFTPStatus.Text = "ﾊﾞｯｸｱｯﾌﾟﾌｧｲﾙの圧縮中..."
         'ファイル圧縮
         Dim booRecurse As Boolean = False
+        booZipFailed = False
         Dim fzEvents As New ICSharpCode.SharpZipLib.Zip.FastZipEvents
         fzEvents.Progress = New ICSharpCode.SharpZipLib.Core.ProgressHandler(AddressOf Progress)
         fzEvents.CompletedFile = New ICSharpCode.SharpZipLib.Core.CompletedFileHandler(AddressOf CompletedFile)
@@ -264,6 +271,7 @@ b_Exit:
             GoTo b_Exit
         End Try
 
+        If booZipFailed Then GoTo b_Exit
         'FTPでサーバーへファイルを送信
         Dim ftpUri As New Uri("ftp://files.backup-host.example/" & System.IO.Path.GetFileName(strZipFile))
         Dim req As Net.FtpWebRequest = CType(Net.WebRequest.Create(ftpUri), Net.FtpWebRequest)
