@@ -8,6 +8,7 @@ Imports System.Net
 
 Friend Class frmBackUpR
     Inherits System.Windows.Forms.Form
+    Private booUnzipFailed As Boolean
 
 
     Private Sub frmBackUpR_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -121,7 +122,7 @@ Friend Class frmBackUpR
             SaveSetting("Deli_taro", "BACKUP", "DIR", BackUpPosition(0))
             SaveSetting("Deli_taro", "BACKUP", "FILE", BackUpPosition(1))
             BKF = pstrDataPath & "\backup\dbbackup.bkf"
-            If lblDir.Text.Substring(0, 1) = "\" Then
+            If lblDir.Text.EndsWith("\") Then
                 sFilePath = lblDir.Text & lblFile.Text
             Else
                 sFilePath = lblDir.Text & "\" & lblFile.Text
@@ -137,6 +138,7 @@ Friend Class frmBackUpR
                 Exit Sub
             End If
             BDir = System.IO.Path.GetPathRoot(BackUpPosition(0))
+            If Not BDir.StartsWith("\\") Then
             bDrObj = New IO.DriveInfo(BDir)
             While Not bDrObj.IsReady
                 If MsgBox(BDir & " にアクセスできません。" & Chr(13) & Chr(10) & _
@@ -144,6 +146,7 @@ Friend Class frmBackUpR
                "デバイスの準備ができていません。", MsgBoxStyle.RetryCancel + MsgBoxStyle.Critical, _
                "デバイスアクセスエラー") = MsgBoxResult.Cancel Then Exit Sub
             End While
+            End If
 
 
             events = New ICSharpCode.SharpZipLib.Zip.FastZipEvents
@@ -152,12 +155,13 @@ Friend Class frmBackUpR
             events.CompletedFile = AddressOf CompletedFile
             events.FileFailure = AddressOf FileFailure
 
-            FastZip1 = New FastZip()
+            FastZip1 = New FastZip(events)
             FastZip1.RestoreAttributesOnExtract = False
             FastZip1.RestoreDateTimeOnExtract = False
             FastZip1.CreateEmptyDirectories = False
 
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+            booUnzipFailed = False
             Try
                 CheckZipEntries(sFilePath, pstrDataPath & "\backup\")
                 FastZip1.ExtractZip(sFilePath, _
@@ -168,6 +172,7 @@ Friend Class frmBackUpR
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                 Exit Sub
             End Try
+            If booUnzipFailed Then Exit Sub
             sqlCom.Dispose()
             Dim cBake As New clsBackup
             If cBake.BackupNow(1) = False Then
@@ -215,7 +220,7 @@ Friend Class frmBackUpR
     Private Sub Progress(ByVal sender As Object, _
                             ByVal e As ICSharpCode.SharpZipLib.Core.ProgressEventArgs)
 
-        ProgressBar1.Maximum = CInt(e.Target)
+        ProgressBar1.Maximum = 100
         ProgressBar1.Value = CInt(e.PercentComplete)
 
     End Sub
@@ -231,6 +236,7 @@ Friend Class frmBackUpR
                             ByVal e As ICSharpCode.SharpZipLib.Core.ScanFailureEventArgs)
 
         e.ContinueRunning = False
+        booUnzipFailed = True
         MsgBox("バックアップデータの解凍に失敗しました。", MsgBoxStyle.Exclamation, "復元の失敗")
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 
@@ -310,12 +316,13 @@ Friend Class frmBackUpR
 		events.CompletedFile = AddressOf CompletedFile
 		events.FileFailure = AddressOf FileFailure
 
-		fzip = New ICSharpCode.SharpZipLib.Zip.FastZip()
+		fzip = New ICSharpCode.SharpZipLib.Zip.FastZip(events)
 		fzip.RestoreAttributesOnExtract = False
 		fzip.RestoreDateTimeOnExtract = False
 		fzip.CreateEmptyDirectories = False
 
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+		booUnzipFailed = False
 		Try
 			CheckZipEntries(strPath, pstrDataPath & "\backup\")
 			fzip.ExtractZip(strPath, _
@@ -327,6 +334,10 @@ Friend Class frmBackUpR
             lblFTPStatus.Text = ""
             Exit Sub
 		End Try
+        If booUnzipFailed Then
+            lblFTPStatus.Text = ""
+            Exit Sub
+        End If
         sqlCom.Dispose()
         Dim cBake As New clsBackup
         If cBake.BackupNow(1) = False Then
