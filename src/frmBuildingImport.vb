@@ -78,7 +78,7 @@ Public Class frmBuildingImport
                     bErr = True
                     GoTo NextData
                 End If
-                tmpBuilding.Building = Strings.Left(modDB.addSlashes((GetCsvField(ArrCol(0), arrCsvData(i)))), 30)
+                tmpBuilding.Building = modDB.addSlashes(Strings.Left(GetCsvField(ArrCol(0), arrCsvData(i)), 30))
             End If
 
             If ArrCol(1) = -1 Then ' 市区町村の設定が無い場合
@@ -91,14 +91,14 @@ Public Class frmBuildingImport
                     bErr = True
                     GoTo NextData
                 End If
-                tmpBuilding.Address = Strings.Left(modDB.addSlashes(GetCsvField(ArrCol(1), arrCsvData(i))), 25)
+                tmpBuilding.Address = modDB.addSlashes(StrConv(Strings.Left(GetCsvField(ArrCol(1), arrCsvData(i)), 25), VbStrConv.Narrow))
             End If
 
 
             If ArrCol(2) = -1 Then ' 番地の設定が無い場合
                 tmpBuilding.Banchi = Nothing
             Else
-                tmpBuilding.Banchi = Strings.Left(modDB.addSlashes(GetCsvField(ArrCol(2), arrCsvData(i))), 30)
+                tmpBuilding.Banchi = modDB.addSlashes(StrConv(Strings.Left(GetCsvField(ArrCol(2), arrCsvData(i)), 30), VbStrConv.Narrow))
             End If
 
             tmpBuilding.Address = StrConv(tmpBuilding.Address, VbStrConv.Narrow)
@@ -189,6 +189,10 @@ NextData:
                 sqlCom.ExecuteNonQuery()
             Catch ex As System.Exception
                 DB_Error(ex.Message & New System.Diagnostics.StackFrame(1).GetMethod.Name)
+                lngErrCnt = lngErrCnt - 1
+                dataErrArrList.Add("登録エラー：" & insertArrList(i).Building & "," _
+                                    & insertArrList(i).Address & "," _
+                                    & insertArrList(i).Banchi)
             End Try
         Next i
 
@@ -266,6 +270,8 @@ NextData:
                 arrCsvData.Add(data)
             End While
         Catch ex As System.Exception
+            parser.Close()
+            Cursor.Current = System.Windows.Forms.Cursors.Default
             MsgBox("インポートファイル読み込みエラー", MsgBoxStyle.Exclamation)
             Exit Sub
         End Try
