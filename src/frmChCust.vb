@@ -65,7 +65,11 @@ Friend Class frmChCust
                             ' A NULL zip and a blank zip are both counted under "9999999", which
                             ' is later shown as 未記入.
                             If IsDBNull(pRS(0)) Then
-                                Area.Add("9999999", CInt(pRS(1)))  'NULL
+                                If Area.ContainsKey("9999999") Then
+                                    Area("9999999") += CInt(pRS(1))
+                                Else
+                                    Area.Add("9999999", CInt(pRS(1)))  'NULL
+                                End If
                             ElseIf pRS(0) = vbNullString Then
                                 If Area.ContainsKey("9999999") Then
                                     Area("9999999") += CInt(pRS(1))
@@ -337,6 +341,7 @@ Friend Class frmChCust
                         Next
                         .Series(i)("DrawingStyle") = "Cylinder"
                     Next
+                    .ChartAreas(0).AxisX.CustomLabels.Clear()
                     For i = 1 To 6
                         ' Each label spans i-1 to i+1, so it centres on point x=i.
                         .ChartAreas(0).AxisX.CustomLabels.Add(i + 1, i - 1, CStr(7 - i) & "ヶ月前")
@@ -395,7 +400,10 @@ Friend Class frmChCust
             ppvd = New PrintPreviewDialog   'プレビュー
             ppvd.Document = pd
             ppvd.ShowDialog()
+            ppvd.Dispose()
         End If
+        pgsd.Dispose()
+        pd.Dispose()
 
     End Sub
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
