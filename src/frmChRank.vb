@@ -221,6 +221,7 @@ Friend Class frmChRank
                     '-----登録された売上ごとの売上高を計算
                     Num4 = 0
                     vNames = Nothing
+                    Array.Clear(.Num, 0, .Num.Length)
                     ' Num and Money are tab-separated with element 0 unused, so only elements from
                     ' 1 are copied.
                     vNames = Split(pRS.Item("Num"), vbTab)
