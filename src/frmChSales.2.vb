@@ -1296,6 +1296,7 @@ Partial Friend Class frmChSales
                     .Series.Clear()
                     .Legends.Clear()
                     .Legends.Add(0)
+                    .ChartAreas(0).AxisX.CustomLabels.Clear()
                     .ChartAreas(0).AxisX.Title = "ランク別売上"
                     .ChartAreas(0).Area3DStyle.Enable3D = False
                     .ChartAreas(0).AxisX.MajorGrid.Enabled = False
