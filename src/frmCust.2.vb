@@ -272,9 +272,9 @@ Partial Friend Class frmCust
                     blnReserve = True
                     strTmp = "（電話番号2）"
 
-                    txtTel.Focus()
-                    txtTel.SelectionStart = 0
-                    txtTel.SelectionLength = 14
+                    txtTel2.Focus()
+                    txtTel2.SelectionStart = 0
+                    txtTel2.SelectionLength = 14
                 Else
                     ' 存在しない場合は次へ
                 End If
