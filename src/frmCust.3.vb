@@ -27,8 +27,8 @@ Partial Friend Class frmCust
         If VVisible Then
             vsbMain.Visible = True
             lngScrollSize = picFrame.Height
-            vsbMain.Maximum = vsbMain.Maximum + lngScrollSize - vsbMain.LargeChange
             vsbMain.LargeChange = lngScrollSize
+            vsbMain.Maximum = (picDraw.Height - picFrame.Height + 4) + lngUnderScrollSize + vsbMain.LargeChange - 1
         Else
             vsbMain.Visible = False
         End If
@@ -36,8 +36,8 @@ Partial Friend Class frmCust
         If HVisible Then
             hsbMain.Visible = True
             lngScrollSize = picFrame.Width
-            hsbMain.Maximum = hsbMain.Maximum + lngScrollSize - hsbMain.LargeChange
             hsbMain.LargeChange = lngScrollSize
+            hsbMain.Maximum = (picDraw.Width - picFrame.Width + 4) + lngUnderScrollSize + hsbMain.LargeChange - 1
         Else
             hsbMain.Visible = False
         End If
@@ -390,7 +390,11 @@ Partial Friend Class frmCust
             .Etc = SubstringByte(addSlashes(txtEtc.Text), 0, 50)
             ' Converting the time to a string and parsing it back drops the fractions of a second.
             .Kinyu = Date.Parse(CStr(Now))
-            .Poi = CInt(txtPoint.Text)
+            If txtPoint.Text = "" Then
+                .Poi = 0
+            Else
+                .Poi = CInt(txtPoint.Text)
+            End If
             .Kake = CType(IIf(_optKake_1.Checked, 1, 0), Short)
             .PoiOut = CType(IIf(_optPoi_1.Checked, 1, 0), Short)
             ' TokuWari holds an amount as "-500" or a percent as "-10%". No discount, an empty box
