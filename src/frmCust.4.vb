@@ -293,6 +293,7 @@ Partial Friend Class frmCust
                             blnPicDraw = True
                             objFileStream.Close()
                         Catch ex As Exception
+                            If objFileStream IsNot Nothing Then objFileStream.Close()
                         End Try
                         Call Pic_Refresh()
                     End If
