@@ -9,6 +9,8 @@ Friend Class frmCustNew
 
     Private WithEvents clsTextBox1Furi As IMEComp.Furigana
     Dim arrCsvData As New ArrayList
+    Dim blnImporting As Boolean
+    Dim blnImportCancel As Boolean
 
     Private Sub txtTel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTel.TextChanged
         blnChange = True
@@ -263,6 +265,8 @@ Friend Class frmCustNew
                 arrCsvData.Add(sArr)
             Loop
         Catch ex As Exception
+            MyReader.Close()
+            Cursor.Current = Cursors.Default
             MsgBox("インポートファイル読み込みエラー", MsgBoxStyle.Exclamation)
             Exit Sub
         End Try
@@ -402,11 +406,19 @@ Friend Class frmCustNew
 
     Private Sub frmCustNew_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim ret As Short
-        If blnChange Then
+        If blnImporting Then
+            ' The import stops at its next row and closes the form when it has ended.
+            blnImportCancel = True
+            e.Cancel = True
+        ElseIf blnChange Then
             ret = MsgBox("顧客情報が変更されています。保存しますか？", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNoCancel, "保存確認")
             If ret = MsgBoxResult.Yes Then
                 Call cmdOk_Click(cmdOk, New System.EventArgs())
-                Me.Dispose()
+                If blnChange Then
+                    e.Cancel = True
+                Else
+                    Me.Dispose()
+                End If
             ElseIf (ret = MsgBoxResult.No) Then
                 Me.Dispose()
             Else
@@ -567,6 +579,8 @@ Friend Class frmCustNew
             End Try
         Next
         cmdCancel.Enabled = True
+        blnImportCancel = False
+        blnImporting = True
 
         lblSin.Enabled = True
         Dim intTag(16) As Short
@@ -590,6 +604,7 @@ Friend Class frmCustNew
         With CustomerData
             For intCsv = 0 To tMax - 1
                 Application.DoEvents()
+                If blnImportCancel Then Exit For
                 lblSin.Text = intCsv & "/" & tMax
 
                 blnErr = False
@@ -829,6 +844,7 @@ Friend Class frmCustNew
                 End If
             Next
         End With
+        blnImporting = False
 
         For Each tCtrl In Me.Controls
             Try
@@ -855,6 +871,7 @@ Friend Class frmCustNew
             End Try
             FileClose(iFileClose)
         End If
+        If blnImportCancel Then Me.Close()
     End Sub
 
     Private Sub _optWari_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _optWari_2.Click, _optWari_1.Click
