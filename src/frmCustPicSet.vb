@@ -14,7 +14,7 @@ Friend Class frmCustPicSet
 		strDir = txtDir.Text
 
         'フォルダの存在確認 20090109
-        If Dir(strDir, FileAttribute.Directory) = "" Then
+        If Not System.IO.Directory.Exists(strDir) Then
             MsgBox("指定したフォルダは、存在しません。", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
