@@ -343,6 +343,7 @@ Friend Class frmCustRank
         End With
         If Not RankData.UpdateData() Then
             Call MsgBox("顧客ランクの更新に失敗しました。", MsgBoxStyle.Exclamation, "更新失敗")
+            Exit Sub
         End If
 
         ' Setting the fields to "0" above re-enables both buttons through TextChanged, so they are
@@ -369,7 +370,11 @@ Friend Class frmCustRank
             If intButton = MsgBoxResult.Yes Then
                 ' _cmdGo_0 is passed so that its Tag 0 takes the save-and-close path.
                 Call cmdGo_Click(_cmdGo_0, New System.EventArgs())
-                Call Close()
+                If _cmdGo_1.Enabled Then
+                    e.Cancel = True
+                Else
+                    Call Close()
+                End If
             ElseIf intButton = MsgBoxResult.No Then
                 Call Me.Dispose()
             Else
