@@ -52,6 +52,8 @@ Partial Class frmDM
             Me._optSex_0.Enabled = False
             Me._optSex_1.Enabled = False
             Me.txtAddress.Enabled = False
+            Me.cboBirth.Enabled = False
+            Me.lblBirth.Enabled = False
         Else
             Me._lblEtc_0.Enabled = False
             Me.txtID.Enabled = False
@@ -60,7 +62,7 @@ Partial Class frmDM
             Me._chkEtc_2.Enabled = True
 
 
-            ' The sex options and the address box follow their own check boxes' current state, so
+            ' The sex options, the birth-date inputs and the address box follow their own check boxes' current state, so
             ' returning to this mode brings back the earlier choices.
             If Me._chkEtc_0.CheckState = CheckState.Checked Then
                 Me._optSex_0.Enabled = True
@@ -69,6 +71,9 @@ Partial Class frmDM
                 Me._optSex_0.Enabled = False
                 Me._optSex_1.Enabled = False
             End If
+
+            Me.cboBirth.Enabled = (Me._chkEtc_1.CheckState = CheckState.Checked)
+            Me.lblBirth.Enabled = (Me._chkEtc_1.CheckState = CheckState.Checked)
 
             If Me._chkEtc_2.CheckState = CheckState.Checked Then
                 '住所を入力する必要あり
@@ -263,6 +268,7 @@ Partial Class frmDM
         ' "-2" and "2.5" show the message, since Int(2.5) is 2.
         If cboRe.Text <= 0 Or cboRe.Text <> Int(CDbl(cboRe.Text)) Then
             '0および整数ではないのでメッセージを出す
+            e.Cancel = True
             MsgBox("日数は正の整数を入力して下さい。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "数字以外が入力されました")
             Exit Sub
 
