@@ -63,7 +63,7 @@ Partial Friend Class frmDM
 			
 			' The Date is joined in its current-culture string form, so the server must read that
 			' format. The same holds for every date literal below.
-			KikanStr = "and " & KbnStr & " ID IN (select DM_Cust.ID from DM_Cust INNER JOIN DM ON DM_Cust.DMID = DM.DMID where (DM.Date >= '" & KikanDay(1) & "'))"
+			KikanStr = "and " & KbnStr & " Cust.ID IN (select DM_Cust.ID from DM_Cust INNER JOIN DM ON DM_Cust.DMID = DM.DMID where (DM.Date >= '" & KikanDay(1) & "'))"
 		Else
 			KikanStr = vbNullString
 		End If
