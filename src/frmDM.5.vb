@@ -24,6 +24,7 @@ Partial Friend Class frmDM
         Dim i As Short
         Dim telNo2 As String
         Dim zipNo As String
+        Dim bDone As Boolean = False
 
         f.Title = "顧客リストのエクスポート（すべて）"
         f.FileName = vbNullString
@@ -90,6 +91,7 @@ Partial Friend Class frmDM
                         IIf(IsDBNull(pRS.Item("Poi")), "0", pRS.Item("Poi")).ToString)
                     Loop
                     FileClose(i)
+                    bDone = True
                 End If
             Catch ex As Exception
                 ' StackFrame(1) names the method that called this handler, not this handler
@@ -100,7 +102,7 @@ Partial Friend Class frmDM
                 ' The reader is closed whether the export succeeds or fails.
                 pRS.Close()
             End Try
-            If MsgBox("エクスポートが完了しました。" & vbCrLf & vbCrLf & "DM発行履歴に保存しますか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If bDone AndAlso MsgBox("エクスポートが完了しました。" & vbCrLf & vbCrLf & "DM発行履歴に保存しますか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 frmDMRireki.ShowDialog()
             End If
         End If
