@@ -272,7 +272,7 @@ Friend Class frmDispSet
         Do While Timer1.Enabled
             Application.DoEvents()
 
-            If SerialPort1.ReceivedBytesThreshold > 0 Then
+            If SerialPort1.BytesToRead > 0 Then
                 Try
                     ' ReadLine waits up to ReadTimeout, 1.5 seconds; a timeout ends the whole
                     ' test.
