@@ -559,9 +559,14 @@ Partial Friend Class frmKake
     Private Sub cmdPrint_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPrint.Click
 
         Try
-            Call CustomerData.GetData(CInt(Strings.Left(cboCust.Items(cboCust.SelectedIndex), 5)))
+            If cboCust.SelectedIndex = 0 Then
+                'すべての合計
+                strPrint = "KakeTotal"
+            Else
+                Call CustomerData.GetData(CInt(Strings.Left(cboCust.Items(cboCust.SelectedIndex), 5)))
 
-            strPrint = "Kake"
+                strPrint = "Kake"
+            End If
             frmPreview.frmPreview_Load(eventSender, eventArgs)
             frmPreview.GoPrint(False)
             frmPreview.Close()
@@ -743,6 +748,7 @@ Partial Friend Class frmKake
     End Sub
 
     Private Sub dgvKake_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvKake.CellDoubleClick
+        If dgvKake.CurrentCellAddress.Y < 0 Then Exit Sub
         cmdCust_Click(cmdCust, New System.EventArgs())
     End Sub
 End Class
