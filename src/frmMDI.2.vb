@@ -602,7 +602,9 @@ BufferErr:
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Dim MDIChild As Form
         MDIChild = Me.ActiveMdiChild
-        MDIChild.Close()
+        If MDIChild IsNot Nothing Then
+            MDIChild.Close()
+        End If
         MDIChild = Me.ActiveMdiChild
         If MDIChild Is Nothing Then
             btnClose.Enabled = False
