@@ -80,6 +80,8 @@ Friend Class frmMenuImport
                 arrCsvData.Add(fields)
             End While
         Catch ex As Exception
+            parser.Close()
+            Cursor.Current = Cursors.Default
             MsgBox("インポートファイル読み込みエラー", MsgBoxStyle.Exclamation)
             Exit Sub
         End Try
@@ -354,6 +356,8 @@ exit_flg:
                 Try
                     sqlCom.ExecuteNonQuery()
                 Catch ex As Exception
+                    intSuccess -= 1
+                    ErrList.Add("登録エラー：" & .Big & "," & .Small & "," & .Money)
                     DB_Error(ex.Message & New StackFrame(1).GetMethod().Name)
                 End Try
             End With
