@@ -9,6 +9,11 @@ Friend Class frmMenuIn
 	''' </summary>
 	Dim curTeika As Decimal
 
+	''' <summary>
+	''' Set after the first activation so later activations keep the user's edits.
+	''' </summary>
+	Dim bActivated As Boolean
+
 	Private Sub cboPer_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboPer.SelectedIndexChanged
 		Dim wS As String
 		Dim pPos As Short
@@ -120,8 +125,8 @@ Friend Class frmMenuIn
                 If pkKey = formPreMenu.lsvMenu.Items.Item(pos).Text Then
                     ListItem = formPreMenu.lsvMenu.Items.Item(pos)
                     ' Merging sums the quantities. Example: an existing 2 plus a new 3 shows 5.
-                    ListItem.SubItems.Insert(1, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, CStr(CShort(ListItem.SubItems.Item(1).Text) + CShort(cboNum.Text))))
-                    ListItem.SubItems.Insert(2, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, Format(CDec(txtMoney.Text), "\\#,#0")))
+                    ListItem.SubItems.Item(1).Text = CStr(CShort(ListItem.SubItems.Item(1).Text) + CShort(cboNum.Text))
+                    ListItem.SubItems.Item(2).Text = Format(CDec(txtMoney.Text), "\\#,#0")
                     ' The field order must match the Split indices read in frmMenuIn_Activated.
                     ListItem.Tag = txtName.Text & Chr(9) & cboSub.Text & Chr(9) & txtMoney.Text & Chr(9) & ListItem.SubItems.Item(1).Text & Chr(9) & lblItemNo.Text
                     ListItem.Selected = True
@@ -210,8 +215,10 @@ Friend Class frmMenuIn
         Dim nowSQL As String
         Dim myEX As Exception
 
-		' Runs on every activation, not only the first, so the fields are reloaded each time the
-		' form regains focus.
+		' Runs on the first activation only, so the fields are not reloaded when the form
+		' regains focus.
+		If bActivated Then Exit Sub
+		bActivated = True
 		If Me.Tag = "Add" Then
 			Me.Text = "注文品目の追加"
             cboNum.Text = CStr(1)
