@@ -7,6 +7,8 @@ Friend Class frmMenuName
 
     Private WithEvents clsTextBox1Furi As IMEComp.Furigana
 
+    Private bFieldsLoaded As Boolean
+
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
@@ -85,19 +87,22 @@ Friend Class frmMenuName
                 'メニュー名の変更
                 Me.Text = "メニュー名の変更" & Title
 
-                str = Split(frmMenuSet.tvwMenu.SelectedNode.Tag, vbTab)
-                txtName.Text = str(0)
-                txtName.SelectionStart = 0
-                ' 50 is more than the 20-character limit, so this selects the whole name and
-                ' typing replaces it.
-                txtName.SelectionLength = 50
-                txtMoney.Text = str(1)
-                txtNameKana.Text = str(2)
-                txtItemNo.Text = str(3)
+                If Not bFieldsLoaded Then
+                    str = Split(frmMenuSet.tvwMenu.SelectedNode.Tag, vbTab)
+                    txtName.Text = str(0)
+                    txtName.SelectionStart = 0
+                    ' 50 is more than the 20-character limit, so this selects the whole name and
+                    ' typing replaces it.
+                    txtName.SelectionLength = 50
+                    txtMoney.Text = str(1)
+                    txtNameKana.Text = str(2)
+                    txtItemNo.Text = str(3)
 
-                ' Filling the boxes above runs the TextChanged handlers, which turn OK on. Turning
-                ' it off here keeps OK off until the user edits something.
-                cmdOK.Enabled = False
+                    ' Filling the boxes above runs the TextChanged handlers, which turn OK on. Turning
+                    ' it off here keeps OK off until the user edits something.
+                    cmdOK.Enabled = False
+                    bFieldsLoaded = True
+                End If
             End If
         End With
 
