@@ -99,7 +99,7 @@ Friend Class frmMenuSet
                             nSubNode = Nothing
                         End If
                     Else
-                        Exit Do
+                        Continue Do
                     End If
                 Loop
             Else
@@ -450,7 +450,7 @@ Friend Class frmMenuSet
     Private Sub tvwSub_AfterCollapse(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.TreeViewEventArgs) Handles tvwSub.AfterCollapse
         Dim Node As System.Windows.Forms.TreeNode
         Node = eventArgs.Node()
-        If Node.Index = 1 Then
+        If Node.Level = 0 Then
             Node.Expand()
         End If
     End Sub
