@@ -1,6 +1,8 @@
 Friend Class frmMenuSubName
     Inherits System.Windows.Forms.Form
 
+    Private blnActivated As Boolean
+
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
@@ -43,8 +45,10 @@ Friend Class frmMenuSubName
 
     Private Sub frmMenuSubName_Activated(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 
-        ' Runs on every activation, reloading the name in change mode; any Tag but "Add" needs a
-        ' selected node.
+        ' Runs on the first activation of each showing, loading the name in change mode; any Tag
+        ' but "Add" needs a selected node.
+        If blnActivated Then Exit Sub
+        blnActivated = True
         If Me.Tag = "Add" Then  '新規追加
             Me.Text = "補助項目の追加"
         Else                    '既存項目の変更
