@@ -526,7 +526,7 @@ Partial Friend Class frmOrder
 						strBoardItemNo(i) = pRS.Item("ItemNo")
 						' A null or 0 colour falls back to the system button-face colour. A colour
 						' that fails to convert leaves the previous colour.
-						If IsDBNull(pRS.Item("Color")) Or pRS.Item("Color") = 0 Then
+						If IsDBNull(pRS.Item("Color")) OrElse pRS.Item("Color") = 0 Then
 							_cmdMenu(i).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
 						Else
 							Try
