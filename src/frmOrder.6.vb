@@ -61,6 +61,8 @@ Partial Friend Class frmOrder
 
         Catch ex As Exception
             DB_Error(ex.Message + New StackFrame(1).GetMethod.Name)
+            bleMailOrderItem = False
+            Exit Sub
 
         Finally
             pRS.Close()
