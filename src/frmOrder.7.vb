@@ -182,11 +182,13 @@ Partial Friend Class frmOrder
 		' requested from Excel through late binding instead.
 		Dim objIME As New MSIME.MSIMEJPN
 		Dim pIME As IFELanguage
+		Dim blnOpen As Boolean = False
         'フリガナの場合
 		Try
 			pIME = objIME
 			'最初にOpenメソッドでIMEと接続する
 			pIME.Open()
+			blnOpen = True
 			'読み仮名を取り出す
 			Dim strKana As String = pIME.GetPhonetic(txtName.Text, 1, -1)
 			'ひらがなをカタカナに、カタカナを半角に変換する
@@ -195,10 +197,11 @@ Partial Friend Class frmOrder
 			frmOrder_furi.txtFuri.Text = strKana
 			'後始末はCloseメソッドでIMEとの接続を切る
 			pIME.Close()
+			blnOpen = False
 			Call frmOrder_furi.ShowDialog()
 		Catch ex As Exception
 			' IMEの呼び出しができなかった場合の処理
-			Dim objExcel As Object
+			Dim objExcel As Object = Nothing
 			Dim strExcelKana As String
 			Dim strName As String
 			Try
@@ -211,8 +214,15 @@ Partial Friend Class frmOrder
 				Call frmOrder_furi.ShowDialog()
 			Catch ex2 As Exception
 				Call MsgBox("何らかの原因でフリガナ機能を利用できません。", MsgBoxStyle.Exclamation)
+			Finally
+				If objExcel IsNot Nothing Then
+					objExcel.Quit()
+					System.Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
+					objExcel = Nothing
+				End If
 			End Try
 		Finally
+			If blnOpen Then pIME.Close()
 			pIME = Nothing
 		End Try
 	End Sub 
