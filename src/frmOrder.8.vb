@@ -170,8 +170,8 @@ Partial Friend Class frmOrder
                         If chkPoi.CheckState = System.Windows.Forms.CheckState.Checked Then
                             Point_Add()
                         End If
-                        CustomerData.UpdateData()
                     End If
+                    CustomerData.UpdateData()
                 End If
             End If
 
@@ -187,7 +187,7 @@ Partial Friend Class frmOrder
         Next i
 
         If b_Sitei = False Then
-            SQL = "insert into Sitei (Name) values('" & VB.Left(addSlashes(CStr(cboSitei.Text)), 30) & "')"
+            SQL = "insert into Sitei (Name) values('" & addSlashes(VB.Left(CStr(cboSitei.Text), 30)) & "')"
             sqlCom.CommandText = SQL
             Try
                 sqlCom.ExecuteNonQuery()
