@@ -318,7 +318,7 @@ Partial Friend Class frmOrderChange
                         _cmdMenu.Item(shtCount).Enabled = Frame3.Enabled
                         _cmdMenu.Item(shtCount).Visible = True
                         strBoardItemNo(shtCount) = pRS("ItemNo")
-                        If IsDBNull(pRS("Color")) Or pRS("Color") = 0 Then
+                        If IsDBNull(pRS("Color")) OrElse pRS("Color") = 0 Then
                             _cmdMenu.Item(shtCount).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
                         Else
                             Try
@@ -450,6 +450,7 @@ Partial Friend Class frmOrderChange
         RegiKeisan()
         ' These are the same buttons that Re_View disables for an empty order.
         If lsvMenu.Items.Count = 0 Then
+            cmdPoi.Enabled = False
             cmdDel.Enabled = False
             cmdReset.Enabled = False
             cmdNumChange.Enabled = False
