@@ -170,8 +170,13 @@ Partial Friend Class frmOrderChange
 	Private Sub cmdHai_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHai.Click
 		Dim item As ListViewItem
 		
-		' Only emptiness is checked; non-numeric text makes CInt throw.
-		If Me.txtHai.Text = vbNullString Then
+		If Me.lsvMenu.Items.Count >= 50 Then
+			MsgBox("50品目以上は登録できません。", MsgBoxStyle.Exclamation, "注文商品の上限に達しています")
+			Exit Sub
+		End If
+		
+		' Empty or non-numeric text is refused before CInt is used.
+		If Me.txtHai.Text = vbNullString OrElse Not IsNumeric(Me.txtHai.Text) Then
 			MsgBox("配達料を入力して下さい。", MsgBoxStyle.Exclamation, "配達料が未入力")
 			Me.txtHai.Focus()
 			Exit Sub
@@ -192,6 +197,7 @@ Partial Friend Class frmOrderChange
 		Me.cmdDel.Enabled = True
 		Me.cmdReset.Enabled = True
 		Me.cmdNumChange.Enabled = True
+		Me.cmdGo.Enabled = True
 		Me._cmdMai_0.Enabled = True
 		Me._cmdMai_1.Enabled = True
 		
@@ -272,6 +278,7 @@ Partial Friend Class frmOrderChange
             End If
         Catch eX As Exception
             DB_Error(eX.Message + New StackFrame(1).GetMethod().Name)
+            Exit Sub
         Finally
             pRS.Close()
         End Try
