@@ -42,12 +42,12 @@ Partial Friend Class frmOrderChange
 
             If pRS.HasRows Then
                 While (pRS.Read)
-                    ' Row layout is item name, kana, then formatted price. The Tag is the raw
-                    ' Money value.
+                    ' Row layout is item name, kana, then formatted price. The Tag is the item
+                    ' code.
                     itmItem = lsvPick.Items.Add(CStr(pRS.Item("Small")), 4)
                     itmItem.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, CStr(pRS.Item("Kana"))))
                     itmItem.SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, Format(pRS.Item("Money"), "\\###,##0")))
-                    itmItem.Tag = pRS.Item("Money")
+                    itmItem.Tag = pRS.Item("ItemNo")
                 End While
             End If
 
