@@ -131,10 +131,10 @@ Friend Class frmOutInMoney
             If Not IsNumeric(txtMoney.Text) Then
                 e.Cancel = True
                 MsgBox("数字以外は入力できません。", MsgBoxStyle.Exclamation, "数字以外が入力されました")
+                txtMoney.Focus()
+                txtMoney.SelectionStart = 0
+                txtMoney.SelectionLength = 10
             End If
-            txtMoney.Focus()
-            txtMoney.SelectionStart = 0
-            txtMoney.SelectionLength = 10
         End If
         
     End Sub
