@@ -105,6 +105,7 @@ Friend Class frmOutInSet
         Dim Index As Short = CShort(CType(sender, Button).Tag)
         Dim nNode As TreeNode
         Dim iNode As Integer
+        Dim insFailed As Boolean = False
 
         ' Saving rewrites every item. Existing sType 3 rows are marked here, the tree's items are
         ' inserted, and then the marked rows are deleted. Reordering and sorting only persist
@@ -115,6 +116,7 @@ Friend Class frmOutInSet
             sqlCom.ExecuteNonQuery()
         Catch ex As Exception
             Call DB_Error(ex.Message & New StackFrame(1).GetMethod.Name)
+            Exit Sub
         End Try
 
         nNode = tvwIn.Nodes(0)
@@ -127,9 +129,16 @@ Friend Class frmOutInSet
                 Try
                     sqlCom.ExecuteNonQuery()
                 Catch ex As Exception
+                    insFailed = True
                     Call DB_Error(ex.Message & New StackFrame(1).GetMethod.Name)
                 End Try
             Next
+        End If
+
+        ' If any insert failed, the rows inserted above are removed and the old rows are kept.
+        If insFailed Then
+            UndoInserts("Stock", "sType=3")
+            Exit Sub
         End If
 
         ' This delete has no sType filter, so it removes every row with DelCh = 1, not only

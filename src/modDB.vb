@@ -743,6 +743,23 @@ Module modDB
 
     End Sub
 
+    ''' <summary>
+    ''' After an insert of a save failed: removes the rows that the save inserted, which have no
+    ''' DelCh = 1, and unmarks the old rows that it had marked for deletion. strWhere picks the
+    ''' rows of the table that the save rewrites.
+    ''' </summary>
+    Public Sub UndoInserts(ByVal strTable As String, Optional ByVal strWhere As String = "1=1")
+        Try
+            sqlCom.Parameters.Clear()
+            sqlCom.CommandText = "delete from " & strTable & " where (" & strWhere & ") and (DelCh is null or DelCh <> 1)"
+            sqlCom.ExecuteNonQuery()
+            sqlCom.CommandText = "update " & strTable & " set DelCh = 0 where " & strWhere
+            sqlCom.ExecuteNonQuery()
+        Catch ex As Exception
+            DB_Error(ex.Message & New StackFrame(1).GetMethod.Name)
+        End Try
+    End Sub
+
 
     ''' <summary>
     ''' Ranks each customer for each of the last six full months by order count and by spending, and
