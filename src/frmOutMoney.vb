@@ -184,12 +184,11 @@ Friend Class frmOutMoney
             '"数字以外は入力できません。"とメッセージ表示
             MsgBox("数字以外は入力できません。", MsgBoxStyle.Exclamation, "数字以外が入力されました")
 
+            txtMoney.Focus()                        'フォーカスセット
+            txtMoney.SelectionStart = 0             '文字選択
+            ' 10 matches MaxLength, so the whole entry is selected.
+            txtMoney.SelectionLength = 10
         End If
-
-        txtMoney.Focus()                        'フォーカスセット
-        txtMoney.SelectionStart = 0             '文字選択
-        ' 10 matches MaxLength, so the whole entry is selected.
-        txtMoney.SelectionLength = 10
 
     End Sub
 
