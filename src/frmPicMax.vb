@@ -21,7 +21,7 @@ Friend Class frmPicMax
         Me.picMax.Left = 0
         Me.picMax.Top = 0
         Me.picMax.Width = Me.ClientRectangle.Width
-        Me.picMax.Height = Me.ClientRectangle.Width
+        Me.picMax.Height = Me.ClientRectangle.Height
 
         ' Read once at load, so a later replacement of this image on frmCust is not shown.
         Me.picMax.Image = frmCust.picDraw.Image
