@@ -117,6 +117,10 @@ Friend Class frmPrinterR
 				m_PosPrinter.Claim(1000)
 			Catch posex As PosControlException
 				strMsg = "このデバイスへの排他権を得ることが出来ませんでした。"
+				Try
+					m_PosPrinter.Close()
+				Catch closeErr As Exception
+				End Try
 				Continue While
 			End Try
 			'デバイスを使用可能な状態にする　(Posprinterの場合プリントが可能になる)
@@ -646,7 +650,7 @@ Next_End:
 		' Item arrays are 1-based with at most 50 rows. The first zero quantity ends the list.
 		For i = 1 To 50
 			If SalesData.Num(i) = 0 Then Exit For
-			If SalesData.Money(i) > dbl Then
+			If SalesData.Money(i) * SalesData.Num(i) > dbl Then
 				dbl = SalesData.Money(i) * SalesData.Num(i)
 			End If
 		Next
@@ -688,12 +692,12 @@ Next_End:
 					strProduct, _
 							   Format(SalesData.Money(i) * SalesData.Num(i), "\\#,0"))
 			'品名のあと半角をつけて終了する
+			strGoods = SalesData.Goods(i)
 			If Microsoft.VisualBasic.Right(SalesData.Goods(i), 1) = "@" Then
 				' A trailing "@" marks an indented row: a full-width space is prepended and the
 				' "@" is dropped from the printed name below.
-				SalesData.Goods(i) = "　" & SalesData.Goods(i)
+				strGoods = "　" & strGoods
 			End If
-			strGoods = SalesData.Goods(i)
 			If Microsoft.VisualBasic.Right(strGoods, 1) = "@" Then
 				strGoods = Microsoft.VisualBasic.Left(strGoods, Len(strGoods) - 1)
 			End If
@@ -1350,6 +1354,7 @@ Next_End:
                     "where " & sqlCustData
 		sqlCom.CommandText = strTitle
 		pRS = sqlCom.ExecuteReader()
+		Try
 		If pRS.HasRows Then
 			While pRS.Read()
 				Dim strBody As String
@@ -1367,6 +1372,8 @@ Next_End:
 				m_PosPrinter.PrintNormal(PrinterStation.Receipt, ESC & "|200uF")
 			End While
 		End If
-		pRS.Close()
+		Finally
+			pRS.Close()
+		End Try
 	End Sub
 End Class
