@@ -394,7 +394,11 @@ Friend Class frmSalesM
             lvItm.SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, "\0"))
             lvItm.SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Format(dWari, "\\#,0")))
             ' The discount share uses the same total as the menu rows, so it comes out negative.
-            lvItm.SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, Format((dWari / dSyu) * 100, "#0.00\%")))
+            If dSyu <> 0 Then
+                lvItm.SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, Format((dWari / dSyu) * 100, "#0.00\%")))
+            Else
+                lvItm.SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, "-.--%"))
+            End If
         End If
 
 
@@ -767,6 +771,7 @@ Friend Class frmSalesM
             End If
         Catch ex As Exception
             DB_Error(ex.Message & New System.Diagnostics.StackFrame(1).GetMethod.Name)
+            Exit Sub
         Finally
             pRS.Close()
         End Try
