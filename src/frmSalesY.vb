@@ -421,7 +421,11 @@ Friend Class frmSalesY
                 .SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, WKWari))
                 .SubItems.Insert(2, New ListViewItem.ListViewSubItem(Nothing, "\0"))
                 .SubItems.Insert(3, New ListViewItem.ListViewSubItem(Nothing, Format(tmpWariV, "\\#,0")))
-                .SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, Format((tmpWariV / WKTotal2) * 100, "#0.00\%")))
+                If WKTotal2 <> 0 Then
+                    .SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, Format((tmpWariV / WKTotal2) * 100, "#0.00\%")))
+                Else
+                    .SubItems.Insert(4, New ListViewItem.ListViewSubItem(Nothing, "-.--%"))
+                End If
             End With
 
         End If
