@@ -142,14 +142,16 @@ Friend Class frmShienSet
 		' end, and "1" (Apply) keeps it open.
 		intID = CType(CType(eventSender, System.Windows.Forms.Button).Tag, Short)
 
+        Dim blnOK As Boolean = True
         strSQL = "update Building set DelCh = 1"
         sqlCom.CommandText = strSQL
-        ' Each failed statement is passed to DB_Error and the steps carry on, so the delete below
-        ' still runs even if the marking or some inserts failed.
+        ' Each failed statement is passed to DB_Error. A failed insert removes this save's new
+        ' rows and keeps the marked old ones, and any failure leaves Apply on.
         Try
             sqlCom.ExecuteNonQuery()
         Catch ex As Exception
             DB_Error(ex.Message & New StackFrame(1).GetMethod.Name())
+            Exit Sub
         End Try
 
         With tvwBuilding.Nodes(0)
@@ -169,12 +171,17 @@ Friend Class frmShienSet
                         sqlCom.ExecuteNonQuery()
                     Catch ex As Exception
                         DB_Error(ex.Message & New StackFrame(1).GetMethod.Name())
+                        blnOK = False
                     Finally
                         sqlCom.Parameters.Clear()
                     End Try
                 Next
             End If
         End With
+        If Not blnOK Then
+            UndoInserts("Building")
+            Exit Sub
+        End If
 
         strSQL = "delete from  Building where DelCh = 1"
         sqlCom.CommandText = strSQL
@@ -182,6 +189,7 @@ Friend Class frmShienSet
             sqlCom.ExecuteNonQuery()
         Catch ex As Exception
             DB_Error(ex.Message & New StackFrame(1).GetMethod.Name())
+            Exit Sub
         End Try
 
 
@@ -191,6 +199,7 @@ Friend Class frmShienSet
             sqlCom.ExecuteNonQuery()
         Catch ex As Exception
             DB_Error(ex.Message & New StackFrame(1).GetMethod.Name())
+            Exit Sub
         End Try
 
         With tvwSitei.Nodes(0)
@@ -207,12 +216,17 @@ Friend Class frmShienSet
                         sqlCom.ExecuteNonQuery()
                     Catch ex As Exception
                         DB_Error(ex.Message & New StackFrame(1).GetMethod.Name())
+                        blnOK = False
                     Finally
                         sqlCom.Parameters.Clear()
                     End Try
                 Next
             End If
         End With
+        If Not blnOK Then
+            UndoInserts("Sitei")
+            Exit Sub
+        End If
 
         strSQL = "delete from Sitei where DelCh = 1"
         sqlCom.CommandText = strSQL
@@ -220,6 +234,7 @@ Friend Class frmShienSet
             sqlCom.ExecuteNonQuery()
         Catch ex As Exception
             DB_Error(ex.Message & New StackFrame(1).GetMethod.Name())
+            Exit Sub
         End Try
 
         ' The Apply button's Enabled state is the unsaved-changes flag that FormClosing checks, so
@@ -344,10 +359,9 @@ Friend Class frmShienSet
 		
 		With currentNode
 			If intID = 0 Then
-				' The first-position check compares text, not identity. An entry whose text
-				' matches the first entry's is treated as already at the top, and the move does
-				' nothing.
-				If currentNode.Text <> newNode.FirstNode.Text Then
+				' The first-position check compares the node itself, so an entry whose text
+				' matches the first entry's can still move.
+				If currentNode IsNot newNode.FirstNode Then
 					' 上に移動
 					newNode = newNode.Nodes.Insert(.PrevNode.Index, "", .Text, 2, .SelectedImageIndex)
 					newNode.Tag = currentNode.Tag
@@ -355,7 +369,7 @@ Friend Class frmShienSet
 					Exit Sub
 				End If
 			Else
-				If currentNode.Text <> newNode.LastNode.Text Then
+				If currentNode IsNot newNode.LastNode Then
 					' 下に移動
 					newNode = newNode.Nodes.Insert(.NextNode.Index + 1, "", .Text, 2, .SelectedImageIndex)
 					newNode.Tag = currentNode.Tag
@@ -388,7 +402,7 @@ Friend Class frmShienSet
 		
 		With currentNode
 			If intID = 0 Then
-				If currentNode.Text <> newNode.FirstNode.Text Then
+				If currentNode IsNot newNode.FirstNode Then
 					' 上に移動
 					newNode = newNode.Nodes.Insert(.PrevNode.Index, "", .Text, 3, .SelectedImageIndex)
 					newNode.Tag = currentNode.Tag
@@ -396,7 +410,7 @@ Friend Class frmShienSet
 					Exit Sub
 				End If
 			Else
-				If currentNode.Text <> newNode.LastNode.Text Then
+				If currentNode IsNot newNode.LastNode Then
 					' 下に移動
 					newNode = newNode.Nodes.Insert(.NextNode.Index + 1, "", .Text, 3, .SelectedImageIndex)
 					newNode.Tag = currentNode.Tag
@@ -514,11 +528,29 @@ Friend Class frmShienSet
 
     End Sub
 
+	Friend Sub ReloadAddress()
+		tvwAddress.Nodes(0).Nodes.Clear()
+		strSQL = "SELECT Zip from Address ORDER BY Zip"
+		sqlCom.CommandText = strSQL
+		Try
+			pRS = sqlCom.ExecuteReader()
+			While pRS.Read
+				tvwAddress.Nodes(0).Nodes.Add("1", pRS(0).Substring(0, 3) & "-" & pRS(0).Substring(3, 4), 4, 0)
+			End While
+		Catch ex As Exception
+			DB_Error(ex.Message & New StackFrame(1).GetMethod.Name())
+		Finally
+			pRS.Close()
+		End Try
+		tvwAddress.Nodes(0).Expand()
+		tvwAddress.SelectedNode = tvwAddress.Nodes(0)
+	End Sub
+
 	Private Sub mnuAddressAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAddressAdd.Click, btnAddressAdd.Click
 		frmShienSetAddress.ShowDialog()
-		' Re_View rebuilds all three trees from the database. Any unsaved moves, sorts or
-		' deletions in the building and destination trees are replaced by the stored rows.
-		Call Re_View()
+		' Only the postal code tree is reloaded from the database, so unsaved moves, sorts or
+		' deletions in the building and destination trees are kept.
+		Call ReloadAddress()
         ' 設定保存ボタンを Enabled に
         _cmdSave(0).Enabled = True
         _cmdSave(1).Enabled = True
@@ -571,6 +603,7 @@ Friend Class frmShienSet
 
         Dim fileno As Short
         Dim strSQL As String
+        Dim blnOK As Boolean = True
 
         fileno = FreeFile()
 
@@ -581,6 +614,8 @@ Friend Class frmShienSet
         Catch ex As Exception
             MsgBox("エクスポートファイル書き込みエラー", MsgBoxStyle.Exclamation)
             Exit Sub
+        Finally
+            sfd.Dispose()   ' リソース解放
         End Try
 
         strSQL = "select Name,Banchi,Banchi2 from Building"
@@ -598,6 +633,7 @@ Friend Class frmShienSet
             End If
         Catch ex As Exception
             DB_Error(ex.Message & New StackFrame(1).GetMethod.Name())
+            blnOK = False
         Finally
             pRS.Close()
         End Try
@@ -606,6 +642,6 @@ Friend Class frmShienSet
         ' error was reported.
         FileClose(fileno)
 
-        MsgBox("エクスポートが完了しました。", MsgBoxStyle.Information, "完了")
+        If blnOK Then MsgBox("エクスポートが完了しました。", MsgBoxStyle.Information, "完了")
     End Sub
 End Class
