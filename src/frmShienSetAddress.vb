@@ -90,6 +90,7 @@ Friend Class frmShienSetAddress
             pConnect.Open()
         Catch ex As Exception
             MsgBox("コンピュータ名：" & pConName & "上の" & pConNameSQL & " に接続できません。ShienSet" & vbCrLf & pConName & "の" & My.Application.Info.Title & "を起動させて下さい。" & vbCrLf & Err.Description, 48)
+            DB_Connect()
             Exit Sub
         End Try
 
