@@ -38,6 +38,7 @@ Public Class frmShienSetAddressDel
             sqlCom.ExecuteNonQuery()
         Catch ex As Exception
             DB_Error(ex.Message & New System.Diagnostics.StackFrame(1).GetMethod.Name)
+            Exit Sub
         End Try
 
         ' The refresh starts from the first node rather than one whose codes were just deleted.
