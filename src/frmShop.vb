@@ -326,7 +326,12 @@ Friend Class frmShop
                 ' Passing _cmdOK_1 gives Index 1, so cmdOK_Click does not call Close again while
                 ' this close is in progress.
                 cmdOK_Click(_cmdOK_1, New System.EventArgs)
-                Me.Dispose()
+                If _cmdOK_1.Enabled = True Then
+                    ' The save did not complete, so the form stays open with the edits intact.
+                    Cancel = True
+                Else
+                    Me.Dispose()
+                End If
             ElseIf DelIndex = MsgBoxResult.No Then
                 Me.Dispose()
             Else
