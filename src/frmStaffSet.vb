@@ -207,13 +207,13 @@ Friend Class frmStaffSet
 
         With prvNode
             If Index = 0 Then
-                If prvNode.Text <> prvParentNode.FirstNode.Text Then
+                If prvNode IsNot prvParentNode.FirstNode Then
                     dstNode = prvParentNode.Nodes.Insert(.PrevNode.Index, "", .Text, 2, .SelectedImageIndex)
                 Else
                     Exit Sub
                 End If
             Else
-                If prvNode.Text <> prvParentNode.LastNode.Text Then
+                If prvNode IsNot prvParentNode.LastNode Then
                     dstNode = prvParentNode.Nodes.Insert(.NextNode.Index + 1, "", .Text, 2, .SelectedImageIndex)
                 Else
                     Exit Sub
