@@ -3,6 +3,8 @@ Option Explicit On
 Friend Class frmStockInName
 	Inherits System.Windows.Forms.Form
 	
+	Private mInitialized As Boolean
+	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
 		Me.Close()
 	End Sub
@@ -39,6 +41,9 @@ Friend Class frmStockInName
 	End Sub
 	
 	Private Sub frmStockInName_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+		
+		If mInitialized Then Exit Sub
+		mInitialized = True
 		
 		If Me.Tag = "Add" Then
 			Me.Text = "入金項目の追加"
