@@ -103,6 +103,7 @@ Friend Class frmTelIn
         End Try
 
         For RecCntB = 1 To TelCnt
+            NameA = Nothing
             '着信電話番号のお客様を検索 電話番号があったら
             msg = "select Name,NameKana from Cust WHERE (Tel1 =@Tel)or(Tel2 =@Tel)"
             sqlCom.CommandText = msg
