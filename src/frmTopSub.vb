@@ -78,9 +78,11 @@ Friend Class frmTopSub
                     _cboStaff_2.Items.Add(Staffdata(shtCnt))
                     _cboStaff_3.Items.Add(Staffdata(shtCnt))
 
-                    _cboStaff_1.SelectedIndex = 0
-                    _cboStaff_2.SelectedIndex = 0
-                    _cboStaff_3.SelectedIndex = 0
+                    If shtCnt = 1 Then
+                        _cboStaff_1.SelectedIndex = 0
+                        _cboStaff_2.SelectedIndex = 0
+                        _cboStaff_3.SelectedIndex = 0
+                    End If
 
                     If Staffdata(shtCnt) = lblstaff.Text Then
                         _cboStaff_1.SelectedIndex = shtCnt - 1
