@@ -41,6 +41,7 @@ Friend Class frmWariPo
                 Else
                     If txtPoi.Text = vbNullString Or txtPoi.Text = "0" Then
                         formPreMenu._lblPoi_0.text = Nothing    '割引を削除
+                        formPreMenu._lblPoi_1.text = Nothing    'ポイント表示を削除
                     Else
                         ' Load reads this label back as a number, so it must stay a minus sign and
                         ' an amount.
