@@ -102,6 +102,8 @@ Public Class frmZipDB
             sqlCom.CommandText = strSQL
             sqlCom.ExecuteNonQuery()
         Catch ex As Exception
+            Call DB_Error(ex.Message)
+            GoTo GO_EXIT
         End Try
 
         filePath = Application.StartupPath & "\zipdata.csv"
@@ -135,6 +137,7 @@ Public Class frmZipDB
             Loop
         Catch myex As Exception
             MsgBox("郵便番号ファイル読み込みエラー", MsgBoxStyle.Exclamation)
+            myReader.Close()
             GoTo GO_EXIT
         End Try
 
