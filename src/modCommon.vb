@@ -408,10 +408,14 @@ Module modCommon
             sn.ImageIndex = shtImgIndex
             sn.SelectedImageIndex = shtSelectedImgIndex
 
-            ' SortedList.Add throws on a repeated key, and that error is skipped. A node whose
-            ' Text repeats an earlier node's Text is therefore not in the list, and it disappears
-            ' when Nodes.Clear runs.
-            slSort.Add(sn.Text, sn)
+            ' SortedList.Add throws on a repeated key, so a repeated Text gets a running number
+            ' appended and the node is kept after the others with that Text.
+            If slSort.ContainsKey(sn.Text) Then
+                slSort.Add(sn.Text & " " & i.ToString("D10"), sn)
+            Else
+                slSort.Add(sn.Text, sn)
+            End If
+            i = i + 1
         Next
         On Error GoTo 0
 
@@ -640,7 +644,7 @@ Module modCommon
                     Do While .Read()
                         pTF = True
                         If IsDBNull(pRS2("Name")) Then pTF = False
-                        If pRS2("Name") = Nothing Then pTF = False
+                        If Not IsDBNull(pRS2("Name")) AndAlso pRS2("Name") = Nothing Then pTF = False
 
                         If pTF = True Then
                             GetCTI_Name = pRS2("Name")
@@ -1216,6 +1220,7 @@ Module modCommon
 
         Catch Except As Exception
             MsgBox("インポートファイル読み込みエラー", MsgBoxStyle.Exclamation)
+            pRS.Close()
             MailOrderFile = Nothing
             Exit Function
 
@@ -1231,7 +1236,7 @@ Module modCommon
             Exit Function
         End If
 
-        For i = 0 To 10
+        For i = 0 To Math.Min(10, aintFolix.Count - 1)
             If aintFolix(i) <> Nothing Then
                 ' Each line has the form "N:...<tab>value". The number before the first colon
                 ' chooses the pstrMailOrder slot, which must be 0 to 11, and the trimmed text
