@@ -859,6 +859,8 @@ Module modDB
                     '   デリバリー終了時間が６ヶ月間の総売り上げを計算する
 
                     dblTotal = 0
+                    Array.Clear(intBuff1, 0, intBuff1.Length)
+                    Array.Clear(dblBuff1, 0, dblBuff1.Length)
                     '注文数の読み込み
 
                     Num = Nothing
@@ -1235,6 +1237,7 @@ MakeSkip:
                    pConName & "の" & My.Application.Info.Title & "を起動させて下さい。" & vbNewLine & Err.Description, MsgBoxStyle.Exclamation)
             ' With Option Strict Off, the number 0 comes back as the string "0".
             AddressByZip = 0
+            DB_Connect()
             Exit Function
         End Try
 
