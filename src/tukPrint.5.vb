@@ -54,6 +54,7 @@ Partial Module tukPrint
         DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 180, sngTopMargin + 10)
 
         '項目名
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
         For s = 0 To 1
             '分類
@@ -383,6 +384,7 @@ Partial Module tukPrint
         myText = cls.ShiKu & cls.Banchi & vbNewLine & cls.Building
         DrawText(g, myText, rcF, 0)
 
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 14, FontStyle.Regular)
         If cls.Name = vbNullString Then
             strName = cls.NameKana
@@ -392,6 +394,7 @@ Partial Module tukPrint
         myText = strName & "　様"
         DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 20, sngTopMargin + 68)
 
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 8, FontStyle.Regular)
         myText = Format(cls.ID, "00000")
         DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 78, sngTopMargin + 76)
@@ -687,6 +690,7 @@ Partial Module tukPrint
         DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 136, sngTopMargin + 8)
 
         '項目名
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 11, FontStyle.Regular)
         'スタッフ名
         myText = "スタッフ名"
@@ -705,6 +709,7 @@ Partial Module tukPrint
         DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 121, sngTopMargin + 16)
 
         '明細
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 12, FontStyle.Regular)
         shtL = 0
         shtT = len * (pPage - 1)
