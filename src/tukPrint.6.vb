@@ -39,6 +39,7 @@ Partial Module tukPrint
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 180, sngTopMargin + 10)
 
         '一覧タイトル行
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
         For i As Integer = 0 To 1
             '文字列の描画
@@ -422,6 +423,7 @@ Partial Module tukPrint
             Next
         Next
 
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 9, FontStyle.Regular)
         ' Prints only the records that pagination assigned to this page.
         For DetailPage = PageStart(pPage) To Page(pPage)
@@ -506,12 +508,14 @@ Partial Module tukPrint
         myText = "今後ともよろしくお願いいたします。"
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 137, sngTopMargin + 33)
 
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 18, FontStyle.Bold)
         '帳票タイトル(X座標, Y座標, 幅, 高さ)
         myText = "ご利用明細書"
         '文字列の描画
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 135, sngTopMargin + 20)
 
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 14, FontStyle.Bold)
         '顧客名義印刷領域(X座標、Y座標、幅、高さ)
         If CustomerData.Name <> Nothing Then
@@ -528,6 +532,7 @@ Partial Module tukPrint
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 20, sngTopMargin + 22)
 
         '一覧タイトル行
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
         For i = 0 To 1
             '日付
@@ -585,6 +590,7 @@ Partial Module tukPrint
         '文字列の描画
         Call DrawText(g, myText, rEllipse, 2)
         '屋号
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 13, FontStyle.Regular)
         rEllipse.X = sngLeftMargin + 100
         rEllipse.Y = sngTopMargin + 269
@@ -600,6 +606,7 @@ Partial Module tukPrint
             lngTaxTotal += lngTemp(retu, DETAIL_MAX + 4).curMoney
         Next
 
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 13, FontStyle.Bold)
         myText = "ご請求金額"
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 30, sngTopMargin + 265)
@@ -607,6 +614,7 @@ Partial Module tukPrint
         myText = Format(lngSeikyu, "\\#,#-")
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 64, sngTopMargin + 265)
 
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 11, FontStyle.Regular)
         myText = "（うち消費税等 " & Format(lngTaxTotal, "\\#,#-") & "）"
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 46, sngTopMargin + 272.5)
