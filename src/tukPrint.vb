@@ -31,6 +31,7 @@ Partial Module tukPrint
     Public Const DT_WORDBREAK As Integer = &H10
 
     Public Const LOGPIXELSX As Integer = 88
+    Public Const LOGPIXELSY As Integer = 90
     Public Const VERTSIZE As Integer = 6
     Public Const HORZRES As Integer = 8
     Public Const VERTRES As Integer = 10
@@ -125,8 +126,11 @@ Partial Module tukPrint
         lnghDC = MyGraphics.GetHdc
 
         'Leftマージンを求める(戻り値の単位をmmに変換)
-        PrinterLeftMargin = GetDeviceCaps(lnghDC, PHYSICALOFFSETX) * 25.4 / pshtScreenDPI
+        PrinterLeftMargin = GetDeviceCaps(lnghDC, PHYSICALOFFSETX) * 25.4 / GetDeviceCaps(lnghDC, LOGPIXELSX)
 
+        MyGraphics.ReleaseHdc()
+        MyGraphics.Dispose()
+        tempPrintDoc.Dispose()
     End Function
     Public Function PrinterTopMargin() As Short
 
@@ -142,8 +146,11 @@ Partial Module tukPrint
         lnghDC = MyGraphics.GetHdc
 
         'Topマージンを求める(戻り値の単位をmmに変換)
-        PrinterTopMargin = GetDeviceCaps(lnghDC, PHYSICALOFFSETY) * 25.4 / pshtScreenDPI
+        PrinterTopMargin = GetDeviceCaps(lnghDC, PHYSICALOFFSETY) * 25.4 / GetDeviceCaps(lnghDC, LOGPIXELSY)
 
+        MyGraphics.ReleaseHdc()
+        MyGraphics.Dispose()
+        tempPrintDoc.Dispose()
     End Function
 
     ''' <summary>
@@ -249,6 +256,7 @@ Partial Module tukPrint
 
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 12, sngTopMargin + 35)
 
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 11.5, FontStyle.Regular)
 
         Dim starts, ends As Short '注文の開始行と終わり行
@@ -258,13 +266,13 @@ Partial Module tukPrint
             If SalesData.Num(I) = 0 Then Exit For
             shtLineNo += 1 : j += 1 '次の行へ
 
-            If Right(SalesData.Goods(I), 1) = "@" Then
-                ' This changes SalesData.Goods itself, so the full-width indent stays in the data
-                ' after printing. From here on, the wrap test at the bottom of the loop also
-                ' counts those 2 extra bytes.
-                SalesData.Goods(I) = "　" & SalesData.Goods(I)
-            End If
             lLen = SalesData.Goods(I)
+            If Right(SalesData.Goods(I), 1) = "@" Then
+                ' Only the printed text gets the full-width indent, so SalesData.Goods stays as
+                ' it was and the wrap test at the bottom of the loop counts the same bytes as the
+                ' page-split count.
+                lLen = "　" & lLen
+            End If
 
             If Right(lLen, 1) = "@" Then
                 lLen = Left(lLen, Len(lLen) - 1)
@@ -401,6 +409,7 @@ Partial Module tukPrint
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 126, sngTopMargin + 42.4)
 
         '氏名
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 13, FontStyle.Regular)
         ' Falls back to the kana name when Name is Nothing or empty.
         If CustomerData.Name <> Nothing Then
@@ -411,6 +420,7 @@ Partial Module tukPrint
 
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 15, sngTopMargin + 19.5)
 
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 18, FontStyle.Regular)
         myText = "納品書"
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 98, sngTopMargin + 18)
@@ -447,6 +457,7 @@ Partial Module tukPrint
 
             myText = ShopData.Name
 
+            MyFont.Dispose()
             MyFont = New Font("ＭＳ Ｐゴシック", 13, FontStyle.Regular)
             rc.X = sngLeftMargin + 50
             rc.Y = sngTopMargin + 183
@@ -485,6 +496,7 @@ Partial Module tukPrint
             rc.Height = 4.5
             g.FillRectangle(Brushes.LightGray, rc)
 
+            MyFont.Dispose()
             MyFont = New Font("ＭＳ Ｐゴシック", 11.5, FontStyle.Regular)
 
             '数量
@@ -540,6 +552,7 @@ Partial Module tukPrint
             myText = Format(GouZei2, "\\#,0")
             DrawText(g, myText, rc, DT_RIGHT) '右寄せ
 
+            MyFont.Dispose()
             MyFont = New Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
 
             ' DateDiff counts calendar-day boundaries, so a YoTime earlier today gives 0 and is
@@ -563,16 +576,19 @@ Partial Module tukPrint
             '領収書（金額）
             'SalesData.Kakeが0以外ならば金額は表示しない
             If SalesData.Kake = 0 Then
+                MyFont.Dispose()
                 MyFont = New Font("ＭＳ Ｐゴシック", 16, FontStyle.Bold)
                 myText = "領収証"
                 DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 15, sngTopMargin + 154)
 
+                MyFont.Dispose()
                 MyFont = New Font("ＭＳ Ｐゴシック", 14, FontStyle.Bold)
                 ' The trailing "-" is printed literally after the amount. For example, 1080 prints
                 ' as \1,080-.
                 myText = Format(GouZei2, "\\#,0-")
                 DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 66, sngTopMargin + 163)
 
+                MyFont.Dispose()
                 MyFont = New Font("ＭＳ Ｐゴシック", 13, FontStyle.Regular)
                 myText = "様"
                 DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 94, sngTopMargin + 155)
@@ -593,6 +609,7 @@ Partial Module tukPrint
 
                 End If
 
+                MyFont.Dispose()
                 MyFont = New Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
 
                 myText = "但し"
@@ -652,6 +669,7 @@ Partial Module tukPrint
         g.DrawLine(MyLinePen, sngLeftMargin + 10, sngTopMargin + 40, sngLeftMargin + 138, sngTopMargin + 40)
         g.DrawLine(MyLinePen, sngLeftMargin + 10, sngTopMargin + 151, sngLeftMargin + 138, sngTopMargin + 151)
 
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 9.5, FontStyle.Regular)
 
         ' The guide is printed only when item 14 is empty. The text starts at 108, and 13 items
