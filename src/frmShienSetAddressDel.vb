@@ -46,7 +46,7 @@ Public Class frmShienSetAddressDel
         Call frmShienSet.buttonViewAddress(frmShienSet.tvwAddress.SelectedNode)        '一覧再表示
         MsgBox("削除が完了しました", MsgBoxStyle.Information)
         frmShienSet._cmdSave_0.Enabled = True : frmShienSet._cmdSave_1.Enabled = True
-        frmShienSet.Re_View()
+        frmShienSet.ReloadAddress()
 
         Me.Close()
     End Sub
