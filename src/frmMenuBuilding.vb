@@ -2,6 +2,7 @@ Option Strict Off
 Option Explicit On
 Friend Class frmMenuBuilding
 	Inherits System.Windows.Forms.Form
+	Private blnActivated As Boolean
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
 		Me.Close()
@@ -55,6 +56,8 @@ Friend Class frmMenuBuilding
 	
 	
 	Private Sub frmMenuBuilding_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
+		If blnActivated Then Exit Sub
+		blnActivated = True
 		If Me.Tag = "Add" Then
 			Me.Text = "マンション名等の追加"
 		Else
@@ -86,5 +89,9 @@ Friend Class frmMenuBuilding
 		Else
 			Me.cmdOK.Enabled = True
 		End If
+	End Sub
+
+	Private Sub frmMenuBuilding_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+		blnActivated = False
 	End Sub
 End Class

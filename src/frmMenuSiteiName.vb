@@ -1,5 +1,7 @@
 Friend Class frmMenuSiteiName
     Inherits System.Windows.Forms.Form
+    Private blnActivated As Boolean
+
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
@@ -40,9 +42,11 @@ Friend Class frmMenuSiteiName
     End Sub
 
     Private Sub frmMenuSiteiName_Activated(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
+        If blnActivated Then Exit Sub
+        blnActivated = True
 
-        ' Runs on every activation, so in change mode the name is reloaded each time; any Tag but
-        ' "Add" needs a selected node.
+        ' Runs on the first activation of each showing, so in change mode the user's edits stay;
+        ' any Tag but "Add" needs a selected node.
         If Me.Tag = "Add" Then  '新規追加
             Me.Text = "特定配達先の追加"
         Else                    '既存項目の変更
@@ -65,5 +69,9 @@ Friend Class frmMenuSiteiName
             cmdOK.Enabled = True
         End If
 
+    End Sub
+
+    Private Sub frmMenuSiteiName_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        blnActivated = False
     End Sub
 End Class

@@ -2,6 +2,7 @@ Option Strict Off
 Option Explicit On
 Friend Class frmStaffName
 	Inherits System.Windows.Forms.Form
+	Private blnActivated As Boolean
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
 		Me.Close()
@@ -43,6 +44,8 @@ Friend Class frmStaffName
 	End Sub
 	
 	Private Sub frmStaffName_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
+		If blnActivated Then Exit Sub
+		blnActivated = True
 		
 		If Me.Tag = "Add" Then
 			Me.Text = "スタッフの追加"

@@ -2,6 +2,7 @@ Option Strict Off
 Option Explicit On
 Friend Class frmStockName
 	Inherits System.Windows.Forms.Form
+	Private blnActivated As Boolean
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
 		Me.Close()
@@ -39,6 +40,8 @@ Friend Class frmStockName
 	End Sub
 	
 	Private Sub frmStockName_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+		If blnActivated Then Exit Sub
+		blnActivated = True
 		
 		If Me.Tag = "Add" Then
 			Me.Text = "仕入先の追加"
