@@ -482,7 +482,12 @@ TOTAL_KEISAN:
 
         Dim lvwNewItem As ListViewItem
 
-        If txtHai.Text = vbNullString Then
+        If lsvMenu.Items.Count >= 50 Then
+            MsgBox("50品目以上は登録できません。", MsgBoxStyle.Exclamation, "注文商品の上限に達しています")
+            Exit Sub
+        End If
+
+        If txtHai.Text = vbNullString OrElse Not IsNumeric(txtHai.Text) Then
             MsgBox("配達料を入力して下さい。", MsgBoxStyle.Exclamation, "配達料が未入力")
             txtHai.Focus()
             Exit Sub
@@ -505,6 +510,7 @@ TOTAL_KEISAN:
         cmdDel.Enabled = True
         cmdReset.Enabled = True
         cmdNumChange.Enabled = True
+        btnGo.Enabled = True
         _cmdMai_0.Enabled = True
         _cmdMai_1.Enabled = True
         Call RegiKeisan()

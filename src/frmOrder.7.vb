@@ -67,6 +67,7 @@ Partial Friend Class frmOrder
                 ' StackFrame(1) adds the name of the method that called this handler to the error
                 ' text.
                 Call DB_Error(ex.Message & New System.Diagnostics.StackFrame(1).GetMethod().Name)
+                Exit Sub
             Finally
                 pRS.Close()
             End Try

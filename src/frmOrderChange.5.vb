@@ -501,6 +501,7 @@ Partial Friend Class frmOrderChange
 	Private Sub cmdReset_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdReset.Click
 		' Clearing every row also disables saving until an item is added again.
 		Call Me.lsvMenu.Items.Clear()
+		Me.cmdPoi.Enabled = False
 		Me.cmdDel.Enabled = False
 		Me.cmdReset.Enabled = False
 		Me.cmdNumChange.Enabled = False
