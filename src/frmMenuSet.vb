@@ -317,6 +317,7 @@ Friend Class frmMenuSet
         Dim iSub As Integer
 
         Dim asField As String()
+        Dim insFailed As Boolean = False
 
         ' The button Tag selects the mode: "0" (OK) closes the form after saving, and "1" (Apply)
         ' keeps it open.
@@ -329,6 +330,7 @@ Friend Class frmMenuSet
             sqlCom.ExecuteNonQuery()
         Catch excMess As Exception
             DB_Error(excMess.Message & New StackFrame(1).GetMethod.Name)
+            Exit Sub
         End Try
 
         pNode = tvwMenu.Nodes(0)
@@ -354,6 +356,7 @@ Friend Class frmMenuSet
                         Try
                             sqlCom.ExecuteNonQuery()
                         Catch excMess As Exception
+                            insFailed = True
                             DB_Error(excMess.Message & New StackFrame(1).GetMethod.Name)
                         Finally
                             sqlCom.Parameters.Clear()
@@ -369,12 +372,17 @@ Friend Class frmMenuSet
                     Try
                         sqlCom.ExecuteNonQuery()
                     Catch excMess As Exception
+                        insFailed = True
                         DB_Error(excMess.Message & New StackFrame(1).GetMethod.Name)
                     Finally
                         sqlCom.Parameters.Clear()
                     End Try
                 End If
             Next
+        End If
+        If insFailed Then
+            UndoInserts("Menu")
+            Exit Sub
         End If
         '削除データの処理
         strSQL = "delete from Menu where DelCh = 1"
@@ -392,6 +400,7 @@ Friend Class frmMenuSet
             sqlCom.ExecuteNonQuery()
         Catch excMess As Exception
             DB_Error(excMess.Message & New StackFrame(1).GetMethod.Name)
+            Exit Sub
         End Try
 
         pNode = tvwSub.Nodes(0)
@@ -404,12 +413,17 @@ Friend Class frmMenuSet
                 Try
                     sqlCom.ExecuteNonQuery()
                 Catch excMess As Exception
+                    insFailed = True
                     DB_Error(excMess.Message & New StackFrame(1).GetMethod.Name)
                 Finally
                     sqlCom.Parameters.Clear()
                 End Try
 
             Next
+        End If
+        If insFailed Then
+            UndoInserts("MenuSub")
+            Exit Sub
         End If
         '削除データの処理
         strSQL = "delete from MenuSub where DelCh = 1"

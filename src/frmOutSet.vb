@@ -64,6 +64,7 @@ Friend Class frmOutSet
 		Dim sttX As TreeNode
 		Dim KeiX As TreeNode
 		Dim ii As Integer ' カウンタ
+		Dim insFailed As Boolean = False
 		
 		strSQL = "update Stock set DelCh = 1 where sType=1 or sType=2"
 		sqlCom.CommandText = strSQL
@@ -73,19 +74,21 @@ Friend Class frmOutSet
 			
 		Catch ex As Exception 
 			DB_Error(ex.Message & New StackFrame(1).GetMethod.Name)
+			Exit Sub
 		End Try
 		
 		' 仕入先
 		sttX = tvwStock.Nodes.Item(0)
 		If sttX.GetNodeCount(False) <> 0 Then
 			For ii = 0 To sttX.GetNodeCount(False) - 1
-				strSQL = "insert into Stock (Name,sType) values('" & Strings.Left(addSlashes(sttX.Nodes.Item(ii).Text), 20) & "',1)"
+				strSQL = "insert into Stock (Name,sType) values('" & addSlashes(Strings.Left(sttX.Nodes.Item(ii).Text, 20)) & "',1)"
 				sqlCom.CommandText = strSQL
 				
 				Try 
 					sqlCom.ExecuteNonQuery()
 					
 				Catch ex As Exception 
+					insFailed = True
 					DB_Error(ex.Message & New StackFrame(1).GetMethod.Name)
 				End Try
 				
@@ -96,17 +99,22 @@ Friend Class frmOutSet
 		KeiX = tvwKeihi.Nodes.Item(0)
 		If KeiX.GetNodeCount(False) <> 0 Then
 			For ii = 0 To KeiX.GetNodeCount(False) - 1
-				strSQL = "insert into Stock (Name,sType) values('" & Strings.Left(addSlashes(KeiX.Nodes.Item(ii).Text), 20) & "',2)"
+				strSQL = "insert into Stock (Name,sType) values('" & addSlashes(Strings.Left(KeiX.Nodes.Item(ii).Text, 20)) & "',2)"
 				sqlCom.CommandText = strSQL
 				
 				Try 
 					sqlCom.ExecuteNonQuery()
 					
 				Catch ex As Exception 
+					insFailed = True
 					DB_Error(ex.Message & New StackFrame(1).GetMethod.Name)
 				End Try
 				
 			Next 
+		End If
+		If insFailed Then
+			UndoInserts("Stock", "sType=1 or sType=2")
+			Exit Sub
 		End If
 
 		strSQL = "delete from Stock where DelCh = 1"

@@ -127,7 +127,7 @@ Friend Class frmStaffSet
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal eventSender As System.EventArgs) Handles _cmdSave_0.Click, _cmdSave_1.Click
         Dim Index As Short = CShort(CType(sender, Button).Tag)
-
+        Dim insFailed As Boolean = False
 
         strSQL = "update Staff set DelCh = 1"
         sqlCom.CommandText = strSQL
@@ -135,6 +135,7 @@ Friend Class frmStaffSet
             pRS = sqlCom.ExecuteReader()
         Catch ex As Exception
             Call DB_Error(ex.Message() + New System.Diagnostics.StackFrame(1).GetMethod().Name())
+            Exit Sub
         Finally
             pRS.Close()
         End Try
@@ -144,12 +145,13 @@ Friend Class frmStaffSet
                 For i As Integer = 0 To .GetNodeCount(False) - 1
                     strSQL = "insert into Staff (Name) " _
                     + "values(" _
-                    + "'" + Strings.Left(addSlashes(.Nodes(i).Text), 30) + "'" _
+                    + "'" + addSlashes(Strings.Left(.Nodes(i).Text, 30)) + "'" _
                     + ")"
                     sqlCom.CommandText = strSQL
                     Try
                         pRS = sqlCom.ExecuteReader()
                     Catch ex As Exception
+                        insFailed = True
                         Call DB_Error(ex.Message() + New System.Diagnostics.StackFrame(1).GetMethod().Name())
                     Finally
                         pRS.Close()
@@ -157,6 +159,10 @@ Friend Class frmStaffSet
                 Next
             End If
         End With
+        If insFailed Then
+            UndoInserts("Staff")
+            Exit Sub
+        End If
 
 
         '全て削除
