@@ -264,7 +264,7 @@ Friend Class frmMenuSet
         Select Case iKubun
             Case 0
                 '途中か、先頭かを判断
-                If nNode.Text <> pNode.FirstNode.Text Then
+                If nNode IsNot pNode.FirstNode Then
                     ' The moved sub-item gets no Tag. Save reads only the Text of sub-items.
                     node2 = pNode.Nodes.Insert(nnNode.PrevNode.Index, "", nnNode.Text, 5, nnNode.SelectedImageIndex)
                 Else
@@ -272,7 +272,7 @@ Friend Class frmMenuSet
                 End If
             Case Else
                 '途中か、末尾かを判断
-                If nNode.Text <> pNode.LastNode.Text Then
+                If nNode IsNot pNode.LastNode Then
                     node2 = pNode.Nodes.Insert(nnNode.NextNode.Index + 1, "", nnNode.Text, 5, nnNode.SelectedImageIndex)
                 Else
                     Exit Sub
@@ -604,9 +604,7 @@ Friend Class frmMenuSet
         nnNode = nNode
         Select Case iKubun
             Case 0 '上へ
-                ' The first/last test compares text, not identity. A node whose text equals the
-                ' first or last sibling's text is treated as already at the end and does not move.
-                If nNode.Text <> pNode.FirstNode.Text Then
+                If nNode IsNot pNode.FirstNode Then
                     ' A move inserts a copy and then removes the original. With siblings A,B,C and
                     ' B selected, moving up inserts at A's index 0, giving B',A,B,C, then A,C
                     ' become B',A,C after the removal. Moving down inserts at C's index + 1 = 3,
@@ -618,7 +616,7 @@ Friend Class frmMenuSet
                 End If
 
             Case Else '下へ
-                If nNode.Text <> pNode.LastNode.Text Then
+                If nNode IsNot pNode.LastNode Then
                     'メニューグループの場合
                     showNode = pNode.Nodes.Insert(nnNode.NextNode.Index + 1, "", nnNode.Text, CInt(iGouIconNo), CInt(iHinbanIconNo))
                     showNode.Tag = nNode.Tag

@@ -188,13 +188,13 @@ Friend Class frmOutInSet
 
         With nObj
             If Index = 0 Then ' up
-                If nObj.Text <> nParentObj.FirstNode.Text Then
+                If nObj IsNot nParentObj.FirstNode Then
                     iNode = nParentObj.Nodes.Insert(.PrevNode.Index, "", .Text, 1, .SelectedImageIndex)
                 Else
                     Exit Sub
                 End If
             Else ' down
-                If nObj.Text <> nParentObj.LastNode.Text Then
+                If nObj IsNot nParentObj.LastNode Then
                     ' The original node still holds its slot, so the copy goes one past the next
                     ' sibling. With A,B,C and A selected, B is at 1, so the copy goes in at 2, and
                     ' removing A leaves B,A,C.

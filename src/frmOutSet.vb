@@ -263,13 +263,13 @@ Friend Class frmOutSet
 
 		
 		If Idx = 0 Then
-            If selNode.Text <> pNode.FirstNode.Text Then
+            If selNode IsNot pNode.FirstNode Then
                 nNode = pNode.Nodes.Insert(PrevNode.PrevNode.Index, "", PrevNode.Text, 1, PrevNode.SelectedImageIndex)
             Else
                 Exit Sub
             End If
         Else
-            If selNode.Text <> pNode.LastNode.Text Then
+            If selNode IsNot pNode.LastNode Then
                 nNode = pNode.Nodes.Insert(NextNode.NextNode.Index + 1, "", NextNode.Text, 1, NextNode.SelectedImageIndex)
             Else
                 Exit Sub
@@ -301,13 +301,13 @@ Friend Class frmOutSet
 
 
         If Idx = 0 Then
-            If selNode.Text <> pNode.FirstNode.Text Then
+            If selNode IsNot pNode.FirstNode Then
                 nNode = pNode.Nodes.Insert(PrevNode.PrevNode.Index, "", PrevNode.Text, 1, PrevNode.SelectedImageIndex)
             Else
                 Exit Sub
             End If
         Else
-            If selNode.Text <> pNode.LastNode.Text Then
+            If selNode IsNot pNode.LastNode Then
                 nNode = pNode.Nodes.Insert(NextNode.NextNode.Index + 1, "", NextNode.Text, 1, NextNode.SelectedImageIndex)
             Else
                 Exit Sub
