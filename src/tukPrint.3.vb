@@ -82,6 +82,7 @@ Partial Module tukPrint
         myText = "納品書"
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 140, sngTopMargin + 5)
 
+        MyFont.Dispose()
         MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 10, Drawing.FontStyle.Regular)
 
         ' An empty name also compares equal to Nothing, so the kana reading is used then too.
@@ -107,6 +108,7 @@ Partial Module tukPrint
             End If
         End If
 
+        MyFont.Dispose()
         MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 8, Drawing.FontStyle.Regular)
 
         ' The text "（なし）" marks no separate delivery address, so the customer's own address is
@@ -148,10 +150,10 @@ Partial Module tukPrint
                 Rect.X = sngLeftMargin + 5 + 65 * Koumoku_ind : Rect.Y = sngTopMargin + 28 + ((Shin_raku + beta) * 3) : Rect.Width = 40 : Rect.Height = 3
                 ' The trailing @ stays in SalesData.Goods, and only the printed text loses it. The
                 ' point count below relies on the @ to leave these items out of sPoint.
-                If Microsoft.VisualBasic.Right(SalesData.Goods(komoku), 1) = "@" Then
-                    SalesData.Goods(komoku) = "　" & SalesData.Goods(komoku)
-                End If
                 String_Temp = SalesData.Goods(komoku)
+                If Microsoft.VisualBasic.Right(SalesData.Goods(komoku), 1) = "@" Then
+                    String_Temp = "　" & String_Temp
+                End If
                 If Microsoft.VisualBasic.Right(String_Temp, 1) = "@" Then
                     String_Temp = Microsoft.VisualBasic.Left(String_Temp, Len(String_Temp) - 1)
                 End If
@@ -325,6 +327,7 @@ Partial Module tukPrint
                 myText = "ご請求額"
                 DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 50.2 + 65 * Koumoku_ind, sngTopMargin + 92.2)
             Next
+            MyFont.Dispose()
             MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 9, Drawing.FontStyle.Regular)
             '3人分合計と税
             For Koumoku_ind = 0 To 2
@@ -348,6 +351,7 @@ Partial Module tukPrint
                 Call DrawText(g, myText, Rect, DrawTextAlignment.DT_RIGHT)
             Next
 
+            MyFont.Dispose()
             MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 8, Drawing.FontStyle.Regular)
 
             For Koumoku_ind = 0 To 1
@@ -402,6 +406,7 @@ Partial Module tukPrint
                 Next
             End If
 
+            MyFont.Dispose()
             MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 8, Drawing.FontStyle.Regular)
 
             '指定日付が変わった場合はその日付を表印字
@@ -417,9 +422,11 @@ Partial Module tukPrint
             '2017/5/14 IniFile読込みに変更
             If SalesData.Kake = 0 Then
                 If pPage = Maxi_Page Then
+                    MyFont.Dispose()
                     MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 8, Drawing.FontStyle.Regular)
                     myText = "領収証"
                     DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 137, sngTopMargin + 102)
+                    MyFont.Dispose()
                     MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 10, Drawing.FontStyle.Regular)
                     myText = "様"
                     DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 173, sngTopMargin + 106.5)
@@ -436,6 +443,7 @@ Partial Module tukPrint
                 End If
 
                 '領収証
+                MyFont.Dispose()
                 MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 8, Drawing.FontStyle.Regular)
                 myText = "但し"
                 DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 139, sngTopMargin + 116.1)
@@ -446,6 +454,7 @@ Partial Module tukPrint
                 '金額
                 myText = "金額"
                 DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 144, sngTopMargin + 112)
+                MyFont.Dispose()
                 MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 8, Drawing.FontStyle.Bold)
                 ' The trailing "-" is printed after the receipt amount.
                 myText = Format(wariari, "\\#,0-")
@@ -462,6 +471,7 @@ Partial Module tukPrint
             End If
 
             '領収証
+            MyFont.Dispose()
             MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 8, Drawing.FontStyle.Regular)
 
             ' The zip is split 3-4. Example: "1234567" prints as 〒123-4567.
@@ -507,6 +517,7 @@ Partial Module tukPrint
             g.DrawLine(MyLinePen, sngLeftMargin + 6 + 65 * Koumoku_ind, sngTopMargin + 100, sngLeftMargin + 64 + 65 * Koumoku_ind, sngTopMargin + 100)
         Next
 
+        MyFont.Dispose()
         MyFont = New Drawing.Font("ＭＳ Ｐゴシック", 7, Drawing.FontStyle.Regular)
         ' The point notice needs points in use, a non-negative balance and goods slot 6 empty. "=
         ' Nothing" also matches an empty string, so orders with five or fewer items qualify.

@@ -87,6 +87,7 @@ Partial Module tukPrint
             DrawText(g, myText, myRectF, 1)
         Next i
 
+        MyFont.Dispose()
         MyFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
 
         ' Falls back to the kana name when Name is empty.
@@ -116,6 +117,7 @@ Partial Module tukPrint
             End If
         End If
 
+        MyFont.Dispose()
         MyFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 9, FontStyle.Regular)
 
         ' A Sitei equal to any v_na value means no separate delivery address was given, so the
@@ -182,8 +184,8 @@ Partial Module tukPrint
 
                     ' A name ending in "@" is shown indented by a full-width space with the "@"
                     ' removed. The same mark keeps the item out of the quantity total.
-                    If Right(SalesData.Goods(j), 1) = "@" Then SalesData.Goods(j) = ChrW(&H3000) & SalesData.Goods(j)
                     S_goods = SalesData.Goods(j)
+                    If Right(S_goods, 1) = "@" Then S_goods = ChrW(&H3000) & S_goods
                     If Right(S_goods, 1) = "@" Then S_goods = Left(S_goods, Len(S_goods) - 1)
 
                     ' A MenuSub equal to any language's v_na value adds no option in brackets.
@@ -556,9 +558,11 @@ Partial Module tukPrint
 
                 If pPage = pShoki Then
 
+                    MyFont.Dispose()
                     MyFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 16, FontStyle.Regular)
                     myText = "領収証"
                     DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 137)
+                    MyFont.Dispose()
                     MyFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 9, FontStyle.Regular)
                     myText = "様"
                     DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 59, sngTopMargin + 147)
@@ -578,6 +582,7 @@ Partial Module tukPrint
                     End If
                 End If
 
+                MyFont.Dispose()
                 MyFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 9, FontStyle.Regular)
                 myText = "但し"
                 DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 11, sngTopMargin + 160)
@@ -588,6 +593,7 @@ Partial Module tukPrint
                 myText = "金額"
                 DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 14, sngTopMargin + 154)
 
+                MyFont.Dispose()
                 MyFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 12, FontStyle.Bold)
                 ' A trailing "-" follows the amount. "#,#" prints no digits for 0.
                 myText = Format(lOtsuri, modLang.v_tuuka(modLang.pshtLANG) & "#,#" & "-")
@@ -602,6 +608,7 @@ Partial Module tukPrint
             DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 20, sngTopMargin + 155)
         End If
 
+        MyFont.Dispose()
         MyFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 9, FontStyle.Regular)
 
         If modLang.pshtLANG = 1 Then
@@ -632,6 +639,7 @@ Partial Module tukPrint
         If GetSetting("Deli_taro", "SET", "SHOPPRI", 0) = 0 Then
             DrawText(g, myText, myRectF, 2)
         End If
+        MyFont.Dispose()
         MyFont = New System.Drawing.Font("ＭＳ ゴシック", 8, FontStyle.Regular)
         ' The change breakdown is printed only for non-credit sales and is based on the billed
         ' total in lOtsuri.
@@ -681,6 +689,7 @@ SkipSection:
             g.DrawLine(MyLinePen, sngLeftMargin - 1 + 99 * i, sngTopMargin + 131, sngLeftMargin + 83 + 99 * i, sngTopMargin + 131)
             g.DrawLine(MyLinePen, sngLeftMargin - 1 + 99 * i, sngTopMargin + 34.5F, sngLeftMargin + 83 + 99 * i, sngTopMargin + 34.5F)
         Next i
+        MyFont.Dispose()
         MyFont = New System.Drawing.Font("ＭＳ Ｐゴシック", 8, FontStyle.Regular)
 
         ' The points guide goes on the delivery note only when the order has at most five items

@@ -452,6 +452,7 @@ Partial Module tukPrint
         DrawStr(g, myText, MyFont, System.Drawing.Brushes.Black, sngLeftMargin + 180, sngTopMargin + 10)
 
         '項目名
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
         For i = 0 To 1
             '商品名

@@ -79,6 +79,7 @@ Partial Module tukPrint
                 shtPage(shtLoop) = shtPage(shtLoop - 1) + shtMoji * 2
             End If
         Next
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 11, FontStyle.Regular)
         ' Nothing is sorted, so rows print in the dictionary's enumeration order.
         For Each pair In dctKakedate
@@ -123,12 +124,15 @@ Partial Module tukPrint
         DrawText(g, myText, rect, 2) 'セル内１行表示
 
         '見出し
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 18, FontStyle.Bold)
         myText = "掛売集計表"
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 135, sngTopMargin + 20)
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 14, FontStyle.Bold)
         myText = frmKake.lblDay.Text
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 20, sngTopMargin + 20)
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 10, FontStyle.Regular)
         ' The header cells repeat for both columns with the same 96 offset as the data.
         For shtLoop = 0 To 1
@@ -205,6 +209,7 @@ Partial Module tukPrint
         MyFont = New Font("ＭＳ Ｐゴシック", 12, FontStyle.Bold)
         myText = "未回収リスト  (" & shtTotal & "件)"
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 10, sngTopMargin + 8)
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 11, FontStyle.Regular)
         myText = Format(Now, "yyyy/MM/dd(ddd) HH:mm") & " 現在           " & pPage & "/" & shtTotalPage
         DrawStr(g, myText, MyFont, Brushes.Black, sngLeftMargin + 125, sngTopMargin + 8)

@@ -56,6 +56,7 @@ Partial Module tukPrint
 
         MyFont = New Font("ＭＳ Ｐゴシック", 16, FontStyle.Regular)
         DrawStr(g, "納品書", MyFont, Brushes.Black, sngLeftMargin + 5, sngTopMargin + 4)
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 8, FontStyle.Regular)
         DrawStr(g, "受付日時： " & Format(SalesData.ComeTime, "yyyy/MM/dd HH:mm"), MyFont, Brushes.Black, sngLeftMargin + 60, sngTopMargin + 4)
         If CDate(SalesData.YoTime) > Date.Parse("2002/1/1") Then
@@ -64,8 +65,10 @@ Partial Module tukPrint
         DrawStr(g, "No." & Right(SalesData.Day, 4) & Format(SalesData.Skey, "000") & IIf(shtPages > 1, "  (" & page & "/" & shtPages & ")", ""), MyFont, Brushes.Black, sngLeftMargin + 60, sngTopMargin + 11)
 
         '氏名・住所・電話
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 11, FontStyle.Regular)
         DrawStr(g, IIf(CustomerData.Name <> Nothing, CustomerData.Name, CustomerData.NameKana) & " 様", MyFont, Brushes.Black, sngLeftMargin + 5, sngTopMargin + 15)
+        MyFont.Dispose()
         MyFont = New Font("ＭＳ Ｐゴシック", 9, FontStyle.Regular)
         If SalesData.Sitei = "（なし）" Then
             myText = CustomerData.ShiKu & CustomerData.Banchi & " " & CustomerData.Building
@@ -140,10 +143,13 @@ Partial Module tukPrint
             '領収証（掛けなら後日清算）
             sngY += 20
             If SalesData.Kake = 0 Then
+                MyFont.Dispose()
                 MyFont = New Font("ＭＳ Ｐゴシック", 14, FontStyle.Bold)
                 DrawStr(g, "領収証", MyFont, Brushes.Black, sngLeftMargin + 5, sngY)
+                MyFont.Dispose()
                 MyFont = New Font("ＭＳ Ｐゴシック", 13, FontStyle.Bold)
                 DrawStr(g, Format(gouke, "\\#,0-"), MyFont, Brushes.Black, sngLeftMargin + 40, sngY + 7)
+                MyFont.Dispose()
                 MyFont = New Font("ＭＳ Ｐゴシック", 11, FontStyle.Regular)
                 DrawStr(g, "様", MyFont, Brushes.Black, sngLeftMargin + 78, sngY + 1)
                 If GetSetting("Deli_taro", "SET", "RECEIPT", "0") = "1" Then
@@ -151,6 +157,7 @@ Partial Module tukPrint
                 End If
                 g.DrawLine(MyLinePen, sngLeftMargin + 30, sngY + 6, sngLeftMargin + 85, sngY + 6)
                 g.DrawLine(MyLinePen, sngLeftMargin + 25, sngY + 13, sngLeftMargin + 85, sngY + 13)
+                MyFont.Dispose()
                 MyFont = New Font("ＭＳ Ｐゴシック", 9, FontStyle.Regular)
                 DrawStr(g, "金額", MyFont, Brushes.Black, sngLeftMargin + 27, sngY + 8)
                 DrawStr(g, "但し", MyFont, Brushes.Black, sngLeftMargin + 27, sngY + 14)
