@@ -116,6 +116,7 @@ Partial Friend Class frmDM
         Dim f As New SaveFileDialog
         Dim i As Short
         Dim zipNo As String
+        Dim bDone As Boolean = False
 
         f.Title = "顧客リストのエクスポート（簡易）"
         f.InitialDirectory = pstrDataPath
@@ -153,6 +154,7 @@ Partial Friend Class frmDM
                         IIf(IsDBNull(pRS.Item("Building")), "", pRS.Item("Building")))
                     Loop
                     FileClose(i)
+                    bDone = True
                 End If
             Catch ex As Exception
                 DB_Error(ex.Message & New StackFrame(1).GetMethod().Name)
@@ -160,7 +162,7 @@ Partial Friend Class frmDM
             Finally
                 pRS.Close()
             End Try
-            If MsgBox("エクスポートが完了しました。" & vbCrLf & vbCrLf & "DM発行履歴に保存しますか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If bDone AndAlso MsgBox("エクスポートが完了しました。" & vbCrLf & vbCrLf & "DM発行履歴に保存しますか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 frmDMRireki.ShowDialog()
             End If
         End If
