@@ -453,7 +453,7 @@ Partial Class frmOrder
             Do While Timer1.Enabled
                 System.Windows.Forms.Application.DoEvents()
 
-                If SerialPort1.ReceivedBytesThreshold > 0 Then      '受信バッファが’０’より大きい時（データがある時）
+                If SerialPort1.BytesToRead > 0 Then      '受信バッファが’０’より大きい時（データがある時）
                     Try
                         strIN = strIN & SerialPort1.ReadLine        '通常はReadExisting
                     Catch ex As TimeoutException
