@@ -307,8 +307,7 @@ Partial Friend Class frmCust
             ' "\data\pic".
             strPath = GetSetting("Deli_taro", "SET", "PICPATH", pstrDataPath & "\data\pic")
 
-            ' Dir returns an empty string when the folder does not exist.
-            If Dir(strPath, FileAttribute.Directory) = vbNullString Then
+            If Not System.IO.Directory.Exists(strPath) Then
                 MsgBox("指定した画像保存フォルダが存在しないので、画像を保存できませんでした。", MsgBoxStyle.Exclamation)
             Else
                 '既存ファイルを削除
