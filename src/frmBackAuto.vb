@@ -4,6 +4,7 @@ Imports ICSharpCode.SharpZipLib.Zip
 Imports ICSharpCode.SharpZipLib.Core
 Friend Class frmBackAuto
     Inherits System.Windows.Forms.Form
+    Private booZipFailed As Boolean
     Dim HelpProv As New HelpProvider
 
     Private Sub cmdGuide_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdGuide.Click
@@ -105,6 +106,7 @@ Friend Class frmBackAuto
             eeFiles.FileFailure = New FileFailureHandler(AddressOf FileFailure)
             Dim backup As New FastZip(eeFiles)
             backup.CreateEmptyDirectories = False
+            booZipFailed = False
             Try
                 ' Recurse is False, so only the top level of the backup folder is scanned and the
                 ' autobackup subfolder is not. The filter is a regular expression on the full path
@@ -116,6 +118,10 @@ Friend Class frmBackAuto
                 Exit Sub
 
             End Try
+            If booZipFailed Then
+                Cursor.Current = Cursors.Default
+                Exit Sub
+            End If
 
             Try
                 Call Kill(strBackUpFile)
@@ -156,7 +162,7 @@ Friend Class frmBackAuto
         Cursor.Current = Cursors.Default
     End Sub
     Private Sub Progress(ByVal sender As Object, ByVal e As ICSharpCode.SharpZipLib.Core.ProgressEventArgs)
-        ProgressBar1.Maximum = CInt(e.Target)
+        ProgressBar1.Maximum = 100
         ProgressBar1.Value = CInt(e.PercentComplete)
     End Sub
     Private Sub CompletedFile(ByVal sender As Object, ByVal e As ICSharpCode.SharpZipLib.Core.ScanEventArgs)
@@ -164,6 +170,7 @@ Friend Class frmBackAuto
     Private Sub FileFailure(ByVal sender As Object, ByVal e As ICSharpCode.SharpZipLib.Core.ScanFailureEventArgs)
         ' Stops the zip at the first file that fails rather than skipping it.
         e.ContinueRunning = False
+        booZipFailed = True
         MsgBox("バックアップファイルの圧縮に失敗しました。" & vbCrLf & e.Exception.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "バックアップの失敗")
     End Sub
 
