@@ -971,6 +971,7 @@ Friend Class frmSalesM
             End If
         Catch ex As Exception
             DB_Error(ex.Message & New System.Diagnostics.StackFrame(1).GetMethod.Name)
+            Exit Sub
         Finally
             pRS.Close()
         End Try
@@ -1211,6 +1212,7 @@ Friend Class frmSalesM
 
         Catch ex As Exception
             DB_Error(ex.Message & New System.Diagnostics.StackFrame(1).GetMethod.Name)
+            Exit Sub
         Finally
             pRS.Close()
         End Try
