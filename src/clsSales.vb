@@ -116,7 +116,7 @@ Public Class clsSales
         Catch ex As Exception
             DB_Error(ex.Message & New StackFrame(1).GetMethod.Name)
         Finally
-            pRS2.Close()
+            If pRS2 IsNot Nothing Then pRS2.Close()
         End Try
         Return flage
     End Function
@@ -631,7 +631,7 @@ Public Class clsSales
         Catch ex As Exception
             DB_Error(ex.Message & New StackFrame(1).GetMethod.Name)
         Finally
-            pRS2.Close()
+            If pRS2 IsNot Nothing Then pRS2.Close()
         End Try
         Return flage
     End Function
