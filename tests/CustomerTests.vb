@@ -102,6 +102,8 @@ Public Class CustomerTests
                                           c.txtTel.Text = "0461119999"
                                           c.txtName.Text = "田中一朗"
                                           c.txtNameKana.Text = "ﾀﾅｶ ｲﾁﾛｳ"
+                                          ' an emptied point box, which its check lets through, is saved as 0
+                                          c.txtPoint.Text = ""
                                           c._cmdOk_0.PerformClick()
                                       End Sub)
         OpenCust(111)

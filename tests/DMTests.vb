@@ -66,6 +66,25 @@ Public Class DMTests
     End Sub
 
     <Fact>
+    Public Sub SalesRankingWithTheMailingHistoryCheckListsTheCustomersNotMailedLately()
+        Shop.Start()
+        AddCustomers()
+        ' 8103 has no mail address, so no mailing of this class reaches it
+        Dim t = Format(Today.AddDays(-5).AddHours(12), "yyyy/MM/dd HH:mm:ss")
+        Shop.Exec("insert into Sales (Day,SKey,ID,ComeTime,Goods,Num,Money,MenuSub,DeliEndTime,Status,Wari,WariPo) values ('" &
+                  Format(Today.AddDays(-5), "yyyyMMdd") & "',81,8103,'" & t & "','" & vbTab & "天丼','" & vbTab & "1','" & vbTab & "800','" & vbTab & "（なし）','" & t & "',0,0,0)")
+        Dim f = Extract(False)
+        UI.Run(Sub()
+                   f.chkRe.Checked = True
+                   f._optRe_0.Checked = True
+                   f.chkKikan.Checked = True
+                   f._optKikan_5.Checked = True
+                   f.cmdPic.PerformClick()
+                   Assert.Equal("1", f.lblNum.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DeletingTheSelectedMailingRemovesItAndItsCustomersOnly()
         Shop.Start()
         Shop.Exec("insert into DM (Moku,Date,Method,Jyo,Num,Ken,Hon) values ('案内','2020/01/10 10:00:00',0,'テスト削除',2,'','')")

@@ -76,6 +76,8 @@ Public Class OrderTests
         Assert.Equal("じろう", CStr(LastSale("StaffOrder", CUST_ID)))
         Assert.Equal(2800, CInt(Shop.Scalar("select Money from Kake where Day = '" & day & "' and SKey = " & skey)))
         Assert.Equal(1, CInt(Shop.Scalar("select count(*) from Sitei where Name = '総務部 佐藤様'")))
+        ' an order not yet completed, in a shop without points, still dates the customer's visit
+        Assert.Equal(Today, CDate(Shop.Scalar("select LastDay from Cust where ID = " & CUST_ID)).Date)
     End Sub
 
     <Fact>

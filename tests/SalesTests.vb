@@ -153,6 +153,22 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub FullyDiscountedOrderShowsItsDiscountWithNoShare()
+        Shop.Start()
+        AddCust(8506, "値引 客")
+        AddSale(8557, 8506, Today.AddHours(11), 0, NO_TIME, 0, "天丼:1000:1")
+        Shop.Exec("update Sales set Wari = -1000 where Day = '" & Format(Today, "yyyyMMdd") & "' and SKey = 8557")
+        Dim f = SearchToday(8506)
+        Dim items As List(Of String) = Nothing
+        UI.WhenShown(Of deli.frmSalesM)(Sub(m)
+                                            items = Rows(m.lsvM)
+                                            m.btnClose.PerformClick()
+                                        End Sub)
+        UI.Run(Sub() f.cmdSales.PerformClick())
+        Assert.Contains(items, Function(r) r.StartsWith("割引|1|") AndAlso r.EndsWith("|-.--%"))
+    End Sub
+
+    <Fact>
     Public Sub ReservationTotalsCountTheOrdersReservedForTheDay()
         Shop.Start()
         AddCust(8505, "予約 客")
