@@ -94,7 +94,8 @@ Public Class OrderTests
                        f.txtTel.Text = TEL
                        f.cmdCheck.PerformClick()
                    End Sub)
-            For Each no In {"8101", "8102"}
+            ' the third is the first item again, which adds to its line
+            For Each no In {"8101", "8102", "8101"}
                 UI.WhenShown(Of deli.frmMenuIn)(Sub(d)
                                                     GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {EventArgs.Empty})
                                                     d.cboNum.Text = "2"
@@ -105,10 +106,11 @@ Public Class OrderTests
             Next
             UI.Run(Sub()
                        Assert.Equal(2, f.lsvMenu.Items.Count)
+                       Assert.Equal("天丼|4|\1,000", String.Join("|", From s As ListViewItem.ListViewSubItem In f.lsvMenu.Items(0).SubItems Select s.Text))
                        f.btnGo.PerformClick()
                    End Sub)
             Assert.StartsWith(vbTab & "天丼" & vbTab & "かつ丼" & vbTab & vbTab, CStr(LastSale("Goods", CUST_ID)))
-            Assert.StartsWith(vbTab & "2" & vbTab & "2" & vbTab & "0", CStr(LastSale("Num", CUST_ID)))
+            Assert.StartsWith(vbTab & "4" & vbTab & "2" & vbTab & "0", CStr(LastSale("Num", CUST_ID)))
         Next
         UI.Run(Sub() SaveSetting("Deli_taro", "SET", "MENU", "1"))
         Assert.Equal(before + 2, CInt(Shop.Scalar("select count(*) from Sales where ID = " & CUST_ID)))
