@@ -502,7 +502,7 @@ BufferErr:
         End Try
         Dim tempDc As Integer
         tempDc = tukPrint.GetDC(0) ' ディスプレイのアドレスをゲット
-        pshtScreenDPI = tukPrint.GetDeviceCaps(tempDc, 88) ' DPIをゲットする
+        pshtScreenDPI = tukPrint.GetDeviceCaps(tempDc, tukPrint.LOGPIXELSX) ' DPIをゲットする
         tukPrint.ReleaseDC(0, tempDc) ' ゲットしたアドレスを解放
     End Sub
 

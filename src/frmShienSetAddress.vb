@@ -36,12 +36,12 @@ Friend Class frmShienSetAddress
         ' The first part must be exactly three characters. The second part may be empty (register
         ' every code with that prefix) or exactly four.
         If Len(txtZip.Text) <> 3 Then
-            MsgBox("郵便番号：先頭３桁を確認して下さい。", 48)
+            MsgBox("郵便番号：先頭３桁を確認して下さい。", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
 
         If (Len(txtZip_2.Text) <> 4) And (Len(txtZip_2.Text) <> 0) Then
-            MsgBox("郵便番号：４桁を確認して下さい。", 48)
+            MsgBox("郵便番号：４桁を確認して下さい。", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
 
@@ -89,7 +89,7 @@ Friend Class frmShienSetAddress
         Try
             pConnect.Open()
         Catch ex As Exception
-            MsgBox("コンピュータ名：" & pConName & "上の" & pConNameSQL & " に接続できません。ShienSet" & vbCrLf & pConName & "の" & My.Application.Info.Title & "を起動させて下さい。" & vbCrLf & Err.Description, 48)
+            MsgBox("コンピュータ名：" & pConName & "上の" & pConNameSQL & " に接続できません。ShienSet" & vbCrLf & pConName & "の" & My.Application.Info.Title & "を起動させて下さい。" & vbCrLf & Err.Description, MsgBoxStyle.Exclamation)
             DB_Connect()
             Exit Sub
         End Try
@@ -115,7 +115,7 @@ Friend Class frmShienSetAddress
                     lstTownKana.Add(pRS("townkana"))
                 Loop
             Else
-                MsgBox("該当する郵便番号がございません。", 48)
+                MsgBox("該当する郵便番号がございません。", MsgBoxStyle.Exclamation)
                 ' Every exit after a successful Open closes the ZipDB connection and then calls
                 ' DB_Connect.
                 pConnect.Close()
@@ -124,7 +124,7 @@ Friend Class frmShienSetAddress
             End If
 
         Catch ex As Exception
-            MsgBox("郵便番号マスターが登録されていません。", 48)
+            MsgBox("郵便番号マスターが登録されていません。", MsgBoxStyle.Exclamation)
             pConnect.Close()
             DB_Connect()
             Exit Sub

@@ -22,7 +22,7 @@ Partial Module tukPrint
 
     Public Function GetDeviceCaps(ByVal hDC As Integer, ByVal nIndex As Integer) As Integer
         Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromHwnd(IntPtr.Zero)
-            Return If(nIndex = 88, g.DpiX, If(nIndex = 90, g.DpiY, 0))
+            Return If(nIndex = LOGPIXELSX, g.DpiX, If(nIndex = LOGPIXELSY, g.DpiY, 0))
         End Using
     End Function
     Public Const DT_LEFT As Integer = &H0
