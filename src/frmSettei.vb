@@ -40,7 +40,7 @@ Friend Class frmSettei
         _lblBu.Add(_lblBu_0) : _lblBu.Add(_lblBu_1)
         _chkEtc.Add(_chkEtc_0) : _chkEtc.Add(_chkEtc_1)
 
-        ' SORT_VALUE 0 は昇順、それ以外は降順 (frmOrder.3.vb)
+        ' SORT_VALUE 0 は昇順、それ以外は降順 (frmOrder.LoadCti.vb)
         cboSort.Items.Clear()
         cboSort.Items.Add("昇順")
         cboSort.Items.Add("降順")
@@ -198,7 +198,7 @@ Friend Class frmSettei
                 _optRegiSet_0.Checked = True
         End Select
         'オープンさせる条件：REGI は [お釣り計算機] のチェック(0/1) & 条件(1～3)。
-        '注文確定時に開くかは右端の1文字で決まる (frmOrder.8.vb)
+        '注文確定時に開くかは右端の1文字で決まる (frmOrder.OrderCommit.vb)
         strTemp = GetSetting("Deli_taro", "SET", "REGI", "")
         Select Case VB.Right(strTemp, 1)
             Case "2"

@@ -1,5 +1,5 @@
 ' Stand-in for the MSIME COM type library (Microsoft IME's reading service: coclass MSIMEJPN,
-' interface IFELanguage) as used by frmOrder.7.vb (cmdFuri_Click) and IMEComp.Furigana.
+' interface IFELanguage) as used by frmOrder.Customer.vb (cmdFuri_Click) and IMEComp.Furigana.
 ' GetPhonetic hands the text to Debian's kakasi (kakasi -JK -HK -iutf8 -outf8: kanji and
 ' hiragana to katakana) and returns the full-width katakana reading. Half-width katakana in
 ' the input is widened first (NFKC), as kakasi garbles it. Letters, digits and symbols pass
