@@ -39,9 +39,9 @@ Public Class frmOrderBuilding
         If newItem = True Then
             '新規登録
             StrSql = "insert into Building (Name,Banchi,Banchi2) " & _
-                    "values('" & Strings.Left(addSlashes(txtBuilding.Text), 30) & "','" & _
-                                Strings.Left(addSlashes(txtAddress.Text), 30) & "','" & _
-                                Strings.Left(addSlashes(txtBanchi.Text), 30) & "')"
+                    "values('" & addSlashes(Strings.Left(txtBuilding.Text, 30)) & "','" & _
+                                addSlashes(Strings.Left(txtAddress.Text, 30)) & "','" & _
+                                addSlashes(Strings.Left(txtBanchi.Text, 30)) & "')"
             sqlCom.CommandText = StrSql
 
             Try

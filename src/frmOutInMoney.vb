@@ -38,7 +38,7 @@ Friend Class frmOutInMoney
                 .Day = Format(frmOut.dtpMoney.Value, "yyyyMMdd")
                 .Skey = frmOut.GetKeyMax + 1
                 .sType = frmOut.cboInSyu.SelectedIndex + 1 + 100
-                .Name = Strings.Left(addSlashes(lstName.Items.Item(i)), 20)
+                .Name = addSlashes(Strings.Left(lstName.Items.Item(i), 20))
                 .OutTime = DateTime.Parse(CStr(Now))
                 .Money = CDec(txtMoney.Text)
                 strSQL = "insert into OutMoney (" & _
