@@ -83,24 +83,7 @@ Friend Class frmShienSet
             pRS.Close()
         End Try
 
-        strSQL = "SELECT Zip from Address ORDER BY Zip"
-        sqlCom.CommandText = strSQL
-        Try
-            pRS = sqlCom.ExecuteReader()
-
-            If pRS.HasRows Then
-                While pRS.Read
-                    ' The postal code is shown as the first 3 characters, a hyphen, and the next
-                    ' 4, so each stored Zip needs at least 7 characters. For example, "1234567"
-                    ' becomes "123-4567".
-                    tvwAddress.Nodes(0).Nodes.Add("1", pRS(0).Substring(0, 3) & "-" & pRS(0).Substring(3, 4), 4, 0)
-                End While
-            End If
-        Catch ex As Exception
-            DB_Error(ex.Message & New StackFrame(1).GetMethod.Name())
-        Finally
-            pRS.Close()
-        End Try
+        Call ReloadAddress()
 
         tvwBuilding.Nodes(0).Expand()
         tvwSitei.Nodes(0).Expand()
@@ -528,23 +511,29 @@ Friend Class frmShienSet
 
     End Sub
 
-	Friend Sub ReloadAddress()
-		tvwAddress.Nodes(0).Nodes.Clear()
-		strSQL = "SELECT Zip from Address ORDER BY Zip"
-		sqlCom.CommandText = strSQL
-		Try
-			pRS = sqlCom.ExecuteReader()
-			While pRS.Read
-				tvwAddress.Nodes(0).Nodes.Add("1", pRS(0).Substring(0, 3) & "-" & pRS(0).Substring(3, 4), 4, 0)
-			End While
-		Catch ex As Exception
-			DB_Error(ex.Message & New StackFrame(1).GetMethod.Name())
-		Finally
-			pRS.Close()
-		End Try
-		tvwAddress.Nodes(0).Expand()
-		tvwAddress.SelectedNode = tvwAddress.Nodes(0)
-	End Sub
+    ' Reloads only the postal code tree from the database.
+    Friend Sub ReloadAddress()
+        tvwAddress.Nodes(0).Nodes.Clear()
+        strSQL = "SELECT Zip from Address ORDER BY Zip"
+        sqlCom.CommandText = strSQL
+        Try
+            pRS = sqlCom.ExecuteReader()
+            If pRS.HasRows Then
+                While pRS.Read
+                    ' The postal code is shown as the first 3 characters, a hyphen, and the next
+                    ' 4, so each stored Zip needs at least 7 characters. For example, "1234567"
+                    ' becomes "123-4567".
+                    tvwAddress.Nodes(0).Nodes.Add("1", pRS(0).Substring(0, 3) & "-" & pRS(0).Substring(3, 4), 4, 0)
+                End While
+            End If
+        Catch ex As Exception
+            DB_Error(ex.Message & New StackFrame(1).GetMethod.Name())
+        Finally
+            pRS.Close()
+        End Try
+        tvwAddress.Nodes(0).Expand()
+        tvwAddress.SelectedNode = tvwAddress.Nodes(0)
+    End Sub
 
 	Private Sub mnuAddressAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAddressAdd.Click, btnAddressAdd.Click
 		frmShienSetAddress.ShowDialog()
