@@ -1,7 +1,7 @@
 Friend Class frmKeihiName
 	Inherits System.Windows.Forms.Form
 	
-	Private m_Initialized As Boolean
+	Private blnActivated As Boolean
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
 		Me.Close()
@@ -44,8 +44,8 @@ Friend Class frmKeihiName
 	End Sub
 	
 	Private Sub frmKeihiName_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
-		If m_Initialized Then Exit Sub
-		m_Initialized = True
+		If blnActivated Then Exit Sub
+		blnActivated = True
 		
 		If Me.Tag = "Add" Then
 			Me.Text = "経費名称の追加"

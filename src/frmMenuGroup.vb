@@ -3,7 +3,7 @@ Option Explicit On
 Friend Class frmMenuGroup
 	Inherits System.Windows.Forms.Form
 
-	Private setupDone As Boolean
+	Private blnActivated As Boolean
 
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
 		Me.Close()
@@ -42,8 +42,8 @@ Friend Class frmMenuGroup
 	End Sub
 	
 	Private Sub frmMenuGroup_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
-		If setupDone Then Exit Sub
-		setupDone = True
+		If blnActivated Then Exit Sub
+		blnActivated = True
 		If Me.Tag = "Add" Then
 			Me.Text = "グループの追加"
 		Else

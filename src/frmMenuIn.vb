@@ -12,7 +12,7 @@ Friend Class frmMenuIn
 	''' <summary>
 	''' Set after the first activation so later activations keep the user's edits.
 	''' </summary>
-	Dim bActivated As Boolean
+	Dim blnActivated As Boolean
 
 	Private Sub cboPer_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboPer.SelectedIndexChanged
 		Dim wS As String
@@ -217,8 +217,8 @@ Friend Class frmMenuIn
 
 		' Runs on the first activation only, so the fields are not reloaded when the form
 		' regains focus.
-		If bActivated Then Exit Sub
-		bActivated = True
+		If blnActivated Then Exit Sub
+		blnActivated = True
 		If Me.Tag = "Add" Then
 			Me.Text = "注文品目の追加"
             cboNum.Text = CStr(1)

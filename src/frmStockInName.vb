@@ -3,7 +3,7 @@ Option Explicit On
 Friend Class frmStockInName
 	Inherits System.Windows.Forms.Form
 	
-	Private mInitialized As Boolean
+	Private blnActivated As Boolean
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
 		Me.Close()
@@ -42,8 +42,8 @@ Friend Class frmStockInName
 	
 	Private Sub frmStockInName_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 		
-		If mInitialized Then Exit Sub
-		mInitialized = True
+		If blnActivated Then Exit Sub
+		blnActivated = True
 		
 		If Me.Tag = "Add" Then
 			Me.Text = "入金項目の追加"
