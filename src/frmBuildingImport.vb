@@ -30,7 +30,7 @@ Public Class frmBuildingImport
     Private Sub cmdImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImport.Click
         Dim bErr As Boolean
         Dim tmpBuilding As BuildingTable
-        Dim lngErrCnt As Integer
+        Dim lngOkCnt As Integer
         Dim dataErrArrList As New System.Collections.ArrayList
         Dim insertArrList As New System.Collections.ArrayList
         Dim sql_txt As String
@@ -161,7 +161,7 @@ NextData:
             End If
         Next
 
-        lngErrCnt = insertArrList.Count
+        lngOkCnt = insertArrList.Count
 
         If _optMenu(1).Checked Then
             '既存データを削除すると選択されている場合は削除する
@@ -189,14 +189,14 @@ NextData:
                 sqlCom.ExecuteNonQuery()
             Catch ex As System.Exception
                 DB_Error(ex.Message & New System.Diagnostics.StackFrame(1).GetMethod.Name)
-                lngErrCnt = lngErrCnt - 1
+                lngOkCnt = lngOkCnt - 1
                 dataErrArrList.Add("登録エラー：" & insertArrList(i).Building & "," _
                                     & insertArrList(i).Address & "," _
                                     & insertArrList(i).Banchi)
             End Try
         Next i
 
-        MsgBox(arrCsvData.Count & " 件中 " & lngErrCnt & " 件のインポートに成功しました。" & vbCrLf & _
+        MsgBox(arrCsvData.Count & " 件中 " & lngOkCnt & " 件のインポートに成功しました。" & vbCrLf & _
                     "失敗したデータはデスクトップの importErr.txt を参照して下さい。", _
                     MsgBoxStyle.Information, "インポート結果")
 

@@ -35,7 +35,7 @@ Friend Class frmTelDataIn
 
     Private Sub cmdImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImport.Click
         Dim tmpTel As TelTable
-        Dim lngErrCnt As Integer
+        Dim lngOkCnt As Integer
         Dim dataErrArrList As New System.Collections.ArrayList
         Dim insertArrList As New System.Collections.ArrayList
         Dim strErr As String
@@ -124,7 +124,7 @@ Friend Class frmTelDataIn
 NextData:
         Next
 
-        lngErrCnt = insertArrList.Count
+        lngOkCnt = insertArrList.Count
 
         If _optMenu(1).Checked Then
             '既存データを削除すると選択されている場合は削除する
@@ -151,12 +151,14 @@ NextData:
                 sqlCom.ExecuteNonQuery()
             Catch ex As System.Exception
                 DB_Error(ex.Message & New System.Diagnostics.StackFrame(1).GetMethod.Name)
+                lngOkCnt = lngOkCnt - 1
+                dataErrArrList.Add("登録エラー：" & insertArrList(i).Tel & "," & insertArrList(i).Name & "," & insertArrList(i).Zip)
             Finally
                 sqlCom.Parameters.Clear()
             End Try
         Next i
 
-        MsgBox(arrCsvData.Count & " 件中 " & lngErrCnt & " 件のインポートに成功しました。" & vbCrLf & _
+        MsgBox(arrCsvData.Count & " 件中 " & lngOkCnt & " 件のインポートに成功しました。" & vbCrLf & _
                     "失敗したデータはデスクトップの importErr.txt を参照して下さい。", _
                     MsgBoxStyle.Information, "インポート結果")
 
