@@ -156,6 +156,8 @@ Friend Class frmDMRireki
         Catch ex As Exception
             ' StackFrame(1) appends the name of the method one frame up to the message.
             DB_Error(ex.Message + (New System.Diagnostics.StackFrame(1)).GetMethod.Name)
+            ' Without the campaign row there is no DMID to link the customers to.
+            Exit Sub
         Finally
             sqlCom.Parameters.Clear()
             ' pRS is a shared reader. Closing it in each Finally frees the connection for the next
