@@ -70,6 +70,8 @@ Friend Class frmDataOut
 
         Catch ex As Exception 'データベース処理中のエラー
             DB_Error(ex.Message & New System.Diagnostics.StackFrame(1).GetMethod.Name)
+            lblStatus.Text = lblStatus.Text & vbCrLf & ex.Message
+            GoTo Send_Error
         Finally
             pRS.Close()                 'RS破棄
         End Try
@@ -119,7 +121,7 @@ Friend Class frmDataOut
         lblStatus.Text = lblStatus.Text & vbCrLf & "・データ送信成功！"
         MsgBox("データ送信が完了しました。", MsgBoxStyle.Information, "送信完了")
         GoTo Log_Write
-' Reached only by GoTo from the upload's Catch.
+' Reached only by GoTo from the data file's or the upload's Catch.
 Send_Error:
         MsgBox("データ送信に失敗しました。", MsgBoxStyle.Exclamation, "送信失敗")
 ' Reached after both success and failure, so every run is logged.
