@@ -365,7 +365,8 @@ Friend Class frmPreview
         Dim intPaperSize As New Printing.PaperSize
 
         ' The dialog is skipped only when setting PRINT is not "0" and the slip type starts with
-        ' "Nohin". Those slips print at once with the stored printer.
+        ' "Nohin". Those slips print at once with the stored printer, and with the stored paper
+        ' and orientation only when they were chosen for the same slip type.
         If GetSetting("Deli_taro", "SET", "PRINT", "0") = "0" Or VB.Left(strPrint, 5) <> "Nohin" Then
 
             ' PrintDialog1.Document is pd, so the printer set here is the one pd.Print uses, and
@@ -428,6 +429,9 @@ Friend Class frmPreview
 
                 Try
                     SaveSetting("Deli_taro", "PRINTER", "Landscape", pd.DefaultPageSettings.Landscape)
+                    ' The slip type the paper and orientation were chosen for; a slip printed
+                    ' without the dialog takes them only when it is the same type.
+                    SaveSetting("Deli_taro", "PRINTER", "Slip", strPrint)
                 Catch ex As Exception
                 End Try
 
@@ -442,7 +446,7 @@ Friend Class frmPreview
 
             End If
 
-            If GetSetting("Deli_taro", "PRINTER", "PaperSize", Nothing) <> Nothing Then
+            If GetSetting("Deli_taro", "PRINTER", "PaperSize", Nothing) <> Nothing And GetSetting("Deli_taro", "PRINTER", "Slip", "") = strPrint Then
 
                 Select Case GetSetting("Deli_taro", "PRINTER", "PaperSize", Nothing)
                     Case 9
@@ -473,7 +477,7 @@ Friend Class frmPreview
                     Case Else
                 End Select
             End If
-            If GetSetting("Deli_taro", "PRINTER", "Landscape", Nothing) <> Nothing Then
+            If GetSetting("Deli_taro", "PRINTER", "Landscape", Nothing) <> Nothing And GetSetting("Deli_taro", "PRINTER", "Slip", "") = strPrint Then
                 pd.DefaultPageSettings.Landscape = GetSetting("Deli_taro", "PRINTER", "Landscape", "")
             End If
             PrintDoc()

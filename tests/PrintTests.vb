@@ -46,6 +46,14 @@ Public Class PrintTests
         Return text
     End Function
 
+    ''' <summary>pdfinfo of the PDF that the last print job left.</summary>
+    Private Shared Function PdfInfo(ByVal before As String()) As String
+        Dim p = Process.Start(New ProcessStartInfo("pdfinfo", """" & Pdfs().Except(before).First() & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim text = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return text
+    End Function
+
     Private Shared Function SpinWait(ByVal cond As Func(Of Boolean)) As Boolean
         For i = 1 To 300
             If cond() Then Return True
@@ -69,15 +77,18 @@ Public Class PrintTests
         Shop.Start()
         Order(901)
         Dim before = Pdfs()
-        ' the automatic print after an order (SET/PRINT 1: no print dialog), as frmOrder runs it
-        WithSetting("SET", "PRINT", "1",
-                    Sub() UI.Run(Sub()
-                                     deli.modCommon.strPrint = "Nohin"
-                                     deli.My.MyProject.Forms.frmPreview.frmPreview_Load(Nothing, EventArgs.Empty)
-                                     deli.My.MyProject.Forms.frmPreview.GoPrint(False)
-                                     deli.My.MyProject.Forms.frmPreview.Close()
-                                 End Sub))
+        ' the automatic print after an order (SET/PRINT 1: no print dialog), as frmOrder runs it,
+        ' after A4 landscape was chosen in the print dialog for another list
+        WithSetting("PRINTER", "Landscape", "True",
+                    Sub() WithSetting("SET", "PRINT", "1",
+                                      Sub() UI.Run(Sub()
+                                                       deli.modCommon.strPrint = "Nohin"
+                                                       deli.My.MyProject.Forms.frmPreview.frmPreview_Load(Nothing, EventArgs.Empty)
+                                                       deli.My.MyProject.Forms.frmPreview.GoPrint(False)
+                                                       deli.My.MyProject.Forms.frmPreview.Close()
+                                                   End Sub)))
         Dim text = NextPdfText(before)
+        Assert.Contains("Page size:       419 x 595 pts", PdfInfo(before))   ' A5 portrait, as the slip is laid out
         Assert.Contains("納品書", text)
         Assert.Contains("唐揚げ弁当", text)
         Assert.Contains("幕の内弁当（大盛）", text)
