@@ -84,6 +84,8 @@ Friend Class frmPost
     Private Sub Dataput()
 
         Dim strPno As String
+        ' With no entry found there is nothing to hand back, and the caller's boxes are kept.
+        If lstPostView.SelectedItem Is Nothing Then Exit Sub
         ' This reads the list text back, so "123-4567 Town" gives "1234567" and "Town".
         strPno = Microsoft.VisualBasic.Left(lstPostView.SelectedItem, 3) & Mid$(lstPostView.SelectedItem, 5, 4)
         cntAddress.Text = Mid$(lstPostView.SelectedItem, 10)

@@ -40,14 +40,27 @@ Public Class AddressTests
                                              f.txtShiku.Text = "有楽町"
                                              f.cmdZip.PerformClick()
                                              found.Add(f.txtZip.Text & " " & f.txtShiku.Text)
+                                             f.txtZip.Text = "1000005"
+                                             f.cmdZip.PerformClick()
+                                             found.Add(f.txtZip.Text & " " & f.txtShiku.Text)
+                                             f.txtZip.Text = "1000006"
                                              f.cmdOk.PerformClick()
                                          End Sub)
         UI.WhenShown(Of deli.frmPostPA)(Sub(f) f._cmdPA_0.PerformClick())
         UI.WhenShown(Of deli.frmPost)(Sub(f) f.cmdOK.PerformClick())
         UI.WhenShown(Of deli.frmPostPA)(Sub(f) f._cmdPA_1.PerformClick())
         UI.WhenShown(Of deli.frmPost)(Sub(f) f.cmdOK.PerformClick())
+        UI.WhenShown(Of deli.frmPostPA)(Sub(f) f._cmdPA_0.PerformClick())
+        ' searched again for a zip with no entry: OK leaves the boxes as the search set them
+        UI.WhenShown(Of deli.frmPost)(Sub(f)
+                                          f.txtKey.Text = "0000000"
+                                          f.cmdRe.PerformClick()
+                                          f.cmdOK.PerformClick()
+                                          f.cmdCancel.PerformClick()
+                                      End Sub)
         UI.Run(Sub() Mdi().mnuCustNew.PerformClick())
-        Assert.Equal({"1000005 千代田区丸の内", "1000006 千代田区有楽町"}, found)
+        Assert.Equal({"1000005 千代田区丸の内", "1000006 千代田区有楽町", "0000000 千代田区有楽町"}, found)
+        Assert.Contains("該当する郵便番号・住所がございません。" & vbCrLf & "郵便番号を検索する時は、都道府県名・番地を省いて下さい。", UI.Messages)
         ' the customer is saved on the shop's database again
         Assert.Equal("1000006 千代田区有楽町", CStr(Shop.Scalar("select Zip + ' ' + ShiKu from Cust where Tel1 = '0351110005'")))
     End Sub
