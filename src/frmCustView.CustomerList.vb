@@ -288,7 +288,9 @@ Partial Class frmCustView
 
     Private Sub dgvCust_CellDoubleClick(ByVal sender As Object, _
                                       ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvCust.CellDoubleClick
-        ' The handler is called directly, so it runs whether or not btnCust is enabled.
+        ' The handler is called directly, so it runs whether or not btnCust is enabled. A double
+        ' click on the header of an empty list has no row to open.
+        If dgvCust.CurrentCellAddress.Y < 0 Then Exit Sub
         btnCust_Click(btnCust, New System.EventArgs())
     End Sub
 

@@ -184,6 +184,10 @@ Public Class CustomerTests
                End Sub)
         Assert.Equal(0, CInt(Shop.Scalar("select count(*) from Cust where ID = 121")))
         Assert.Equal(0, UI.Run(Function() deli.My.MyProject.Forms.frmCustView.dgvCust.Rows.Count))
+        ' a double click on the header of the emptied list (row -1, as Windows raises it; Mono raises
+        ' none there) opens nothing
+        UI.Run(Sub() GetType(deli.frmCustView).GetMethod("dgvCust_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                   .Invoke(deli.My.MyProject.Forms.frmCustView, New Object() {Nothing, New DataGridViewCellEventArgs(0, -1)}))
     End Sub
 
     <Fact>
