@@ -78,7 +78,7 @@ Friend Class frmDMMail
 		Btai = Nothing
 
         strID = GetSetting("Deli_taro", "SMTP", "ID", "")
-        strPass = GetSetting("Deli_taro", "SMTP", "PASS", "")
+        strPass = frmDMSMTP.StoredPass()
         ' Stored 0, 1 and 2 select CRAM-MD5, LOGIN and PLAIN; any other value leaves the method
         ' empty.
         strNin = GetSetting("Deli_taro", "SMTP", "NIN", 0)

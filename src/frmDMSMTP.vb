@@ -5,6 +5,19 @@ Friend Class frmDMSMTP
     Private _optNin As New List(Of System.Windows.Forms.RadioButton)
     Private _cmdOk As New List(Of System.Windows.Forms.Button)
 
+    ''' <summary>
+    ''' The SMTP password that cmdOk_Click stored encrypted. A value that does not decrypt, as one
+    ''' saved in plain text by an earlier version, is returned as it is.
+    ''' </summary>
+    Friend Shared Function StoredPass() As String
+        Dim strPass As String = GetSetting("Deli_taro", "SMTP", "PASS", "")
+        Try
+            Return System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(strPass), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+        Catch ex As Exception
+            Return strPass
+        End Try
+    End Function
+
     Private Sub chkSMTP_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkSMTP.CheckStateChanged
         _cmdOk_0.Enabled = True
         _cmdOk_1.Enabled = True
@@ -36,7 +49,8 @@ Friend Class frmDMSMTP
         Next i
 
         Call SaveSetting("Deli_taro", "SMTP", "ID", txtID.Text)
-        Call SaveSetting("Deli_taro", "SMTP", "PASS", txtPass.Text)
+        ' The password is stored encrypted for this Windows user (DPAPI), see StoredPass.
+        Call SaveSetting("Deli_taro", "SMTP", "PASS", Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(txtPass.Text), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser)))
 
         ' Only Apply is disabled; OK stays enabled.
         _cmdOk_1.Enabled = False
@@ -61,7 +75,7 @@ Friend Class frmDMSMTP
         ' throws here.
         _optNin.Item(CInt(GetSetting("Deli_taro", "SMTP", "NIN", CStr(0)))).Checked = True
         txtID.Text = GetSetting("Deli_taro", "SMTP", "ID", "")
-        txtPass.Text = GetSetting("Deli_taro", "SMTP", "PASS", "")
+        txtPass.Text = StoredPass()
         ' Must follow the loads above, since setting each control fires its change handler, which
         ' enables both buttons.
         _cmdOk_0.Enabled = False

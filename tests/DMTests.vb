@@ -134,6 +134,7 @@ Public Class DMTests
             UI.WhenShown(Of deli.frmDMSMTP)(Sub(s)
                                                 s.txtSMTP.Text = "127.0.0.1"
                                                 s.txtPort.Text = CStr(SMTP_PORT)
+                                                s.txtPass.Text = "mailpass"
                                                 s._cmdOk_0.PerformClick()
                                             End Sub)
             ' Xvfb has no window manager to activate the history dialog, so its Activated (which
@@ -154,6 +155,9 @@ Public Class DMTests
             UI.Messages.Clear()
             UI.Run(Sub() f.cmdMail.PerformClick())
             Assert.Contains(UI.Messages, Function(s) s.StartsWith("3通のメール送信が完了しました。"))
+            ' the password is not stored as typed, and the mail screen reads it back
+            Assert.DoesNotContain("mailpass", GetSetting("Deli_taro", "SMTP", "PASS", "mailpass"))
+            Assert.Equal("mailpass", UI.Run(Function() deli.frmDMSMTP.StoredPass()))
             Assert.True(UI.WaitFor(Function() Directory.GetFiles(inbox, "*.txt").Length >= 3, 10))
             Dim mails = (From p In Directory.GetFiles(inbox, "*.txt") Select File.ReadAllText(p).Replace(vbCrLf, vbLf).Split({vbLf}, 3, StringSplitOptions.None)).ToList()
             Assert.Equal({"hana@example.jp", "shop@example.jp", "taro@example.jp"}, (From m In mails Order By m(0) Select m(0)).ToArray())
