@@ -62,8 +62,8 @@ Partial Class frmDM
             Me._chkEtc_2.Enabled = True
 
 
-            ' The sex options, the birth-date inputs and the address box follow their own check boxes' current state, so
-            ' returning to this mode brings back the earlier choices.
+            ' The sex options, the birth-date inputs and the address box follow their own check
+            ' boxes' current state, so returning to this mode brings back the earlier choices.
             If Me._chkEtc_0.CheckState = CheckState.Checked Then
                 Me._optSex_0.Enabled = True
                 Me._optSex_1.Enabled = True
